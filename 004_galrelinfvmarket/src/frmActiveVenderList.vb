@@ -1,0 +1,119 @@
+Imports MetroFramework
+Imports galrelin.helper.common
+
+Public Class frmActiveVenderList
+    Dim sDays As Integer = 1
+    Dim sDaysText As String = Nothing
+    Dim SaleStatus As Boolean = False
+    Dim SaleStatusText As String = Nothing
+    Private Sub frmActiveVenderList_Load(sender As Object, e As EventArgs) Handles Me.Load
+
+        Me.StyleManager = Common.StyleManager()
+        Me.Theme = Common.Theme
+        Button3.ForeColor = Common.ThemeBackColor
+        Button5.ForeColor = Common.ThemeBackColor
+        MetroRadioButton1.StyleManager = Common.StyleManager()
+        MetroRadioButton2.StyleManager = Common.StyleManager()
+        MetroRadioButton3.StyleManager = Common.StyleManager()
+        MetroRadioButton4.StyleManager = Common.StyleManager()
+        ' Matches MetroRadioButton3, which the designer checks by default, so the first load shows
+        ' one month.
+        sDays = -30
+        sDaysText = Label3.Text
+        SaleStatusText = " "
+        PopulateView()
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
+
+    Private Sub MetroGrid1_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles MetroGrid1.CellContentDoubleClick
+        ' Column 6 holds the items and column 1 the account name, matching the headers set in
+        ' PopulateView.
+        Dim text As String = Trim(MetroGrid1.Rows(MetroGrid1.SelectedCells(0).RowIndex).Cells(6).Value)
+        Dim caption As String = Trim(MetroGrid1.Rows(MetroGrid1.SelectedCells(0).RowIndex).Cells(1).Value)
+        MetroMessageBox.Show(Me.MdiParent, text, caption, MessageBoxButtons.OK, MessageBoxIcon.Question, True)
+    End Sub
+    Private Sub PopulateView()
+        ' SaleStatusText stays Nothing until Load, so a CheckedChanged raised while the designer
+        ' sets MetroRadioButton3.Checked does not run the query early.
+        If sDaysText IsNot Nothing And SaleStatusText IsNot Nothing Then
+            ' sDays is a negative day count: -7, -15, -30 or -90.
+            Dim v As DataView = fvMarket.ActiveAccountList(sDays)
+
+            ' On an empty result the grid and Label6 keep whatever they showed before.
+            If v.Count > 0 Then
+                Label6.Text = "ریکارڈ" & v.Count
+                MetroGrid1.DataSource = v
+                With MetroGrid1
+                    .AllowUserToAddRows = False
+                    .AllowUserToDeleteRows = False
+                    .AllowUserToOrderColumns = False
+                    .AllowUserToResizeColumns = False
+                    .AllowUserToResizeRows = False
+                    .RowHeadersVisible = False
+                    ' Headers, widths and formats go by column index, so they depend on the column
+                    ' order of the view returned by ActiveAccountList.
+                    .Columns(0).HeaderCell.Value = "کوڈ"
+                    .Columns(1).HeaderCell.Value = "نام کھاتہ"
+                    .Columns(5).HeaderCell.Value = "شہر"
+                    .Columns(6).HeaderCell.Value = "اشیاء"
+                    .Columns(7).HeaderCell.Value = "کمیشن"
+                    .Columns(8).HeaderCell.Value = "واپسی"
+                    .Columns(9).HeaderCell.Value = "بل رقم"
+                    .Columns(10).HeaderCell.Value = "بقایا"
+                    .Columns(0).Width = 60
+                    .Columns(1).Width = 190
+                    .Columns(5).Width = 100
+                    .Columns(6).Width = 280
+                    .Columns(7).Width = 100
+                    .Columns(8).Width = 100
+                    .Columns(9).Width = 100
+                    .Columns(10).Width = 100
+                    ' Columns 2 to 4 are hidden.
+                    .Columns(2).Visible = False
+                    .Columns(3).Visible = False
+                    .Columns(4).Visible = False
+                    .Columns(7).DefaultCellStyle.Format = "N0"
+                    .Columns(8).DefaultCellStyle.Format = "N0"
+                    .Columns(9).DefaultCellStyle.Format = "N0"
+                    .Columns(10).DefaultCellStyle.Format = "N0"
+                    .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                    .Columns(1).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
+                    .Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                    .Columns(5).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
+                    .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                    .Columns(6).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
+                    ' The last column takes whatever width the others leave.
+                    .Columns(10).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                    .StyleManager = Common.StyleManager()
+                End With
+            End If
+        End If
+    End Sub
+
+    Private Sub MetroRadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles MetroRadioButton2.CheckedChanged, MetroRadioButton4.CheckedChanged, MetroRadioButton3.CheckedChanged, MetroRadioButton1.CheckedChanged
+        Dim obj As MetroFramework.Controls.MetroRadioButton = sender
+        ' Dispatch is by control Name, so renaming a radio button in the designer drops its case
+        ' and leaves the period unchanged.
+        Dim val As String = obj.Name
+        'Changes Stock Availablity Days
+        Select Case val
+            Case "MetroRadioButton1"
+                sDays = -7
+                sDaysText = Label1.Text
+            Case "MetroRadioButton2"
+                sDays = -15
+                sDaysText = Label2.Text
+            Case "MetroRadioButton3"
+                sDays = -30
+                sDaysText = Label3.Text
+            Case "MetroRadioButton4"
+                sDays = -90
+                sDaysText = Label4.Text
+        End Select
+        'Reload Data
+        PopulateView()
+    End Sub
+End Class

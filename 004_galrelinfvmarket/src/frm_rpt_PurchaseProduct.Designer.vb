@@ -1,0 +1,162 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frm_rpt_PurchaseProduct
+    Inherits MetroFramework.Forms.MetroForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_rpt_PurchaseProduct))
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.CtlItemPickerSmall1 = New galrelin.helper.ctlItemPickerSmall()
+        Me.dtp1 = New System.Windows.Forms.DateTimePicker()
+        Me.dtp2 = New System.Windows.Forms.DateTimePicker()
+        Me.MetroLabel1 = New MetroFramework.Controls.MetroLabel()
+        Me.Button2 = New System.Windows.Forms.Button()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.CheckBox1.Font = New System.Drawing.Font("Jameel Noori Nastaleeq", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CheckBox1.Location = New System.Drawing.Point(150, 165)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(193, 39)
+        Me.CheckBox1.TabIndex = 56
+        Me.CheckBox1.Text = "خرید کی معلومات تفصیل کے ساتھ"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'CtlItemPickerSmall1
+        '
+        Me.CtlItemPickerSmall1.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        Me.CtlItemPickerSmall1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.CtlItemPickerSmall1.id = ""
+        Me.CtlItemPickerSmall1.item_name = ""
+        Me.CtlItemPickerSmall1.Location = New System.Drawing.Point(150, 62)
+        Me.CtlItemPickerSmall1.Margin = New System.Windows.Forms.Padding(0)
+        Me.CtlItemPickerSmall1.MaximumSize = New System.Drawing.Size(250, 28)
+        Me.CtlItemPickerSmall1.MinimumSize = New System.Drawing.Size(250, 28)
+        Me.CtlItemPickerSmall1.MyParent = Nothing
+        Me.CtlItemPickerSmall1.Name = "CtlItemPickerSmall1"
+        Me.CtlItemPickerSmall1.Padding = New System.Windows.Forms.Padding(2)
+        Me.CtlItemPickerSmall1.Size = New System.Drawing.Size(250, 28)
+        Me.CtlItemPickerSmall1.TabIndex = 142
+        '
+        'dtp1
+        '
+        Me.dtp1.CalendarTitleBackColor = System.Drawing.Color.Chocolate
+        Me.dtp1.CustomFormat = "dd/MM/yyyy"
+        Me.dtp1.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtp1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtp1.Location = New System.Drawing.Point(143, 120)
+        Me.dtp1.Name = "dtp1"
+        Me.dtp1.ShowCheckBox = True
+        Me.dtp1.Size = New System.Drawing.Size(130, 26)
+        Me.dtp1.TabIndex = 141
+        '
+        'dtp2
+        '
+        Me.dtp2.CalendarTitleBackColor = System.Drawing.Color.Chocolate
+        Me.dtp2.CustomFormat = "dd/MM/yyyy"
+        Me.dtp2.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtp2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtp2.Location = New System.Drawing.Point(278, 120)
+        Me.dtp2.Name = "dtp2"
+        Me.dtp2.ShowCheckBox = True
+        Me.dtp2.Size = New System.Drawing.Size(130, 26)
+        Me.dtp2.TabIndex = 140
+        '
+        'MetroLabel1
+        '
+        Me.MetroLabel1.FontWeight = CType(3, MetroFramework.MetroLabelWeight)
+        Me.MetroLabel1.Location = New System.Drawing.Point(150, 24)
+        Me.MetroLabel1.Name = "MetroLabel1"
+        Me.MetroLabel1.Size = New System.Drawing.Size(250, 38)
+        Me.MetroLabel1.TabIndex = 139
+        Me.MetroLabel1.Text = "مال بل/خرید اشیاء کے حساب سے"
+        Me.MetroLabel1.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'Button2
+        '
+        Me.Button2.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button2.Font = New System.Drawing.Font("Jameel Noori Nastaleeq", 14.0!)
+        Me.Button2.ForeColor = System.Drawing.Color.Red
+        Me.Button2.Image = CType(resources.GetObject("Button2.Image"), System.Drawing.Image)
+        Me.Button2.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Button2.Location = New System.Drawing.Point(279, 236)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(89, 53)
+        Me.Button2.TabIndex = 138
+        Me.Button2.Text = "فارم کلوز"
+        Me.Button2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.Button2.UseVisualStyleBackColor = True
+        '
+        'Button1
+        '
+        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button1.Font = New System.Drawing.Font("Jameel Noori Nastaleeq", 14.0!)
+        Me.Button1.ForeColor = System.Drawing.Color.Blue
+        Me.Button1.Image = CType(resources.GetObject("Button1.Image"), System.Drawing.Image)
+        Me.Button1.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Button1.Location = New System.Drawing.Point(181, 236)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(92, 53)
+        Me.Button1.TabIndex = 137
+        Me.Button1.Text = "پرنٹ"
+        Me.Button1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.Button1.UseVisualStyleBackColor = True
+        '
+        'frm_rpt_PurchaseProduct
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(550, 325)
+        Me.Controls.Add(Me.CtlItemPickerSmall1)
+        Me.Controls.Add(Me.dtp1)
+        Me.Controls.Add(Me.dtp2)
+        Me.Controls.Add(Me.MetroLabel1)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.CheckBox1)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frm_rpt_PurchaseProduct"
+        Me.Resizable = False
+        Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.RightToLeftLayout = True
+        Me.ShowIcon = False
+        Me.ShowInTaskbar = False
+        Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents CtlItemPickerSmall1 As galrelin.helper.ctlItemPickerSmall
+    Friend WithEvents dtp1 As DateTimePicker
+    Friend WithEvents dtp2 As DateTimePicker
+    Friend WithEvents MetroLabel1 As MetroFramework.Controls.MetroLabel
+    Friend WithEvents Button2 As Button
+    Friend WithEvents Button1 As Button
+End Class

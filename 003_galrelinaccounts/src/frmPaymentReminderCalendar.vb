@@ -280,9 +280,9 @@ Public Class frmPaymentReminderCalendar
         Dim sql As String = "SELECT a.id,a.AcTitle as nam,a.PhoneNo as phn,a.MobileNo as mob,a.Address as adr,a.City as cty,a.obalance as bal,r.Comment  as note ,r.eDate as rdate,r.type FROM tblTaskReminders r LEFT JOIN tblaccounts a ON (a.ID=r.AccID) WHERE Coalesce(r.IsDeleted, 0) = 0 " & _dateSearch & " ORDER BY eDate;"
         Dim dv As DataView = _db.SQLtoDataView(sql, "rptPaymentReminder")
 
-        Dim report As New helper.Viewer.Report(currentApp:="accounts", ReportName:=_rpt_title, viewTitle:="rptPaymentReminder")
+        Dim report As New helper.Viewer.Report("accounts", _rpt_title, "rptPaymentReminder")
         report.selected_firm = _db.selected_firm
-        report.Parameters(dv.Table)
+        report.Parameters(dv.Table, Nothing)
         report.SetParameterValue("rTitle", _rpt_title)
         report.ShowView()
     End Sub

@@ -69,11 +69,11 @@ Public Class frmPurchaseBillDetails
 
     Private Sub frmPurchaseInput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = Common.StyleManager()
-        Button1.ForeColor = Common.ThemeBackColor()
-        Button2.ForeColor = Common.ThemeBackColor()
-        Button3.ForeColor = Common.ThemeBackColor()
-        Label1.ForeColor = Common.ThemeBackColor()
-        Label3.ForeColor = Common.ThemeBackColor()
+        Button1.ForeColor = Common.ThemeBackColor
+        Button2.ForeColor = Common.ThemeBackColor
+        Button3.ForeColor = Common.ThemeBackColor
+        Label1.ForeColor = Common.ThemeBackColor
+        Label3.ForeColor = Common.ThemeBackColor
 
         Label17.BackColor = Common.ThemeBackColor
         TextBox21.BackColor = Common.ThemeBackColor
@@ -311,7 +311,7 @@ Public Class frmPurchaseBillDetails
                 .ColHidden(5) = False
             End If
             .ScrollBars = ScrollBars.Vertical
-            .BackColorSel = Common.ThemeBackColor()
+            .BackColorSel = Common.ThemeBackColor
         End With
     End Sub
 

@@ -19,7 +19,7 @@ Imports Notification.Wpf.Base
 Imports Notification.Wpf.Classes
 
 Namespace common
-Module Common
+Public Module Common
 
     Public Sub ShowWaitDialog(
          ByVal win As System.Windows.Forms.IWin32Window,

@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Builds the program, starts the stand-ins on 127.0.0.1 and runs galrelin.exe with Mono from its own folder.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build galrelin.sln -c Release -clp:ErrorsOnly -nologo
+root=$(pwd)
+dotnet stubs/sqlserver/bin/Release/net10.0/sqlserver.dll 14330 &
+sql=$!
+trap 'kill $sql 2>/dev/null' EXIT
+export MONO_IOMAP=all NTLM_USER_FILE="$root/stubs/sqlserver/ntlm_user.txt"
+cd 006_galrelin/src/bin/Release/net48
+mono galrelin.exe

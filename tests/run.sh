@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Builds the solution and runs the Visual Basic tests under Mono and Xvfb; ends with "N passed, N failed".
+set -uo pipefail
+cd "$(dirname "$0")/.."
+dotnet build galrelin.sln -c Release -clp:ErrorsOnly -nologo || exit 1
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+out=tests/galrelin.Tests/bin/Release/net48
+log=$(mktemp)
+export MONO_IOMAP=all XDG_CONFIG_HOME="$(mktemp -d)"
+( cd "$out" && xvfb-run -a mono "$runner" galrelin.Tests.dll -noappdomain ) 2>&1 | tee "$log"
+line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+" "$log" | tail -n 1)
+total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
+errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")
+failed=$(sed -E 's/.*Failed: ([0-9]+).*/\1/' <<<"$line")
+skipped=$(sed -E 's/.*Skipped: ([0-9]+).*/\1/' <<<"$line")
+[ -n "$total" ] || { echo "0 passed, 1 failed"; exit 1; }
+echo "$((total - failed - skipped)) passed, $((failed + errors)) failed"
+[ "$((failed + errors))" -eq 0 ]

@@ -33,7 +33,7 @@ Partial Class frmPaymentReminderAdd
         Me.RadioButton3 = New System.Windows.Forms.RadioButton()
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
-        Me.CtlAccountPicker2 = New galrelin.helper.ctlAccountPicker()
+        Me.CtlAccountPicker2 = New galrelin.helper.ctlAccountPickerSmall()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -244,5 +244,5 @@ Partial Class frmPaymentReminderAdd
     Friend WithEvents RadioButton3 As RadioButton
     Friend WithEvents RadioButton2 As RadioButton
     Friend WithEvents RadioButton1 As RadioButton
-    Friend WithEvents CtlAccountPicker2 As ctlAccountPicker
+    Friend WithEvents CtlAccountPicker2 As ctlAccountPickerSmall
 End Class

@@ -37,8 +37,8 @@ Partial Class frmVouchersInput
         Me.RadioButton3 = New System.Windows.Forms.RadioButton()
         Me.RadioButton2 = New System.Windows.Forms.RadioButton()
         Me.RadioButton1 = New System.Windows.Forms.RadioButton()
-        Me.CtlAccountPicker2 = New galrelin.helper.ctlAccountPicker()
-        Me.CtlAccountPicker1 = New galrelin.helper.ctlAccountPicker()
+        Me.CtlAccountPicker2 = New galrelin.helper.ctlAccountPickerSmall()
+        Me.CtlAccountPicker1 = New galrelin.helper.ctlAccountPickerSmall()
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -340,6 +340,6 @@ Partial Class frmVouchersInput
     Friend WithEvents RadioButton2 As RadioButton
     Friend WithEvents RadioButton1 As RadioButton
     Friend WithEvents RadioButton3 As RadioButton
-    Friend WithEvents CtlAccountPicker1 As galrelin.helper.ctlAccountPicker
-    Friend WithEvents CtlAccountPicker2 As galrelin.helper.ctlAccountPicker
+    Friend WithEvents CtlAccountPicker1 As galrelin.helper.ctlAccountPickerSmall
+    Friend WithEvents CtlAccountPicker2 As galrelin.helper.ctlAccountPickerSmall
 End Class

@@ -28,7 +28,7 @@ Partial Class frm_rpt_SaleCustomer
         Me.MetroLabel1 = New MetroFramework.Controls.MetroLabel()
         Me.dtp2 = New System.Windows.Forms.DateTimePicker()
         Me.dtp1 = New System.Windows.Forms.DateTimePicker()
-        Me.CtlAccountPicker1 = New galrelin.helper.ctlAccountPicker()
+        Me.CtlAccountPicker1 = New galrelin.helper.ctlAccountPickerSmall()
         Me.SuspendLayout()
         '
         'Button2
@@ -150,5 +150,5 @@ Partial Class frm_rpt_SaleCustomer
     Friend WithEvents MetroLabel1 As MetroFramework.Controls.MetroLabel
     Friend WithEvents dtp2 As DateTimePicker
     Friend WithEvents dtp1 As DateTimePicker
-    Friend WithEvents CtlAccountPicker1 As helper.ctlAccountPicker
+    Friend WithEvents CtlAccountPicker1 As helper.ctlAccountPickerSmall
 End Class

@@ -129,12 +129,12 @@ Public Class DynamicMenu
         _window_size = window_size
 
         ' Only the direct child controls of the main form are searched. A label named
-        ' current_frm_title that sits inside a panel is not found, and the field stays Nothing. If
+        ' open_form_title that sits inside a panel is not found, and the field stays Nothing. If
         ' several controls match, the last one wins. DirectCast throws InvalidCastException when
         ' the matching control is not a Label.
         For Each x As Windows.Forms.Control In mdi.Controls
 
-            If x.Name = "current_frm_title" Then
+            If x.Name = "open_form_title" Then
                 current_frm_title = DirectCast(x, Windows.Forms.Label)
             End If
 
@@ -224,7 +224,7 @@ Public Class DynamicMenu
         ' Source is reassigned on every call, including when an open instance is only brought to
         ' the front, so each menu click navigates again. A change of selected firm shows up the
         ' next time this runs.
-        _frmWebsite.WebView21.Source = New Uri("https://farmdirectory.example/business-listing/" & _db.selected_firm.id)
+        _frmWebsite.WebView21.Source = New Uri(UrlSetting("ListingURL", "https://farmdirectory.example/business-listing/") & _db.selected_firm.id)
 
         _frmWebsite.MetroButton1.Visible = True
         _frmWebsite.MetroButton1.BringToFront()

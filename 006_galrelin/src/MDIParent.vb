@@ -97,9 +97,11 @@ Public Class MDIParent
         For Each child As Control In Me.Controls
             If TypeOf child Is MdiClient Then
                 child.BackColor = Color.DimGray
+                If (Environment.OSVersion.Platform = PlatformID.Win32NT) Then
                 Dim currentStyle As Integer = GetWindowLong(child.Handle, GWL_EXSTYLE)
                 currentStyle = currentStyle And Not WS_EX_CLIENTEDGE
                 SetWindowLong(child.Handle, GWL_EXSTYLE, currentStyle)
+                End If
                 ' Changing the style alone does not redraw the frame. Growing the width by one
                 ' pixel forces a re-layout, so the border disappears without another resize.
                 child.Width += 1

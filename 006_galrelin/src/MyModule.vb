@@ -82,7 +82,7 @@ Module MyModule
         helper.log.log.WriteError("check server.example server...")
         Try
             ' Only a Success status returns True. A timeout returns False without throwing.
-            Return ping.Send("server.example").Status = IPStatus.Success
+            Return ping.Send(helper.common.Common.UrlSetting("PingHost", "server.example")).Status = IPStatus.Success
         Catch ex As PingException
             helper.log.log.WriteError(ex.ToString())
             Return False

@@ -49,7 +49,7 @@ Public Class frm_contact
                 MetroTextBox4.Text = Nothing
                 MetroTextBox3.Text = Nothing
 
-                frm_Start.Show()
+                StartForm.Show()
                 Me.Close()
             End If
         Else
@@ -78,6 +78,6 @@ Public Class frm_contact
     ''' Fires on every close, including the close button, so the start screen always reappears.
     ''' </summary>
     Private Sub Activation_Closed(sender As Object, e As EventArgs) Handles Me.Closed
-        frm_Start.Show()
+        StartForm.Show()
     End Sub
 End Class

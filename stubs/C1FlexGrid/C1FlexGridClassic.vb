@@ -86,6 +86,8 @@ Namespace C1.Win.C1FlexGrid.Classic
         Private _hoverRow As Integer = -1
         Private _hoverCol As Integer = -1
         Private _init As Boolean
+        Private _snapRow As Boolean
+        Private _snapCol As Boolean
 
         Private _editable As EditableSettings = EditableSettings.flexEDNone
         Private _editing As Boolean
@@ -184,6 +186,7 @@ Namespace C1.Win.C1FlexGrid.Classic
                 value = Math.Max(0, value)
                 If value = _fixedRows Then Return
                 EndEditing(False)
+                _snapRow = _row >= 0 AndAlso _row = FR
                 _fixedRows = value
                 If _view IsNot Nothing Then LoadFromView(Not _byKey) Else StructureChanged()
             End Set
@@ -197,6 +200,7 @@ Namespace C1.Win.C1FlexGrid.Classic
                 value = Math.Max(0, value)
                 If value = _fixedCols Then Return
                 EndEditing(False)
+                _snapCol = _col >= 0 AndAlso _col = FC
                 _fixedCols = value
                 If _view IsNot Nothing AndAlso Not _byKey Then LoadFromView(True) Else StructureChanged()
             End Set
@@ -480,10 +484,14 @@ Namespace C1.Win.C1FlexGrid.Classic
             MoveTo(row, col)
         End Sub
 
-        ' Keeps the cursor on a scrollable cell, or -1 when there is none.
+        ' Keeps the cursor on a scrollable cell, or -1 when there is none. A cursor on the first
+        ' scrollable row/column stays on the first one when the fixed counts change.
         Private Sub NormalizeCursor()
-            Dim r As Integer = _row
-            Dim c As Integer = _col
+            If _init Then Return
+            Dim r As Integer = If(_snapRow, -1, _row)
+            Dim c As Integer = If(_snapCol, -1, _col)
+            _snapRow = False
+            _snapCol = False
             If _rows <= FR OrElse _cols <= FC Then
                 r = -1
                 c = -1

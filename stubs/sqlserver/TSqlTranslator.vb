@@ -279,7 +279,8 @@ Public Module TSqlTranslator
 
     ''' <summary>
     ''' Splits at ';' and, for scripts written without ';', before a statement word at the outer level
-    ''' (CREATE, INSERT, ..., SET options). After WITH or an IF guard the next verb belongs to it.
+    ''' (CREATE, INSERT, ..., SET options, a second SELECT). After WITH or an IF guard the next verb
+    ''' belongs to it.
     ''' </summary>
     Private Function SplitStatements(t As List(Of Tok)) As List(Of List(Of Tok))
         Dim result As New List(Of List(Of Tok))
@@ -287,6 +288,7 @@ Public Module TSqlTranslator
         Dim depth = 0
         Dim first As Tok = Nothing
         Dim verbPending = False
+        Dim sawValues = False
         For i = 0 To t.Count - 1
             Dim x = t(i)
             If x.IsSym("(") Then depth += 1
@@ -295,8 +297,10 @@ Public Module TSqlTranslator
                 result.Add(cur)
                 cur = New List(Of Tok)
                 first = Nothing
+                sawValues = False
                 Continue For
             End If
+            If depth = 0 AndAlso x.IsWord("VALUES") Then sawValues = True
             If depth = 0 AndAlso x.Kind = TokKind.Word Then
                 If first Is Nothing Then
                     first = x
@@ -308,10 +312,14 @@ Public Module TSqlTranslator
                     Dim starts = x.IsWord(StatementWords) AndAlso Not IsWordAt(t, p, "ON", "FOR", "AFTER", "OF", "INSTEAD", "OR", "TABLE", "VIEW", "INDEX", "EXISTS", "NOT")
                     If first.IsWord("ALTER") AndAlso x.IsWord("DROP", "ALTER") Then starts = False
                     If x.IsWord("SET") AndAlso IsWordAt(t, NextSig(t, i), SetOptions) Then starts = True
+                    ' a SELECT not joined by UNION and the like, and not the source of INSERT ... SELECT
+                    If x.IsWord("SELECT") AndAlso Not IsWordAt(t, p, "UNION", "ALL", "EXCEPT", "INTERSECT", "AS") AndAlso
+                       Not (first.IsWord("INSERT") AndAlso Not sawValues) Then starts = True
                     If starts Then
                         result.Add(cur)
                         cur = New List(Of Tok)
                         first = x
+                        sawValues = False
                         verbPending = x.IsWord("IF")
                     End If
                 End If
@@ -358,7 +366,7 @@ Public Module TSqlTranslator
             Else
                 i += 1
             End If
-        Next
+        End While
     End Sub
 
     ''' <summary>Queries and data statements: functions, TOP, [alias] = expr, and + between strings.</summary>
@@ -602,7 +610,7 @@ Public Module TSqlTranslator
             If Not (t(f).Kind = TokKind.Name OrElse (t(f).Kind = TokKind.Word AndAlso Not Keywords.Contains(t(f).Text))) Then Continue For
             Dim eq = NextSig(t, f)
             If eq < 0 OrElse eq >= b OrElse Not t(eq).IsSym("=") Then Continue For
-            Dim alias = t(f)
+            Dim aliasTok = t(f)
             Dim expr = Trimmed(Slice(t, eq + 1, b))
             Dim e = b
             While e > eq AndAlso t(e - 1).Kind = TokKind.Blank
@@ -610,7 +618,7 @@ Public Module TSqlTranslator
             End While
             Dim repl As New List(Of Tok)(expr)
             repl.AddRange(Made(" AS "))
-            repl.Add(alias)
+            repl.Add(aliasTok)
             t.RemoveRange(f, e - f)
             t.InsertRange(f, repl)
         Next

@@ -8,8 +8,29 @@ Public Class Permission
     Private _ref As String = ""
     Private _user As Integer = 0
 
+    ''' <summary>
+    ''' The right a screen asks for where it passes a flag instead of a user id (the current user is
+    ''' checked); the values are the letter positions getValue reads.
+    ''' </summary>
+    Public Enum EFlags
+        AENew_ = 1
+        AEDelete_ = 3
+    End Enum
+
+    ' Admin (the database user named "admin", as frm_User recognises it) has every right while
+    ' checking the current user.
+    Private admin As Boolean = False
+
+    Sub New(ByVal ref As String, ByVal level As enumPermissionLevel.enumPermissionLevel)
+        Me.New(ref, 0)
+    End Sub
+    Sub New(ByVal ref As String, ByVal level As EFlags)
+        Me.New(ref, 0)
+    End Sub
+
     Sub New(ByVal ref As String, Optional user As Integer = 0)
         ' A user of zero or less falls back to the id of the currently selected database user.
+        If user <= 0 Then admin = (Common._selected_db_user.username = "admin")
         user = IIf(user > 0, user, Common._selected_db_user.id)
 
         _ref = ref
@@ -29,6 +50,7 @@ Public Class Permission
     ''' grants; "C" or anything else denies. For example, "AACCA" allows open, new and list.
     ''' </summary>
     Private Function getValue(index As Integer) As Boolean
+        If admin Then Return True
         If Len(value) > 0 Then
             Return IIf(value.Chars(index) = "C", False, IIf(value.Chars(index) = "A", True, False))
         End If
@@ -68,6 +90,16 @@ Public Class Permission
             DisplayMessage()
         End If
         Return getValue(4)
+    End Function
+    ' The list right without the denial box.
+    Public ReadOnly Property List As Boolean
+        Get
+            Return _list(False)
+        End Get
+    End Property
+    ' Printing a report needs the list right; a refusal shows the denial box.
+    Public Function ReportPrint() As Boolean
+        Return _list(True)
     End Function
     Public Sub DisplayMessage()
         MetroFramework.MetroMessageBox.Show(Common._midParent,

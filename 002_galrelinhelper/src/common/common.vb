@@ -48,8 +48,8 @@ Public Module Common
             ) & "\Galrelin"
     Public WebViewTempDataFolder As String = Nothing
 
-    Public BaseApplicationURL As String = "https://galrelin.example"
-    Public eKisanURL As String = "https://agri-market.example"
+    Public BaseApplicationURL As String = UrlSetting("BaseApplicationURL", "https://galrelin.example")
+    Public eKisanURL As String = UrlSetting("eKisanURL", "https://agri-market.example")
 
     Public database_path As String = Nothing
 
@@ -61,6 +61,12 @@ Public Module Common
     Public Style As MetroFramework.MetroColorStyle =
         MetroFramework.MetroColorStyle.Lime
     Public ThemeBackColor As Color = Color.YellowGreen
+
+    ' Grid column alignment, as the C1 classic grid takes it in ColAlignment.
+    Public Enum TextAlign
+        leftAlign = AlignmentSettings.flexAlignLeftTop
+        centreAlign = AlignmentSettings.flexAlignCenterTop
+    End Enum
 
     Public Structure db_user
         Public id As String
@@ -171,12 +177,20 @@ Public Module Common
     End Function
 
     Public Function loadXML(f As String) As XmlDocument
-        If File.Exists("config\" & f) Then
+        If File.Exists("config/" & f) Then
             Dim doc As New XmlDocument
             doc.Load("config\" & f)
             Return doc
         End If
         Return New XmlDocument
+    End Function
+
+    ''' <summary>
+    ''' An address from config\urls.dat (rows as in ConnectionString.dat); the code's own address is the default.
+    ''' </summary>
+    Public Function UrlSetting(name As String, default_value As String) As String
+        Dim node As XmlNode = loadXML("urls.dat").SelectSingleNode("network/row[@name='" & name & "']")
+        Return If(node Is Nothing, default_value, node.InnerText)
     End Function
 
     Function StyleManager() As MetroStyleManager

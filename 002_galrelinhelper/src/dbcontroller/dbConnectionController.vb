@@ -175,7 +175,7 @@ Public Class dbConnectionController
         Dim create_db_script As String = "CREATE DATABASE " & EscapeSqlName(file_name) & " ON PRIMARY (NAME = " & EscapeSqlName(file_name) & ",  FILENAME = '" & EscapeSqlText(attach_file_name) & ".mdf',  SIZE = 2MB,  FILEGROWTH = 5%) LOG ON (NAME = " & EscapeSqlName(file_name & "_Log") & ",  FILENAME = '" & EscapeSqlText(attach_file_name) & "_Log.ldf',  SIZE = 1MB,  FILEGROWTH = 5%)"
 
         Dim script As String
-        If IO.File.Exists("DataSet\" & "script.sql") Then
+        If IO.File.Exists("DataSet/" & "script.sql") Then
             script = IO.File.ReadAllText(Directory.GetCurrentDirectory + "\dataset\" & "script.sql")
         End If
 

@@ -6,7 +6,11 @@ dotnet build galrelin.sln -c Release -clp:ErrorsOnly -nologo
 root=$(pwd)
 dotnet stubs/sqlserver/bin/Release/net10.0/sqlserver.dll 14330 &
 sql=$!
-trap 'kill $sql 2>/dev/null' EXIT
+mkdir -p "$HOME/.vendorapi"
+dotnet stubs/vendorapi/bin/Release/net10.0/vendorapi.dll 14380 "$HOME/.vendorapi" &
+vendor=$!
+trap 'kill $sql $vendor 2>/dev/null' EXIT
+sleep 2
 export MONO_IOMAP=all NTLM_USER_FILE="$root/stubs/sqlserver/ntlm_user.txt"
 cd 006_galrelin/src/bin/Release/net48
 mono galrelin.exe

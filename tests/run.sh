@@ -7,7 +7,13 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 out=tests/galrelin.Tests/bin/Release/net48
 log=$(mktemp)
-export MONO_IOMAP=all XDG_CONFIG_HOME="$(mktemp -d)"
+dotnet stubs/sqlserver/bin/Release/net10.0/sqlserver.dll 14330 > /dev/null &
+sql=$!
+dotnet stubs/vendorapi/bin/Release/net10.0/vendorapi.dll 14380 "$(mktemp -d)" > /dev/null &
+vendor=$!
+trap 'kill $sql $vendor 2>/dev/null' EXIT
+sleep 2
+export MONO_IOMAP=all NTLM_USER_FILE="$(pwd)/stubs/sqlserver/ntlm_user.txt" XDG_CONFIG_HOME="$(mktemp -d)"
 ( cd "$out" && xvfb-run -a mono "$runner" galrelin.Tests.dll -noappdomain ) 2>&1 | tee "$log"
 line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+" "$log" | tail -n 1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")

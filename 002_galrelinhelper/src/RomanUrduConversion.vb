@@ -8,8 +8,8 @@ Public Class RomanUrduConversion
     Public Sub New()
         ' Paths are relative to the working directory. A missing file gives an empty table, which
         ' leaves words unchanged.
-        urdu_stopwords = LoadCsv(IO.Directory.GetCurrentDirectory() & "\dataset\urdu-to-roman-stop-words.dat")
-        Urdu_alphabets = LoadCsv(IO.Directory.GetCurrentDirectory() & "\dataset\Urdu_alphabets_to_roman_alphabets.dat")
+        urdu_stopwords = LoadCsv(IO.Directory.GetCurrentDirectory() & "\DataSet\urdu-to-roman-stop-words.dat")
+        Urdu_alphabets = LoadCsv(IO.Directory.GetCurrentDirectory() & "\DataSet\Urdu_alphabets_to_roman_alphabets.dat")
     End Sub
     Public Function toRoman(ByVal Urdu_string As String) As String
         Dim urduString As String = Urdu_string

@@ -135,8 +135,8 @@ Public Class dbConnectionController
     ''' </summary>
     Function BatchExecution(file_name As String) As Boolean
         Dim script As String
-        If IO.File.Exists("DataSet\" & Trim(file_name)) Then
-            script = IO.File.ReadAllText(Directory.GetCurrentDirectory + "\dataset\" & Trim(file_name))
+        If IO.File.Exists("DataSet/" & Trim(file_name)) Then
+            script = IO.File.ReadAllText(Directory.GetCurrentDirectory + "\DataSet\" & Trim(file_name))
         End If
 
         Dim cmd_string As String
@@ -176,7 +176,7 @@ Public Class dbConnectionController
 
         Dim script As String
         If IO.File.Exists("DataSet/" & "script.sql") Then
-            script = IO.File.ReadAllText(Directory.GetCurrentDirectory + "\dataset\" & "script.sql")
+            script = IO.File.ReadAllText(Directory.GetCurrentDirectory + "\DataSet\" & "script.sql")
         End If
 
         Dim cmd_readsql_file_string As String

@@ -311,7 +311,7 @@ Public Module TSqlTranslator
                     Dim p = PrevSig(t, i)
                     Dim starts = x.IsWord(StatementWords) AndAlso Not IsWordAt(t, p, "ON", "FOR", "AFTER", "OF", "INSTEAD", "OR", "TABLE", "VIEW", "INDEX", "EXISTS", "NOT")
                     If first.IsWord("ALTER") AndAlso x.IsWord("DROP", "ALTER") Then starts = False
-                    If x.IsWord("SET") AndAlso IsWordAt(t, NextSig(t, i), SetOptions) Then starts = True
+                    If x.IsWord("SET") AndAlso IsWordAt(t, NextSig(t, i), SetOptions) AndAlso Not IsSymAt(t, NextSig(t, NextSig(t, i)), "=") Then starts = True
                     ' a SELECT not joined by UNION and the like, and not the source of INSERT ... SELECT
                     If x.IsWord("SELECT") AndAlso Not IsWordAt(t, p, "UNION", "ALL", "EXCEPT", "INTERSECT", "AS") AndAlso
                        Not (first.IsWord("INSERT") AndAlso Not sawValues) Then starts = True
@@ -374,6 +374,28 @@ Public Module TSqlTranslator
         RewriteFunctions(t)
         FixSelects(t)
         PlusToConcat(t, 0, t.Count)
+        NoCaseOperands(t)
+    End Sub
+
+    ''' <summary>
+    ''' A string literal or parameter compared with =, &lt;&gt;, &lt; ... gets COLLATE NOCASE, so the
+    ''' comparison ignores case like SQL Server's default collation even when the other side is an
+    ''' expression (Coalesce(col, '')) that loses the column's NOCASE. Numbers are not affected.
+    ''' </summary>
+    Private Sub NoCaseOperands(t As List(Of Tok))
+        Dim i = 0
+        While i < t.Count
+            Dim x = t(i)
+            If x.Kind = TokKind.Sym AndAlso (x.Text = "=" OrElse x.Text = "<>" OrElse x.Text = "!=" OrElse x.Text = "<" OrElse x.Text = ">" OrElse x.Text = "<=" OrElse x.Text = ">=") Then
+                For Each j In {NextSig(t, i), PrevSig(t, i)}
+                    If j >= 0 AndAlso (t(j).Kind = TokKind.Str OrElse t(j).Kind = TokKind.Var) AndAlso Not IsWordAt(t, NextSig(t, j), "COLLATE") Then
+                        t.InsertRange(j + 1, Made(" COLLATE NOCASE"))
+                        If j < i Then i += 4
+                    End If
+                Next
+            End If
+            i += 1
+        End While
     End Sub
 
     ' ---------------------------------------------------------------- functions
@@ -479,21 +501,16 @@ Public Module TSqlTranslator
         Dim hasStyle = style IsNot Nothing AndAlso Trimmed(style).Count > 0
         Select Case typeName
             Case "NVARCHAR", "VARCHAR", "NCHAR", "CHAR", "NTEXT", "TEXT", "SYSNAME", "XML", "UNIQUEIDENTIFIER"
+                ' tsql_convert writes whole floats without ".0" and dates in the style's pattern
+                If nums.Count > 0 Then r.AddRange(Made("substr(", True))
+                r.AddRange(Made("tsql_convert('text', ", True))
+                r.AddRange(expr)
                 If hasStyle Then
-                    r.AddRange(Made("tsql_convert('text', ", True))
-                    r.AddRange(expr)
                     r.AddRange(Made(", "))
                     r.AddRange(style)
-                    r.AddRange(Made(")"))
-                ElseIf nums.Count > 0 Then
-                    r.AddRange(Made("substr(CAST(", True))
-                    r.AddRange(expr)
-                    r.AddRange(Made(" AS TEXT), 1, " & nums(0) & ")"))
-                Else
-                    r.AddRange(Made("CAST(", True))
-                    r.AddRange(expr)
-                    r.AddRange(Made(" AS TEXT)"))
                 End If
+                r.AddRange(Made(")"))
+                If nums.Count > 0 Then r.AddRange(Made(", 1, " & nums(0) & ")"))
             Case "INT", "BIGINT", "SMALLINT", "TINYINT", "INTEGER"
                 r.AddRange(Made("CAST("))
                 r.AddRange(expr)
@@ -808,7 +825,7 @@ Public Module TSqlTranslator
             ElseIf x.IsWord("CLUSTERED", "NONCLUSTERED", "ROWGUIDCOL", "SPARSE", "FILESTREAM") Then
             ElseIf x.IsWord("NOT") AndAlso IsWordAt(item, nx, "FOR") Then
                 nx = NextSig(item, NextSig(item, nx))
-            ElseIf x.IsWord("DEFAULT") Then
+            ElseIf x.IsWord("DEFAULT") AndAlso nx >= 0 Then
                 Dim e = nx
                 If IsSymAt(item, e, "-") OrElse IsSymAt(item, e, "+") Then e = NextSig(item, e)
                 If IsSymAt(item, e, "(") Then
@@ -1189,7 +1206,8 @@ Public Module TSqlTranslator
 
     ''' <summary>
     ''' tsql_convert(kind, value[, style]): kind 'date', 'datetime' or 'time' parses the value (with
-    ''' the style's pattern when given); kind 'text' writes a date in the style's pattern.
+    ''' the style's pattern when given); kind 'text' writes a date in the style's pattern, other
+    ''' values as SQL Server shows them.
     ''' </summary>
     Private Function ConvertValue(kind As Object, v As Object, style As Object) As Object
         If IsNull(v) Then Return Nothing

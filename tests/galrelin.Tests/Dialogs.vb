@@ -1,0 +1,41 @@
+''' <summary>
+''' Answers the modal dialogs the code opens, as a user would: a timer on the UI thread waits for
+''' the first open form the test is looking for and hands it over.
+''' </summary>
+Public Module Dialogs
+    Public Sub Answer(Of T As Form)(answer As Action(Of T))
+        AnswerWhere(Function(f) TypeOf f Is T, Sub(f) answer(DirectCast(f, T)))
+    End Sub
+
+    ''' <summary>Closes the next message box with the given button and keeps its text and caption.</summary>
+    Public Sub AnswerMessage(result As DialogResult, Optional seen As List(Of String) = Nothing)
+        AnswerWhere(Function(f) f.GetType().Name = "MessageBoxForm",
+                    Sub(f)
+                        Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        If seen IsNot Nothing Then seen.Add(f.Text & "|" & CStr(text?.GetValue(f)))
+                        f.DialogResult = result
+                    End Sub)
+    End Sub
+
+    Private Sub AnswerWhere(match As Func(Of Form, Boolean), answer As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim found = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso match(f))
+                                   If found IsNot Nothing Then
+                                       timer.Stop()
+                                       answer(found)
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Lets queued window messages and awaited calls run until the condition holds.</summary>
+    Public Function WaitUntil(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim until = Now.AddSeconds(seconds)
+        While Not condition() AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Return condition()
+    End Function
+End Module

@@ -1,0 +1,104 @@
+''' <summary>
+''' The program's start as a new user meets it: first run, vendor sign-in, firm, data file,
+''' database user and the main window, driven through the forms' own controls.
+''' </summary>
+Public Class StartTests
+    Private ReadOnly data_folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "galrelin-start-" & Guid.NewGuid().ToString("N").Substring(0, 8))
+
+    Private Function SignIn(login As String) As frm_Start
+        IO.Directory.CreateDirectory(data_folder)
+        Common.database_path = data_folder
+        Dim start As New frm_Start
+        start.Show()
+        start.txtLogin.Text = login
+        start.txtPassword.Text = "secret"
+        start.btnSignIn.PerformClick()
+        Assert.True(WaitUntil(Function() start.cmbFirm.Enabled))
+        Return start
+    End Function
+
+    ''' <summary>A new data file through frm_dbcreate, as the start form's button opens it.</summary>
+    Private Sub AddDataFile(start As frm_Start, description As String)
+        Answer(Of frm_dbcreate)(Sub(f)
+                                     f.txtDesc.Text = description
+                                     f.MetroButton2.PerformClick()
+                                 End Sub)
+        start.btnNewDb.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunSavesDataFolderAndLogin()
+        Dim form As New frm_DataDirectory
+        form.Show()
+        Dim seen As New List(Of String)
+        AnswerMessage(DialogResult.OK, seen)
+        form.MetroButton1.PerformClick()
+        Assert.Contains("ڈرائیو کا بتائیں", seen.Single())
+
+        form.txtPath.Text = data_folder
+        form.txtUser.Text = "first"
+        form.txtPass.Text = "secret"
+        form.MetroButton1.PerformClick()
+        Dim saved = New helper.Objects.DefaultObject().LoadObject()
+        Assert.Equal(data_folder, saved.Data_path)
+        Assert.Equal("first", saved.Username)
+        Assert.True(IO.Directory.Exists(data_folder))
+        StartForm.Hide()
+        form.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SignInSetsUserFirmAndPaths()
+        Dim start = SignIn("sara")
+        Assert.Equal("sara", current_user_object.username)
+        Assert.Equal(current_user_object.firms(0).id, selected_firm.id)
+        Assert.Equal(data_folder & "\sara", Common.user_path_id)
+        Assert.Equal(Common.user_path_id & "\DatabaseList.dat", Common.user_databaselist_file_path)
+        ' The saved user file lets the next start sign in without internet.
+        Dim offline = New helper.http.objResponse().LoadUserObject()
+        Assert.Equal("sara", offline.username)
+        Assert.Equal(current_user_object.firms.Length, offline.firms.Length)
+        start.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub NewDataFileIsCreatedWithItsTables()
+        Dim start = SignIn("omar")
+        AddDataFile(start, "shop one")
+        Assert.Equal(1, start.gridDb.Rows.Count)
+        Dim name = start.gridDb.Rows(0).Cells("name").Value.ToString()
+        Dim info As New DataBaseInfo With {.name = name, .type = "Local"}
+        Assert.Equal("admin", New dbConnectionController(info).SQLtoDataTables("SELECT username FROM users").Rows(0)(0))
+        start.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub WrongCodeIsRefusedAndCountedThenRightCodeOpensMainWindow()
+        Dim start = SignIn("zara")
+        AddDataFile(start, "market book")
+        IO.File.Delete(Common.AppData & "\.wrong_login_atempts")
+        start.txtUser.Text = "admin"
+        start.txtCode.Text = "wrong"
+        Dim seen As New List(Of String)
+        AnswerMessage(DialogResult.OK, seen)
+        start.btnLogin.PerformClick()
+        Assert.Contains("کوڈ درست نہیں", seen.Single())
+        Assert.Equal("1", IO.File.ReadAllText(Common.AppData & "\.wrong_login_atempts"))
+
+        start.txtCode.Text = " Admin "
+        Answer(Of DateSelection)(Sub(f) f.MetroButton1.PerformClick())
+        AnswerMessage(DialogResult.OK, seen)
+        start.btnLogin.PerformClick()
+        ' The main window tells the admin once how often a wrong code was typed.
+        Assert.True(WaitUntil(Function() seen.Count = 2))
+        Assert.Contains("کوڈ1 دفعہ", seen(1))
+        Assert.False(IO.File.Exists(Common.AppData & "\.wrong_login_atempts"))
+        Assert.Equal("admin", selected_db_user.username)
+        Assert.Equal(selected_db_user.id, Common._selected_db_user.id)
+        Dim main_window = Application.OpenForms.OfType(Of MDIParent)().Single()
+        Dim menu = Xml.Linq.XDocument.Load("config/menu_fvmarket.dat").Root.Elements("TopLevelMenu").Select(Function(m) m.Attribute("Name").Value).ToList()
+        Assert.Equal(menu, main_window.MenuStrip1.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).Take(menu.Count).ToList())
+        Assert.False(start.Visible)
+        main_window.Hide()
+    End Sub
+End Class

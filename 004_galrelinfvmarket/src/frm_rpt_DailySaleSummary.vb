@@ -432,7 +432,7 @@ Public Class frm_rpt_DailySaleSummary
         ' LongRunningTask runs under the wait dialog. It reads the form's controls directly and
         ' opens its reports through Invoke.
         Dim del As New System.ComponentModel.DoWorkEventHandler(AddressOf LongRunningTask)
-        common.Common.ShowWaitDialog(Me, del)
+        Common.ShowWaitDialog(Me, del)
     End Sub
 #Region "Report Condition"
     Private Sub CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox4.CheckedChanged, CheckBox5.CheckedChanged, CheckBox6.CheckedChanged, CheckBox9.CheckedChanged, CheckBox8.CheckedChanged

@@ -13,7 +13,8 @@ Public Class ReportView
     End Sub
 
     Private Sub ReportView_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
-        WebView21.Source = Nothing
+        ' The viewer lets go of the file before it is deleted.
+        WebView21.Dispose()
         Try
             If pdf_path IsNot Nothing AndAlso IO.File.Exists(pdf_path) Then
                 IO.File.Delete(pdf_path)

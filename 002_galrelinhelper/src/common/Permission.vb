@@ -9,8 +9,8 @@ Public Class Permission
     Private _user As Integer = 0
 
     ''' <summary>
-    ''' The right a screen asks for where it passes a flag instead of a user id (the current user is
-    ''' checked); the values are the letter positions getValue reads.
+    ''' The right a screen goes on to check (_new, _delete), passed instead of a user id: the
+    ''' current user is checked.
     ''' </summary>
     Public Enum EFlags
         AENew_ = 1
@@ -21,14 +21,16 @@ Public Class Permission
     ' checking the current user.
     Private admin As Boolean = False
 
-    Sub New(ByVal ref As String, ByVal level As enumPermissionLevel.enumPermissionLevel)
+    ' ref is taken as Object (callers pass a form's Tag), so that a flag picks one of these
+    ' overloads instead of narrowing into the user id.
+    Sub New(ByVal ref As Object, ByVal level As enumPermissionLevel.enumPermissionLevel)
         Me.New(ref, 0)
     End Sub
-    Sub New(ByVal ref As String, ByVal level As EFlags)
+    Sub New(ByVal ref As Object, ByVal level As EFlags)
         Me.New(ref, 0)
     End Sub
 
-    Sub New(ByVal ref As String, Optional user As Integer = 0)
+    Sub New(ByVal ref As Object, Optional user As Integer = 0)
         ' A user of zero or less falls back to the id of the currently selected database user.
         If user <= 0 Then admin = (Common._selected_db_user.username = "admin")
         user = IIf(user > 0, user, Common._selected_db_user.id)

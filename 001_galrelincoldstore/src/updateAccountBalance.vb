@@ -5,7 +5,7 @@ Public Class updateAccountBalance
     Private newDB = New SqlConnection
     Private dbConString As String
     Sub New()
-        dbConString = "server=" + cDataBaseInfo.ServerName + "; user=" + cDataBaseInfo.UserName + "; password=" + cDataBaseInfo.UserPassword + ";database=" + cDataBaseInfo.DataBaseName + "; Character Set=utf8;"
+        dbConString = _db.getConnection().ConnectionString
     End Sub
     ''' <summary>
     ''' Clears NULL debits and credits to 0, stores each account's debit-minus-credit total in
@@ -42,7 +42,7 @@ Public Class updateAccountBalance
         ' The LEFT JOIN keeps accounts that have no transactions, and IFNULL gives them a balance
         ' of 0.
         Dim sql1 As String = "SELECT tblAccounts.ID, Sum(IFNULL(tblTransactionAC.Debit,0))-Sum(IFNULL(tblTransactionAC.Credit,0)) AS cBalance FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID GROUP BY tblAccounts.ID;"
-        dv = LoadData_in_DataView(sql1)
+        dv = _db.SQLtoDataView(sql1)
         ' Timing split: Total = dt3-dt1, Load = dt2-dt1, update = dt3-dt2. For example, load
         ' ending at 2s and the job ending at 10s logs 10, 2 and 8.
         Dim dt2 As Date = Date.Now
@@ -82,7 +82,7 @@ Public Class updateAccountBalance
     Private Sub msglog(ByVal stringMsg As String, ByVal msgTitle As String)
         Dim maillog As System.IO.StreamWriter
         maillog = System.IO.File.AppendText(Application.StartupPath + "\log.log")
-        maillog.WriteLine(cDataBaseInfo.cUserName + " " + UCase(msgTitle) + ":" + stringMsg)
+        maillog.WriteLine(helper.common.Common._selected_db_user.username + " " + UCase(msgTitle) + ":" + stringMsg)
         maillog.Close()
     End Sub
 End Class

@@ -4,7 +4,7 @@ Public Class frmSaleRemainingForBill
     Public BillType As String = Nothing
     Public fullView As Boolean = False
     Public SelectedSaleItemList As ArrayList = New ArrayList
-    Public SelectedSaleItem As Global.fvMarket.BillSaleReferenceObject = New Global.fvMarket.BillSaleReferenceObject
+    Public SelectedSaleItem As fvMarket.BillSaleReferenceObject = New fvMarket.BillSaleReferenceObject
     Private Sub frmSaleRemainingForBill_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.StyleManager = galrelin.helper.common.Common.StyleManager()
@@ -114,7 +114,7 @@ Public Class frmSaleRemainingForBill
 
                     Dim row As DataGridViewRow = MetroGrid1.Rows(e.RowIndex)
 
-                    Dim item As Global.fvMarket.BillSaleReferenceObject = New Global.fvMarket.BillSaleReferenceObject
+                    Dim item As fvMarket.BillSaleReferenceObject = New fvMarket.BillSaleReferenceObject
                     item.SaleId = row.Cells("SaleId").Value
                     item.Qty = Val(row.Cells("RemainingQty").Value)
                     ' True only when the remaining quantity equals the sold quantity, meaning none

@@ -77,7 +77,7 @@ Module Module1
     Public Sub TextBoxAccountDataLoad(ByVal ax As C1FlexGridClassic, ByVal ListType As String, ByVal oType As Integer)
 
         Dim _DataView As New DataView
-        _DataView = LoadData_in_DataView("SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(tblTransactionAC.Debit)-Sum(tblTransactionAC.Credit) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID")
+        _DataView = _db.SQLtoDataView("SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(tblTransactionAC.Debit)-Sum(tblTransactionAC.Credit) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID")
         Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IFNULL(tblTransactionAC.Debit,0))-Sum(IFNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
         If Not (oType > -1) Then
             sql = "SELECT tblAccounts.ID, tblAccounts.AcTitle FROM tblAccounts where tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0))
@@ -188,7 +188,7 @@ Module Module1
         If Not (oType > -1) Then
             sql = "SELECT tblAccounts.ID, tblAccounts.AcTitle FROM tblAccounts where tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0))
         End If
-        _DataView = LoadData_in_DataView(sql)
+        _DataView = _db.SQLtoDataView(sql)
 
         _DataView.Sort = "ID"
         _DataView.RowFilter = AccountListType(ListType)

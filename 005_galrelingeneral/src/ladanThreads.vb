@@ -2,7 +2,7 @@ Imports C1.Win.C1FlexGrid
 
 Public Class ladanThreads
     Private newDB = New SqlClient.SqlConnection
-    Private dbConString As String = "server=" & cDataBaseInfo.ServerName & "; user=" & cDataBaseInfo.UserName & "; password=" & cDataBaseInfo.UserPassword & ";database=" & cDataBaseInfo.DataBaseName & "; Character Set=utf8;"
+    Private dbConString As String = _db.getConnection().ConnectionString
     Private ladan_id As String
     Private Structure idStatus_Structure
         Public checking As Boolean
@@ -56,7 +56,7 @@ Public Class ladanThreads
             newDB.close()
         Catch ex As SqlClient.SqlException
 
-            msglog(ex.Message, "DataView Load Error ")
+            helper.log.WriteError("DataView Load Error " & ex.Message)
         End Try
         Return New DataView(_DataSet.Tables(0))
     End Function

@@ -215,7 +215,8 @@ CREATE TABLE tbltranlog (
     OldValue FLOAT NULL DEFAULT 0,
     NewValue FLOAT NULL DEFAULT 0,
     UserId INT NULL,
-    IsDeleted INT NULL
+    IsDeleted INT NULL,
+    eTime DATETIME NULL DEFAULT GETDATE()
 )
 GO
 -- Saved daily summary (market), one row per day.
@@ -271,7 +272,25 @@ GO
 -- Consignment (ladan) numbers. id is highest id + 1 (ladanThreads.NewID).
 CREATE TABLE tblladan (
     id INT NOT NULL PRIMARY KEY,
-    ref_no NVARCHAR(100) NULL
+    ref_no NVARCHAR(100) NULL,
+    eDate DATE NULL,
+    AccID INT NULL,
+    ItemID INT NULL,
+    Qty FLOAT NULL DEFAULT 0,
+    Rate FLOAT NULL DEFAULT 0,
+    Amount FLOAT NULL DEFAULT 0
+)
+GO
+-- Cold-store stock moves: Qty is + for goods in, - for goods out; a transfer's two rows share DocNo.
+CREATE TABLE tblcoldstock (
+    id INT NOT NULL PRIMARY KEY,
+    eDate DATE NULL,
+    Type NVARCHAR(20) NULL,
+    DocNo INT NULL,
+    AccID INT NULL,
+    ItemID INT NULL,
+    Qty FLOAT NOT NULL DEFAULT 0,
+    PayDesc NVARCHAR(400) NULL
 )
 GO
 -- Accounts with their balance: debits less credits of the live ledger rows (Debit is shown as jama).

@@ -21,6 +21,7 @@ Public Class DateSelection
         date1 = Now.Date
         ' Stored as yyyy-MM-dd text, while the label shows dd/MM/yyyy.
         working_date = date1.ToString("yyyy-MM-dd")
+        fvmarket.fvMarket.working_date = working_date
         ' Setting DialogResult closes the modal dialog and returns Yes to ShowDialog; MetroButton2
         ' closes it with Cancel instead.
         Me.DialogResult = DialogResult.Yes

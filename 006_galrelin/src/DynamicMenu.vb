@@ -117,6 +117,7 @@ Public Class DynamicMenu
         accounts.AccModule._db = Me._db
         inventory.AccModule._db = Me._db
         fvmarket.AccModule._db = Me._db
+        fvmarket.fvMarket.working_date = working_date
         general.AccModule._db = Me._db
         'ColdStore
         coldstore.AccModule._db = Me._db

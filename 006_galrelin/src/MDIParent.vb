@@ -280,6 +280,7 @@ Public Class MDIParent
                 If dv_s.Count <= 0 Then
                     MetroMessageBox.Show(Me, "کام مکمل ہے تو -'ہاں'- دبا کر پروگرام کو دوبارہ چلائیں۔" + vbCrLf + "یا کمپیوٹر کی تاریخ تبدیل کر کے کام مکمل کریں۔" + vbCrLf + " شکریہ۔", "آپ نے پچھلی تاریخ کا کام مکمل نہیں کیا؟", MessageBoxButtons.OK, MessageBoxIcon.Error, True)
                     working_date = workingDate.Date.ToString("yyyy-MM-dd")
+                    fvmarket.fvMarket.working_date = working_date
                     Me.Close()
                 End If
             End If

@@ -4,8 +4,10 @@ set -uo pipefail
 cd "$(dirname "$0")/.."
 dotnet build galrelin.sln -c Release -clp:ErrorsOnly -nologo || exit 1
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
-runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 out=tests/galrelin.Tests/bin/Release/net48
+# The runner sits beside the tests and the program's data, so Application.StartupPath is the program's folder.
+cp "$packages"/xunit.runner.console/2.9.3/tools/net48/* "$out"/
+cp -r 006_galrelin/src/bin/Release/net48/reports "$out"/
 log=$(mktemp)
 dotnet stubs/sqlserver/bin/Release/net10.0/sqlserver.dll 14330 > /dev/null &
 sql=$!
@@ -14,7 +16,7 @@ vendor=$!
 trap 'kill $sql $vendor 2>/dev/null' EXIT
 sleep 2
 export MONO_IOMAP=all NTLM_USER_FILE="$(pwd)/stubs/sqlserver/ntlm_user.txt" XDG_CONFIG_HOME="$(mktemp -d)"
-( cd "$out" && xvfb-run -a mono "$runner" galrelin.Tests.dll -noappdomain ) 2>&1 | tee "$log"
+( cd "$out" && xvfb-run -a mono xunit.console.exe galrelin.Tests.dll -noappdomain ) 2>&1 | tee "$log"
 line=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+" "$log" | tail -n 1)
 total=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<<"$line")
 errors=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<<"$line")

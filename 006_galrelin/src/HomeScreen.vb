@@ -158,11 +158,11 @@ Public Class HomeScreen
         For i As Integer = 0 To menus.Count - 1
             Dim m As XmlNode = menus.Item(i)
             If m.Attributes IsNot Nothing Then
-                If m.Attributes.Item("id") IsNot Nothing Then
-                    Dim xid As Integer = Val(m.Attributes.Item("id").Value)
+                If m.Attributes("id") IsNot Nothing Then
+                    Dim xid As Integer = Val(m.Attributes("id").Value)
                     Dim btnmenu As MetroFramework.Controls.MetroButton = getButton(xid)
-                    If m.Attributes.Item("Name") IsNot Nothing Then
-                        Dim val As String = m.Attributes.Item("Name").Value
+                    If m.Attributes("Name") IsNot Nothing Then
+                        Dim val As String = m.Attributes("Name").Value
                         If val.Contains("@") Then
                             ' An "@" in the caption is a line break, so "Day@Book" shows on two
                             ' lines.
@@ -172,8 +172,8 @@ Public Class HomeScreen
 
                     End If
 
-                    If m.Attributes.Item("OnClick") IsNot Nothing Then
-                        btnmenu.Tag = m.Attributes.Item("OnClick").Value
+                    If m.Attributes("OnClick") IsNot Nothing Then
+                        btnmenu.Tag = m.Attributes("OnClick").Value
                         AddHandler btnmenu.Click, AddressOf DynamicButtonHandler
                     End If
 

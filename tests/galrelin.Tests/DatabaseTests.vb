@@ -73,7 +73,7 @@ Public Class DatabaseTests
         Finally
             IO.File.Delete(batch)
         End Try
-        Assert.Equal("1,2", DefaultRefValue("batch%"))
+        Assert.Equal("1,2", Common.DefaultRefValue("batch%"))
     End Sub
 
     <Fact>

@@ -21,6 +21,7 @@ Public Class StartTests
     Private Sub AddDataFile(start As frm_Start, description As String)
         Answer(Of frm_dbcreate)(Sub(f)
                                      f.txtDesc.Text = description
+                                     f.txtName.Text = "db_" & Guid.NewGuid().ToString("N").Substring(0, 8)
                                      f.MetroButton2.PerformClick()
                                  End Sub)
         start.btnNewDb.PerformClick()

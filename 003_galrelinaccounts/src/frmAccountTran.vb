@@ -35,11 +35,11 @@ Public Class frmAccountTran
         CtlAccountPicker1.MyParent = Me
         ' Receivable and Payable are always listed. Each permission the user holds adds more
         ' account types to the picker.
-        Dim newacs As String = "Receivable Payable"
+        Dim newacs As String = "Receivable Payable "
 
         Dim PMNew As New common.Permission(Me.Tag, 0)
         If PMNew._new(False) Then
-            newacs = newacs & "Receivable" & " Payable "
+            newacs = newacs & "PayableReceivable "
         End If
 
         If PMNew._edit(False) Then

@@ -5,28 +5,6 @@
 Public Class StartTests
     Private ReadOnly data_folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "galrelin-start-" & Guid.NewGuid().ToString("N").Substring(0, 8))
 
-    Private Function SignIn(login As String) As frm_Start
-        IO.Directory.CreateDirectory(data_folder)
-        Common.database_path = data_folder
-        Dim start As New frm_Start
-        start.Show()
-        start.txtLogin.Text = login
-        start.txtPassword.Text = "secret"
-        start.btnSignIn.PerformClick()
-        Assert.True(WaitUntil(Function() start.cmbFirm.Enabled))
-        Return start
-    End Function
-
-    ''' <summary>A new data file through frm_dbcreate, as the start form's button opens it.</summary>
-    Private Sub AddDataFile(start As frm_Start, description As String)
-        Answer(Of frm_dbcreate)(Sub(f)
-                                     f.txtDesc.Text = description
-                                     f.txtName.Text = "db_" & Guid.NewGuid().ToString("N").Substring(0, 8)
-                                     f.MetroButton2.PerformClick()
-                                 End Sub)
-        start.btnNewDb.PerformClick()
-    End Sub
-
     <Fact>
     Public Sub FirstRunSavesDataFolderAndLogin()
         Dim form As New frm_DataDirectory
@@ -50,7 +28,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub SignInSetsUserFirmAndPaths()
-        Dim start = SignIn("sara")
+        Dim start = SignIn("sara", data_folder)
         Assert.Equal("sara", current_user_object.username)
         Assert.Equal(current_user_object.firms(0).id, selected_firm.id)
         Assert.Equal(data_folder & "\sara", Common.user_path_id)
@@ -64,7 +42,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub NewDataFileIsCreatedWithItsTables()
-        Dim start = SignIn("omar")
+        Dim start = SignIn("omar", data_folder)
         AddDataFile(start, "shop one")
         Assert.Equal(1, start.gridDb.Rows.Count)
         Dim name = start.gridDb.Rows(0).Cells("name").Value.ToString()
@@ -75,7 +53,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub WrongCodeIsRefusedAndCountedThenRightCodeOpensMainWindow()
-        Dim start = SignIn("zara")
+        Dim start = SignIn("zara", data_folder)
         AddDataFile(start, "market book")
         IO.File.Delete(Common.AppData & "\.wrong_login_atempts")
         start.txtUser.Text = "admin"

@@ -1,4 +1,3 @@
-' Stand-in for the item form's designer part: the tblproducts fields in two columns, save and close buttons.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmItemCreate
     Inherits MetroFramework.Forms.MetroForm

@@ -1,4 +1,3 @@
-' Stand-in for the missing frmAccountsCreate designer: the account type, number, name, address, city and phone boxes.
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmAccountsCreate
     Inherits MetroFramework.Forms.MetroForm

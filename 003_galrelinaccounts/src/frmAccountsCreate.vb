@@ -1,4 +1,4 @@
-' Stand-in for the missing frmAccountsCreate: add, change or delete one tblaccounts row for frmAccounts.
+' Add, change or delete one tblaccounts row for frmAccounts.
 Public Class frmAccountsCreate
     Private btnStatus As String = Nothing
     Private id As Integer = 0

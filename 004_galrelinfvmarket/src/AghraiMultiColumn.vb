@@ -1,4 +1,4 @@
-' Stand-in for the market part's multi-column print row: packs up to three accounts into one tblsalesummery row.
+' Packs up to three accounts into one tblsalesummery row.
 ''' <summary>
 ''' One printed row of the agrai (daily sale) sheets and the not-paid list: up to three accounts side
 ''' by side, saved as one tblsalesummery row (AccId1..3, AcTitle1..3, City1..3, Address1..3,

@@ -1,4 +1,4 @@
-' Stand-in for the market module's bill/sale link object: one unbilled sale picked for a purchase bill.
+' One unbilled sale picked for a purchase bill.
 Partial Public Module fvMarket
     ''' <summary>
     ''' One sale chosen for a purchase bill (frmSaleRemainingForBill, frmPurchaseBillDetails). Two

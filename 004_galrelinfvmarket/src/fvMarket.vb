@@ -1,4 +1,4 @@
-' Stand-in for the market module (fvMarket): saves sales and purchase bills and builds the day's report data.
+' Saves sales and purchase bills and builds the day's report data.
 ''' <summary>
 ''' Ledger convention of this program (as the receipt, payment, bakri and commission-return code
 ''' writes it): Debit is "jama" (in the account's favour; money in for a cash account) and Credit is

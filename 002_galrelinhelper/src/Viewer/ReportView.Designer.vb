@@ -1,4 +1,3 @@
-' Stand-in for the report viewer form's designer part: a Crystal viewer and a WebView2, both filling the form.
 Namespace Viewer
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ReportView

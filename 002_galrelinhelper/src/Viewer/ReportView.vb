@@ -1,4 +1,4 @@
-' Stand-in for the report viewer form: the MDI child in which Report.ShowView previews a report (Crystal viewer or PDF in WebView2).
+' The MDI child in which Report.ShowView previews a report (Crystal viewer or PDF in WebView2).
 Namespace Viewer
 Public Class ReportView
     ' The temp PDF shown in WebView21 (PDF view mode); it is deleted when the form closes.

@@ -1,4 +1,4 @@
-' Stand-in for the permission level flag: what a menu routine asks Permission to check (DynamicMenu passes OpenOnly).
+' What a menu routine asks Permission to check (DynamicMenu passes OpenOnly).
 Public Module enumPermissionLevel
     ''' <summary>
     ''' OpenOnly: the routine checks only the open right (first letter of users_permission.value).

@@ -86,6 +86,7 @@ Namespace C1.Win.C1FlexGrid.Classic
         Private _hoverRow As Integer = -1
         Private _hoverCol As Integer = -1
         Private _init As Boolean
+        Private _quiet As Boolean
         Private _snapRow As Boolean
         Private _snapCol As Boolean
 
@@ -114,14 +115,6 @@ Namespace C1.Win.C1FlexGrid.Classic
         Private _extendLastCol As Boolean
         Private _rowHeightMin As Integer
         Private _rowHeightMax As Integer
-        Private _selectionMode As SelModeSettings
-        Private _backColorBkg As Color = SystemColors.AppWorkspace
-        Private _backColorFixed As Color = SystemColors.Control
-        Private _backColorSel As Color = SystemColors.Highlight
-        Private _foreColorFixed As Color = SystemColors.ControlText
-        Private _foreColorSel As Color = SystemColors.HighlightText
-        Private _gridColor As Color = SystemColors.ControlDark
-        Private _gridColorFixed As Color = SystemColors.ControlDark
 
         Public Sub New()
             SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
@@ -148,9 +141,12 @@ Namespace C1.Win.C1FlexGrid.Classic
             _init = True
         End Sub
 
+        ' The cursor is placed silently: the designer's settings are not a move.
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             _init = False
+            _quiet = True
             NormalizeCursor()
+            _quiet = False
             UpdateLayout()
         End Sub
 #End Region
@@ -504,7 +500,12 @@ Namespace C1.Win.C1FlexGrid.Classic
 
         Private Sub MoveTo(r As Integer, c As Integer)
             If r = _row AndAlso c = _col Then Return
-            EndEditing(True)
+            If _editing Then
+                EndEditing(True)
+                ' The AfterEdit handler may have changed the grid under the target cell.
+                If (r >= 0 AndAlso (r < FR OrElse r >= _rows)) OrElse (c >= 0 AndAlso (c < FC OrElse c >= _cols)) Then Return
+                If r = _row AndAlso c = _col Then Return
+            End If
             Dim oldRow As Integer = _row
             Dim oldCol As Integer = _col
             _row = r
@@ -512,7 +513,7 @@ Namespace C1.Win.C1FlexGrid.Classic
             _selRows.Clear()
             EnsureVisible()
             Invalidate()
-            If _init Then Return
+            If _init OrElse _quiet Then Return
             RaiseEvent RowColChange(Me, EventArgs.Empty)
             RaiseEvent AfterRowColChange(Me, New RangeEventArgs(New CellRange(oldRow, oldCol), New CellRange(r, c)))
         End Sub
@@ -781,86 +782,6 @@ Namespace C1.Win.C1FlexGrid.Classic
 #End Region
 
 #Region "Appearance properties"
-        Public Property BackColorBkg As Color
-            Get
-                Return _backColorBkg
-            End Get
-            Set(value As Color)
-                _backColorBkg = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property BackColorFixed As Color
-            Get
-                Return _backColorFixed
-            End Get
-            Set(value As Color)
-                _backColorFixed = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property BackColorSel As Color
-            Get
-                Return _backColorSel
-            End Get
-            Set(value As Color)
-                _backColorSel = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property ForeColorFixed As Color
-            Get
-                Return _foreColorFixed
-            End Get
-            Set(value As Color)
-                _foreColorFixed = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property ForeColorSel As Color
-            Get
-                Return _foreColorSel
-            End Get
-            Set(value As Color)
-                _foreColorSel = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property GridColor As Color
-            Get
-                Return _gridColor
-            End Get
-            Set(value As Color)
-                _gridColor = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property GridColorFixed As Color
-            Get
-                Return _gridColorFixed
-            End Get
-            Set(value As Color)
-                _gridColorFixed = value
-                Invalidate()
-            End Set
-        End Property
-
-        Public Property SelectionMode As SelModeSettings
-            Get
-                Return _selectionMode
-            End Get
-            Set(value As SelModeSettings)
-                _selectionMode = value
-                Invalidate()
-            End Set
-        End Property
-
         Public Property ExtendLastCol As Boolean
             Get
                 Return _extendLastCol
@@ -910,6 +831,16 @@ Namespace C1.Win.C1FlexGrid.Classic
                 UpdateLayout()
             End Set
         End Property
+
+        ' Read when painting.
+        Public Property BackColorBkg As Color = SystemColors.AppWorkspace
+        Public Property BackColorFixed As Color = SystemColors.Control
+        Public Property BackColorSel As Color = SystemColors.Highlight
+        Public Property ForeColorFixed As Color = SystemColors.ControlText
+        Public Property ForeColorSel As Color = SystemColors.HighlightText
+        Public Property GridColor As Color = SystemColors.ControlDark
+        Public Property GridColorFixed As Color = SystemColors.ControlDark
+        Public Property SelectionMode As SelModeSettings
 
         ' Kept for the designer code; they do not change how this grid behaves.
         Public Property AllowMergingFixed As AllowMergingEnum
@@ -1164,7 +1095,7 @@ Namespace C1.Win.C1FlexGrid.Classic
 #Region "Painting"
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             Dim g As Graphics = e.Graphics
-            Using bk As New SolidBrush(_backColorBkg)
+            Using bk As New SolidBrush(BackColorBkg)
                 g.FillRectangle(bk, ClientRectangle)
             End Using
             If _rows > 0 AndAlso _cols > 0 Then
@@ -1197,9 +1128,9 @@ Namespace C1.Win.C1FlexGrid.Classic
             Dim isFixed As Boolean = r < FR OrElse c < FC
             Dim isCursor As Boolean = r = _row AndAlso c = _col
             Dim isSel As Boolean = Not isFixed AndAlso Not isCursor AndAlso
-                (_selRows.Contains(r) OrElse (r = _row AndAlso _selectionMode = SelModeSettings.flexSelectionByRow))
-            Dim back As Color = If(isFixed, _backColorFixed, If(isSel, _backColorSel, BackColor))
-            Dim fore As Color = If(isFixed, _foreColorFixed, If(isSel, _foreColorSel, ForeColor))
+                (_selRows.Contains(r) OrElse (r = _row AndAlso SelectionMode = SelModeSettings.flexSelectionByRow))
+            Dim back As Color = If(isFixed, BackColorFixed, If(isSel, BackColorSel, BackColor))
+            Dim fore As Color = If(isFixed, ForeColorFixed, If(isSel, ForeColorSel, ForeColor))
             If Not Enabled AndAlso Not isFixed Then fore = SystemColors.GrayText
             Using br As New SolidBrush(back)
                 g.FillRectangle(br, rc)
@@ -1227,7 +1158,7 @@ Namespace C1.Win.C1FlexGrid.Classic
                 TextRenderer.DrawText(g, DisplayText(text, r, c), Font, Rectangle.Inflate(content, -3, 0), fore, TextFlags(text, c, isFixed))
             End If
 
-            Using p As New Pen(If(isFixed, _gridColorFixed, _gridColor))
+            Using p As New Pen(If(isFixed, GridColorFixed, GridColor))
                 g.DrawLine(p, rc.Left, rc.Bottom - 1, rc.Right - 1, rc.Bottom - 1)
                 Dim xl As Integer = If(IsRtl, rc.Left, rc.Right - 1)
                 g.DrawLine(p, xl, rc.Top, xl, rc.Bottom - 1)

@@ -21,6 +21,21 @@ Namespace MetroFramework.Forms
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
         End Sub
 
+        ' Mono's Form.Dispose detaches a form from its owner even from the finalizer thread, where
+        ' laying out an owner whose fonts are already finalized throws and ends the process. A
+        ' closed dialog that was never disposed is therefore let go of without that, and the
+        ' message boxes a form owned are disposed when it closes.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then MyBase.Dispose(disposing)
+        End Sub
+
+        Protected Overrides Sub OnFormClosed(e As FormClosedEventArgs)
+            MyBase.OnFormClosed(e)
+            For Each owned As Form In OwnedForms
+                If Not owned.Visible Then owned.Dispose()
+            Next
+        End Sub
+
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
             Invalidate()

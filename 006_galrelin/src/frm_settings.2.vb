@@ -2,6 +2,116 @@ Partial Public Class frm_settings
     Inherits MetroFramework.Forms.MetroForm
 
     ''' <summary>
+    ''' Shows every stored value that Button1 saves, in the control it is saved from. An empty
+    ''' setting shows the value Button1 would save for it.
+    ''' </summary>
+    Private Sub frm_settings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Me.Theme = helper.common.Common.Theme
+        Me.Style = helper.common.Common.Style
+
+        CheckBox15.Checked = IIf(Val(DefaultRefValue("AdminPasswordSecurity", "")) = 1, True, False)
+        CheckBox16.Checked = IIf(Val(DefaultRefValue("daily_summery_ask_recalculate", "")) = 1, True, False)
+        Select Case Val(DefaultRefValue("AdminPasswordSecurityCode", "1"))
+            Case 2 : AdminPasswordRadioButton2.Checked = True
+            Case 3 : AdminPasswordRadioButton3.Checked = True
+            Case 4 : AdminPasswordRadioButton4.Checked = True
+            Case Else : AdminPasswordRadioButton1.Checked = True
+        End Select
+        CheckBox14.Checked = IIf(Val(DefaultRefValue("BillAdvRecivedAmount", "")) = 1, True, False)
+        CheckBox10.Checked = IIf(Val(DefaultRefValue("ReportDirectPrint", "")) = 1, True, False)
+        CheckBox11.Checked = IIf(Val(DefaultRefValue("ReportViewTypePDF", "")) = 1, True, False)
+        CheckBox13.Checked = IIf(Val(DefaultRefValue("PaymentDateReminder", "")) = 1, True, False)
+        CheckBox12.Checked = IIf(Val(DefaultRefValue("NotProperRecovery", "")) = 1, True, False)
+        TextBox8.Text = DefaultRefValue("defalt_lits_prev_days", "")
+        TextBox2.Text = DefaultRefValue("TotalKgInMun", "40")
+
+        CtlAccountPicker1.id = DefaultRefValue("Recived_cash_account", "10001")
+        CtlAccountPicker2.id = DefaultRefValue("Payment_cash_account", "10001")
+        CtlAccountPicker3.id = DefaultRefValue("Wages_account", "80602")
+        CtlAccountPicker4.id = DefaultRefValue("CrDrNote_account", "30101")
+        TextBox1.Text = DefaultRefValue("SalecommText", "نگیانہ")
+        TextBox9.Text = DefaultRefValue("sRoundValue", "")
+
+        CheckBox6.Checked = IIf(Val(DefaultRefValue("custom_group_list", "")) = 1, True, False)
+        CheckBox7.Checked = IIf(Val(DefaultRefValue("sale_text_messages", "")) = 1, True, False)
+        CheckBox1.Checked = IIf(Val(DefaultRefValue("SaleAsSupply", "")) = 1, True, False)
+        ComboBox1.Text = DefaultRefValue("sale_as_supply_group1", "")
+        ComboBox2.Text = DefaultRefValue("sale_as_supply_group2", "")
+        ComboBox3.Text = DefaultRefValue("sale_as_supply_group3", "")
+        ComboBox4.Text = DefaultRefValue("sale_as_supply_group4", "")
+
+        CtlAccountPicker21.id = DefaultRefValue("Sale_Cash_Account", "80651")
+        CtlAccountPicker22.id = DefaultRefValue("Sale_Credit_Account", "80652")
+        CtlAccountPicker23.id = DefaultRefValue("Sale_Comm_Cash_Account", "80653")
+        CtlAccountPicker24.id = DefaultRefValue("Sale_Comm_Credit_Account", "80654")
+        CheckBox2.Checked = IIf(Val(DefaultRefValue("smarketfee", "")) = 1, True, False)
+        CtlAccountPicker25.id = DefaultRefValue("smarketfee_account", "80655")
+
+        CtlAccountPicker30.id = DefaultRefValue("bakri_cash_account", "10001")
+
+        Select Case Val(DefaultRefValue("default_group_number", ""))
+            Case 1 : CheckBoxGroup1.Checked = True
+            Case 2 : CheckBoxGroup2.Checked = True
+            Case 3 : CheckBoxGroup3.Checked = True
+            Case 4 : CheckBoxGroup4.Checked = True
+            Case 5 : CheckBoxGroup5.Checked = True
+            Case 6 : CheckBoxGroup6.Checked = True
+        End Select
+        TextBoxGroup1.Text = DefaultRefValue("NoteBookNameGroup1", "")
+        TextBoxGroup2.Text = DefaultRefValue("NoteBookNameGroup2", "")
+        TextBoxGroup3.Text = DefaultRefValue("NoteBookNameGroup3", "")
+        TextBoxGroup4.Text = DefaultRefValue("NoteBookNameGroup4", "")
+        TextBoxGroup5.Text = DefaultRefValue("NoteBookNameGroup5", "")
+        TextBoxGroup6.Text = DefaultRefValue("NoteBookNameGroup6", "")
+
+        If DefaultRefValue("gPurchaseCommType", "asVender") = "asItem" Then
+            RadioButton1.Checked = True
+        Else
+            RadioButton2.Checked = True
+        End If
+
+        TextBox10.Text = DefaultRefValue("pRoundValue", "")
+        TextBox4.Text = DefaultRefValue("Bill_Expence_1_Caption", "مزدوری")
+        TextBox5.Text = DefaultRefValue("Bill_Expence_2_Caption", "مارکیٹ فیس")
+        TextBox6.Text = DefaultRefValue("Bill_Expence_3_Caption", "ڈاک تار")
+        TextBox7.Text = DefaultRefValue("Bill_Expence_4_Caption", "دیگر خرچ")
+
+        CtlAccountPicker6.id = DefaultRefValue("Bill_Vehicle_Rent_Account", "30661")
+        CtlAccountPicker7.id = DefaultRefValue("Bill_Expence_1_Account", "80664")
+        CtlAccountPicker8.id = DefaultRefValue("Bill_Expence_2_Account", "30662")
+        CtlAccountPicker9.id = DefaultRefValue("Bill_Expence_3_Account", "30663")
+        CtlAccountPicker10.id = DefaultRefValue("Bill_Expence_4_Account", "30664")
+        CtlAccountPicker11.id = DefaultRefValue("Purc_Account", "80662")
+        CtlAccountPicker12.id = DefaultRefValue("Purc_Net_Account", "80661")
+        CtlAccountPicker13.id = DefaultRefValue("Purc_Commission_Account", "80663")
+        CtlAccountPicker14.id = DefaultRefValue("Purc_Rate_def_Account", "80665")
+        CtlAccountPicker15.id = DefaultRefValue("Purc_Commission_Return_Account", "80666")
+
+        CheckBox4.Checked = IIf(Val(DefaultRefValue("m_charges", "")) = 1, True, False)
+        CheckBox5.Checked = IIf(Val(DefaultRefValue("l_charges", "")) = 1, True, False)
+        TextBox11.Text = DefaultRefValue("d_charges", "")
+
+        CheckBox8.Checked = IIf(Val(DefaultRefValue("BillSaveTime_Payment", "")) = 1, True, False)
+        CheckBox9.Checked = IIf(Val(DefaultRefValue("BillSaveTime_Auto_Print", "")) = 1, True, False)
+        MetroComboBox1.Text = DefaultRefValue("BillSaveTime_Auto_PrintBillNo", "1")
+
+        ' Setting Checked to the value it already has raises no CheckedChanged, so the picker is
+        ' set here as well.
+        CheckBox2_CheckedChanged(sender, e)
+    End Sub
+
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The market-fee account can be picked only while the market fee is on.
+    ''' </summary>
+    Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
+        CtlAccountPicker25.Enabled = CheckBox2.Checked
+    End Sub
+
+    ''' <summary>
     ''' Saves every setting on the form as one batch. Only a user with edit rights whose user name
     ''' is exactly "admin" gets past the checks. The form closes only if the whole batch runs.
     ''' </summary>
@@ -43,8 +153,8 @@ Partial Public Class frm_settings
         sqlcommand += helper.common.DefaultRefPreparedStatement("ReportDirectPrint", IIf(CheckBox10.Checked = True, 1, 0))
         sqlcommand += helper.common.DefaultRefPreparedStatement("ReportViewTypePDF", IIf(CheckBox11.Checked = True, 1, 0))
 
-        sqlcommand += helper.common.DefaultRefPreparedStatement("PaymentDateReminder", IIf(CheckBox12.Checked = True, 1, 0))
-        sqlcommand += helper.common.DefaultRefPreparedStatement("NotProperRecovery", IIf(CheckBox13.Checked = True, 1, 0))
+        sqlcommand += helper.common.DefaultRefPreparedStatement("PaymentDateReminder", IIf(CheckBox13.Checked = True, 1, 0))
+        sqlcommand += helper.common.DefaultRefPreparedStatement("NotProperRecovery", IIf(CheckBox12.Checked = True, 1, 0))
         ' Val reads the leading number and ignores the rest, so empty or non-numeric text saves 0.
         ' For example, "7 days" saves 7.
         sqlcommand += helper.common.DefaultRefPreparedStatement("defalt_lits_prev_days", Val(TextBox8.Text))

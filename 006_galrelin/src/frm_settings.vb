@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frm_settings
     Inherits MetroFramework.Forms.MetroForm
     ''' <summary>

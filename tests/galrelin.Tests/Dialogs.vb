@@ -17,6 +17,14 @@ Public Module Dialogs
                     End Sub)
     End Sub
 
+    ''' <summary>Closes the next modal window that opens (a report dialog, a message box) and notes its caption.</summary>
+    Public Sub CloseEveryDialog(seen As List(Of String))
+        AnswerWhere(Function(f) f.Modal, Sub(f)
+                                             seen.Add(f.Text)
+                                             f.DialogResult = DialogResult.Cancel
+                                         End Sub)
+    End Sub
+
     Private Sub AnswerWhere(match As Func(Of Form, Boolean), answer As Action(Of Form))
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()

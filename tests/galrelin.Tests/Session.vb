@@ -66,7 +66,7 @@ Public Class ProgramFixture
         Return main.ActiveMdiChild
     End Function
 
-    Private Function AllItems(items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+    Public Function AllItems(items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
         Return items.Cast(Of ToolStripItem)().SelectMany(Function(i) {i}.Concat(If(TypeOf i Is ToolStripMenuItem, AllItems(DirectCast(i, ToolStripMenuItem).DropDownItems), {})))
     End Function
 End Class

@@ -264,7 +264,6 @@ Public Class AccountsTests
         Assert.Contains(old_id, ListedIds(form))
         form.MaskedTextBox1.Text = CStr(old_id)
         PressChar(form.MaskedTextBox1, ChrW(13))
-        Console.WriteLine("DEVONLY " & form.GetType().GetField("report_filter_where", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form))
         Assert.Equal({old_id}, ListedIds(form))
         Assert.Equal("1", form.txtTotalRows.Text)
         CloseScreen(form)
@@ -318,7 +317,141 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
+    ' J53: the ledger of a picked account shows its rows in the dates, the totals and the balance
+    ' brought forward from before the start date.
+    <Fact>
+    Public Sub AccountLedgerIsShown()
+        NewAccount(50053, "فیصل", "خرید کنندہ")
+        Receipt(50053, 1000, Today.AddDays(-40))
+        Receipt(50053, 300, Today)
+        db.Voucher("new", Today, "ادائیگی", "", New VoucherEntry(0, 50053, "رقم وصول کی", 0, 100), New VoucherEntry(0, 10001, "رقم ادا کی", 0, 100))
+        Dim form = Ledger(50053)
+        Assert.Equal(2, form.MetroGrid1.Rows.Count)
+        Assert.Equal({"300", "100"}, {form.txtTotalDebit.Text, form.txtTotalCredit.Text})
+        Assert.Contains("1,000 جمع", form.lbl_total_cbalance.Text)
+        Assert.Equal({"1,200", "جمع"}, {form.txtTotal.Text, form.Label4.Text})
+        CloseScreen(form)
+    End Sub
+
+    ' J54: "Print list" shows the ledger rows with the balance brought forward.
+    <Fact>
+    Public Sub AccountLedgerIsPrinted()
+        NewAccount(50054, "عاصم", "خرید کنندہ")
+        Receipt(50054, 800, Today.AddDays(-40))
+        Receipt(50054, 250, Today)
+        Dim form = Ledger(50054)
+        form.Button2.PerformClick()
+        Dim parameters As New List(Of String)
+        Assert.Equal(1, ReportRows("accounts_ledger", parameters))
+        Assert.Contains("pBalance: 800", parameters)
+        CloseScreen(form)
+    End Sub
+
+    ' J55: the calendar shows the month's reminders in their day cells and the side list.
+    <Fact>
+    Public Sub ReminderCalendarShowsTheMonth()
+        NewAccount(20055, "سلیم", "فروخت کنندہ")
+        Dim id = NewReminder("PAY", 20055, Today, "کل ادائیگی")
+        Dim form As accounts.frmPaymentReminderCalendar = program.Open("_frmReminderCalendar")
+        Assert.Equal(Today.Year.ToString(), form.lblYear.Text)
+        Dim day = form.flDays.Controls.Cast(Of Control)().Single(Function(c) CInt(c.Tag) = Today.Day)
+        Assert.Contains(day.Controls.OfType(Of LinkLabel)(), Function(l) l.Text = "سلیم")
+        Assert.Contains(ListItems(form), Function(i) i.ObjectRef = CStr(id) AndAlso i.TextSmallDigit = "20055")
+        form.btnNextMonth.PerformClick()
+        Assert.DoesNotContain(ListItems(form), Function(i) i.ObjectRef = CStr(id))
+        form.btnPrevMonth.PerformClick()
+        Assert.Contains(ListItems(form), Function(i) i.ObjectRef = CStr(id))
+        CloseScreen(form)
+    End Sub
+
+    ' J56: a promise to receive, with its account and date, is saved from the calendar.
+    <Fact>
+    Public Sub ReminderIsAdded()
+        NewAccount(50056, "زاہد", "خرید کنندہ")
+        Dim form As accounts.frmPaymentReminderCalendar = program.Open("_frmReminderCalendar")
+        Dim seen As New List(Of String)
+        Answer(Of helper.frmPaymentReminderAdd)(
+            Sub(f)
+                f.RadioButton1.Checked = True
+                f.CtlAccountPicker2.id = "50056"
+                f.TextBox1.Text = "جمعہ کو رقم دے گا"
+                AnswerMessage(DialogResult.OK, seen)
+                f.Button1.PerformClick()
+            End Sub)
+        form.Button6.PerformClick()
+        Assert.Contains("محفوظ", seen.Single())
+        Dim saved = Rows("SELECT id, Type, eDate, Comment FROM tblTaskReminders WHERE AccID=50056").Rows.Cast(Of DataRow)().Single()
+        Assert.Equal({"REC", "جمعہ کو رقم دے گا"}, {CStr(saved("Type")), CStr(saved("Comment"))})
+        Assert.Equal(Today, CDate(saved("eDate")))
+        Assert.Contains(ListItems(form), Function(i) i.ObjectRef = CStr(saved("id")))
+        CloseScreen(form)
+    End Sub
+
+    ' J57: a double-click on a listed reminder edits it, its X deletes it after asking.
+    <Fact>
+    Public Sub ReminderIsChangedAndDeleted()
+        NewAccount(50057, "شکیل", "خرید کنندہ")
+        Dim id = NewReminder("REC", 50057, Today, "وعدہ")
+        Dim form As accounts.frmPaymentReminderCalendar = program.Open("_frmReminderCalendar")
+        Answer(Of helper.frmPaymentReminderAdd)(
+            Sub(f)
+                Assert.Equal({"وعدہ", "50057"}, {f.TextBox1.Text, f.CtlAccountPicker2.id})
+                f.RadioButton3.Checked = True
+                f.TextBox1.Text = "سالگرہ"
+                AnswerMessage(DialogResult.OK)
+                f.Button1.PerformClick()
+            End Sub)
+        Dim item = ListItems(form).Single(Function(i) i.ObjectRef = CStr(id))
+        item.Label3.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item.Label3, {EventArgs.Empty})
+        Assert.Equal({"OTH", "سالگرہ"}, Rows("SELECT Type, Comment FROM tblTaskReminders WHERE id=" & id).Rows(0).ItemArray.Select(Function(v) CStr(v)).ToArray())
+
+        Dim seen As New List(Of String)
+        AnswerMessage(DialogResult.Yes, seen)
+        ListItems(form).Single(Function(i) i.ObjectRef = CStr(id)).CloseBtn.PerformClick()
+        Assert.Contains("ڈیلیٹ", seen.Single())
+        Assert.Equal(1, CInt(Rows("SELECT IsDeleted FROM tblTaskReminders WHERE id=" & id).Rows(0)(0)))
+        Assert.DoesNotContain(ListItems(form), Function(i) i.ObjectRef = CStr(id))
+        CloseScreen(form)
+    End Sub
+
+    ' J58: the month's reminders and the full list print in the report viewer.
+    <Fact>
+    Public Sub RemindersArePrinted()
+        NewAccount(50058, "عارف", "خرید کنندہ")
+        NewReminder("REC", 50058, Today, "اس ماہ")
+        NewReminder("REC", 50058, Today.AddMonths(2), "اگلے ماہ")
+        Dim form As accounts.frmPaymentReminderCalendar = program.Open("_frmReminderCalendar")
+        Dim month = CInt(Rows("SELECT COUNT(*) FROM tblTaskReminders WHERE Coalesce(IsDeleted,0)=0 AND eDate BETWEEN {d'" & New Date(Today.Year, Today.Month, 1).ToString("yyyy-MM-dd") & "'} AND {d'" & New Date(Today.Year, Today.Month, 1).AddMonths(1).AddDays(-1).ToString("yyyy-MM-dd") & "'}").Rows(0)(0))
+        Dim all = CInt(Rows("SELECT COUNT(*) FROM tblTaskReminders WHERE Coalesce(IsDeleted,0)=0").Rows(0)(0))
+        form.Button7.PerformClick()
+        Assert.Equal(month, ReportRows("rptPaymentReminder"))
+        form.Button1.PerformClick()
+        Assert.Equal(all, ReportRows("rptPaymentReminder"))
+        Assert.True(all > month)
+        CloseScreen(form)
+    End Sub
+
 #Region "Helpers"
+    ''' <summary>The ledger screen with the account picked, as the picker's lookup loads it.</summary>
+    Private Function Ledger(account As Integer) As accounts.frmAccountTran
+        Dim form As accounts.frmAccountTran = program.Open("_frmChartOfTrans")
+        form.CtlAccountPicker1.id = CStr(account)
+        Return form
+    End Function
+
+    Private Function NewReminder(type As String, account As Integer, day As Date, comment As String) As Integer
+        Dim cmd = db.getConnectionCommand("INSERT INTO tblTaskReminders(Type, AccID, eDate, Comment) VALUES(@1, @2, @3, @4); SELECT SCOPE_IDENTITY()")
+        cmd.Parameters.AddWithValue("@1", type)
+        cmd.Parameters.AddWithValue("@2", account)
+        cmd.Parameters.AddWithValue("@3", day)
+        cmd.Parameters.AddWithValue("@4", comment)
+        Return CInt(db.ExecuteConnectionCommand(cmd, True))
+    End Function
+
+    Private Function ListItems(form As accounts.frmPaymentReminderCalendar) As IEnumerable(Of helper.Control_SampleListItem)
+        Return form.FlowLayoutPanel1.Controls.OfType(Of helper.Control_SampleListItem)()
+    End Function
+
     ''' <summary>A receipt voucher as frmVouchersInput posts it: the payer's row first, then cash.</summary>
     Private Function Receipt(account As Integer, amount As Double, day As Date) As Integer
         Return db.Voucher("new", day, "وصولی", "", New VoucherEntry(0, account, "رقم جمع کروائی", amount, 0), New VoucherEntry(0, 10001, "رقم وصول کی", amount, 0))
@@ -358,8 +491,14 @@ Public Class AccountsTests
         control.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(key)})
     End Sub
 
+    ''' <summary>
+    ''' Raises KeyPress on a control. Mono's MaskedTextBox never raises it for a masked box, so the
+    ''' control's KeyPress handlers are called as Windows does.
+    ''' </summary>
     Private Sub PressChar(control As Control, key As Char)
-        control.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyPressEventArgs(key)})
+        Dim events = CType(GetType(ComponentModel.Component).GetProperty("Events", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(control), ComponentModel.EventHandlerList)
+        Dim handler = CType(events(GetType(Control).GetField("KeyPressEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)), KeyPressEventHandler)
+        handler(control, New KeyPressEventArgs(key))
     End Sub
 
     ''' <summary>Types text into a grid cell: F2 opens the cell's editor, Enter commits it.</summary>

@@ -52,6 +52,10 @@ Public Class MarketTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(key)})
     End Sub
 
+    Private Shared Sub PressChar(control As Control, key As Char)
+        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyPressEventArgs(key)})
+    End Sub
+
     ''' <summary>Types into a grid cell as a user does: F2 on the cell, the text, Enter.</summary>
     Private Shared Sub TypeIn(grid As C1.Win.C1FlexGrid.Classic.C1FlexGridClassic, row As Integer, col As Integer, text As String)
         grid.Select(row, col)

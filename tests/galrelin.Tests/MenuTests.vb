@@ -23,7 +23,7 @@ Public Class MenuTests
         Dim reached As New HashSet(Of String)
         Dim dialogs As New List(Of String)
         For Each menu_file In {"menu_fvmarket.dat", "menu_default.dat"}
-            Call New MenuFactory(program.main, program.main.MenuStrip1, menu_file)
+            Dim factory As New MenuFactory(program.main, program.main.MenuStrip1, menu_file)
             For Each item In program.AllItems(program.main.MenuStrip1.Items).Where(Function(i) i.Tag IsNot Nothing AndAlso i.Tag.ToString().StartsWith("_") AndAlso i.Tag.ToString() <> "_exit").ToList()
                 reached.Add(item.Tag.ToString())
                 CloseEveryDialog(dialogs)

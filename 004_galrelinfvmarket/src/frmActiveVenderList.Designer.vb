@@ -108,7 +108,6 @@ Partial Class frmActiveVenderList
         Me.CheckBox2.TabIndex = 69
         Me.CheckBox2.Text = "پرنٹ میں دو کالم ہوں"
         Me.CheckBox2.UseVisualStyleBackColor = True
-        Me.CheckBox2.Visible = False
         '
         'MetroRadioButton1
         '
@@ -178,7 +177,6 @@ Partial Class frmActiveVenderList
         Me.Button5.Text = "پرنٹ لسٹ"
         Me.Button5.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.Button5.UseVisualStyleBackColor = True
-        Me.Button5.Visible = False
         '
         'Label4
         '

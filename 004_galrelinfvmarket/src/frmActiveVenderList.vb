@@ -116,4 +116,50 @@ Public Class frmActiveVenderList
         'Reload Data
         PopulateView()
     End Sub
+
+    Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        ' Printing uses the grid's DataSource, so nothing is printed while the grid is empty.
+        If MetroGrid1.RowCount > 0 Then
+            Common.ShowWaitDialog(Me, AddressOf LongRunningTask)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Prints the listed sellers two or three to a row (CheckBox2), through tblsalesummery as the
+    ''' buyers' not-paid list does: code, name, address, city and balance of each seller.
+    ''' </summary>
+    Private Sub LongRunningTask(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
+        Invoke(Sub()
+                   _db.RawExecuteCommand("TRUNCATE TABLE tblsalesummery;", False)
+
+                   Dim tmpView As DataView = MetroGrid1.DataSource
+                   Dim perRow As Integer = IIf(CheckBox2.Checked, 2, 3)
+                   For i As Integer = 0 To tmpView.Count - 1 Step perRow
+                       Dim tmpRow As New AghraiMultiColumn
+                       For c As Integer = 0 To perRow - 1
+                           If i + c <= tmpView.Count - 1 Then
+                               tmpRow.setColumn(c + 1,
+                                                tmpView(i + c).Item("AccID"),
+                                                tmpView(i + c).Item("AcTitle").ToString(),
+                                                tmpView(i + c).Item("Address"),
+                                                tmpView(i + c).Item("City"),
+                                                0,
+                                                tmpView(i + c).Item("Balance"))
+                           End If
+                       Next
+                       tmpRow.SaveRow(i)
+                   Next
+
+                   Dim rp As helper.Viewer.Report
+                   If CheckBox2.Checked = True Then
+                       rp = New helper.Viewer.Report("fvMarket", Text, "active_vender_list_2")
+                   Else
+                       rp = New helper.Viewer.Report("fvMarket", Text, "active_vender_list")
+                   End If
+                   rp.selected_firm = _db.selected_firm
+                   rp.Parameters(_db.SQLtoDataView("SELECT * FROM tblsalesummery;", Nothing), Nothing)
+                   rp.SetParameterValue("proDesc", "فہرست فروخت کنندہ " & sDaysText & " جن کا مال فروخت ہوا۔")
+                   rp.ShowView()
+               End Sub)
+    End Sub
 End Class

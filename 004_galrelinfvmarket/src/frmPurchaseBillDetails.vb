@@ -667,9 +667,9 @@ Public Class frmPurchaseBillDetails
         SaleRecords.Clear()
         With C1FlexGridClassic1
             For i As Integer = 1 To C1FlexGridClassic1.Rows - 1
-                ' An empty sale-id cell becomes "0", which the length test then skips.
+                ' An empty sale-id cell becomes "0", which the test then skips.
                 Dim SaleIds As String = IIf(Not String.IsNullOrEmpty(.TextMatrix(i, 5)), .TextMatrix(i, 5), 0)
-                If Len(Trim(SaleIds)) > 1 Then
+                If Val(SaleIds) > 0 Then
                     ' Net sale = total sale amount minus sale commission.
                     Dim sqlSaleDetails As String = "SELECT t.vID,t.iID,sum(sd.qty) as Qty,sum(sd.TotlaAmount)-sum(sd.CommAmount) as TotalSale FROM tblsalepurchasetran t LEFT JOIN tblsaledetails sd ON(t.id=sd.skey) WHERE Coalesce(sd.IsDeleted,0) = 0 AND Coalesce(t.IsDeleted,0) = 0 AND t.id IN ({0}) GROUP BY t.vID,t.iID;"
                     sqlSaleDetails = String.Format(sqlSaleDetails, SafeIdList(.TextMatrix(i, 5)))
@@ -826,8 +826,8 @@ Public Class frmPurchaseBillDetails
         ' Computed amounts are written back, and zero shows as blank. In auto mode TextBox101 and
         ' TextBox112 are not read back, so a recalculation caused by this write gives the same
         ' result.
-        TextBox101.Text = IIf(Obj.Commission.Amount = 0, Nothing, Obj.Commission.Amount)
-        TextBox112.Text = IIf(Obj.Commission.AmountReturn = 0, Nothing, Obj.Commission.AmountReturn)
+        TextBox101.Text = IIf(Obj.Commission.Amount = 0, "", Obj.Commission.Amount)
+        TextBox112.Text = IIf(Obj.Commission.AmountReturn = 0, "", Obj.Commission.AmountReturn)
         TextBox20.Text = FormatNumber(Obj.Amount, 0)
         TextBox21.Text = Obj.TotalQty
         TextBox22.Text = FormatNumber(Obj.SaleDifference, 0)

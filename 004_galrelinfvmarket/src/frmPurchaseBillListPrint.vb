@@ -15,13 +15,13 @@ Public Class frmPurchaseBillListPrint
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ReportType = "ALL"
+        ReportType = "ONE"
         ' OK replaces the designer's Cancel result and closes the dialog.
         DialogResult = DialogResult.OK
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        ReportType = "ONE"
+        ReportType = "ALL"
         DialogResult = DialogResult.OK
     End Sub
 End Class

@@ -172,13 +172,13 @@ Public Class frmSaleAsSupply_bAmount
                     query_upd.Parameters.AddWithValue("@3", rid)
                     _db.ExecuteConnectionCommand(query_upd)
                 Else
-                    Dim sqlCmd = _db.getConnectionCommand("INSERT INTO tblsale_as_supply_recived(eDate,vID,rAmount,tKey) VALUES(@1,@2,@3,@4)")
+                    Dim sqlCmd = _db.getConnectionCommand("INSERT INTO tblsale_as_supply_recived(eDate,vID,rAmount,tKey) VALUES(@1,@2,@3,@4); SELECT SCOPE_IDENTITY();")
                     sqlCmd.Parameters.AddWithValue("@1", DateTimePicker1.Value.ToString("yyyy-MM-dd"))
                     sqlCmd.Parameters.AddWithValue("@2", Val(.TextMatrix(.Row, 1)))
                     sqlCmd.Parameters.AddWithValue("@3", Val(.TextMatrix(.Row, 5)))
                     sqlCmd.Parameters.AddWithValue("@4", tkey)
                     ' The value returned by the insert is stored as the row's receipt id.
-                    rid = CInt(_db.ExecuteConnectionCommand(sqlCmd))
+                    rid = CInt(_db.ExecuteConnectionCommand(sqlCmd, True))
                 End If
 
                 ' Writing the key and id back makes the next edit of this row update the voucher

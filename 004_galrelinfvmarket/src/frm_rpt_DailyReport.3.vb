@@ -128,7 +128,7 @@ Partial Public Class frm_rpt_DailyReport
         With MetroGrid1
             ' Columns are reached by position after binding, so AccountsDrCrList must supply at
             ' least three columns: a text column first and two numeric columns after it.
-            .DataSource = DailySaleDetail.AccountsDrCrList.DefaultView
+            .DataSource = New DataView(DailySaleDetail.AccountsDrCrList)
             .AllowUserToAddRows = False
             .AllowUserToDeleteRows = False
             .AllowUserToOrderColumns = False

@@ -661,7 +661,7 @@ Partial Public Class frm_rpt_DailyReport
             With oForm.MetroGrid1
                 ' A separate view is built so the filter can be set on it. The grid then shows
                 ' only the filtered rows rather than the whole reminder set.
-                Dim odv As DataView = DailySaleDetail.PaymentReminder.DefaultView
+                Dim odv As DataView = New DataView(DailySaleDetail.PaymentReminder)
                 ' Keeps only rows whose rDate matches working_date and whose IsDeleted is Null. A
                 ' row with any IsDeleted value, including false, is left out. working_date is
                 ' pasted into the expression as text, so the match depends on that text being

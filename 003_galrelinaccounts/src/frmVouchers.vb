@@ -142,7 +142,7 @@ Partial Public Class frmVouchers
         If Asc(e.KeyChar) = 13 Then
             ' Clearing the other box keeps only one of the entry and account filters active. The
             ' print title also reads MaskedTextBox2.
-            MaskedTextBox2.Text = Nothing
+            MaskedTextBox2.Text = ""
             If Val(Trim(MaskedTextBox1.Text)) > 0 Then
                 DataGridView1.DataSource = Nothing
                 ' An entry number replaces the default account filter rather than adding to it.
@@ -159,7 +159,7 @@ Partial Public Class frmVouchers
 
     Private Sub MaskedTextBox2_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MaskedTextBox2.KeyPress
         If Asc(e.KeyChar) = 13 Then
-            MaskedTextBox1.Text = Nothing
+            MaskedTextBox1.Text = ""
             If Val(Trim(MaskedTextBox2.Text)) > 0 Then
                 DataGridView1.DataSource = Nothing
                 ' An account number replaces the default account filter. The date filter still

@@ -3,10 +3,6 @@
 ''' </summary>
 Public Class AccountsTests
     Implements IClassFixture(Of ProgramFixture)
-    Implements IDisposable 'DEVONLY
-    Public Sub DevDispose() Implements IDisposable.Dispose 'DEVONLY
-        GC.Collect() : GC.WaitForPendingFinalizers() 'DEVONLY
-    End Sub 'DEVONLY
     Private ReadOnly program As ProgramFixture
     Private ReadOnly db As dbConnectionController = MyModule.db
 
@@ -87,13 +83,17 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J38: "Print list" shows the listed accounts in the report viewer.
+    ' J38: "Print list" shows the listed accounts, or the renamed ones, in the report viewer.
     <Fact>
     Public Sub AccountsListIsPrinted()
         Dim form As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
         Answer(Of accounts.frmAccountsListPrint)(Sub(f) f.Button1.PerformClick())
         form.Button4.PerformClick()
         Assert.Equal(form.MetroGrid1.Rows.Count, ReportRows("accounts"))
+        db.VoucherSingelEntry("new", Today, "نام تبدیلی", "", New VoucherEntry(0, 10001, "پرانا نام خزانہ", 0, 0))
+        Answer(Of accounts.frmAccountsListPrint)(Sub(f) f.Button2.PerformClick())
+        form.Button4.PerformClick()
+        Assert.Equal(Rows("SELECT ID FROM tblTransactionAC WHERE PayDesc LIKE N'پرانا نام%'").Rows.Count, ReportRows("accounts_namechange"))
         CloseScreen(form)
     End Sub
 
@@ -159,6 +159,9 @@ Public Class AccountsTests
         TypeCell(grid, 1, 0, "41")
         Assert.Equal({"20041", "ناصر"}, {grid.TextMatrix(1, 0), grid.TextMatrix(1, 1)})
         TypeCell(grid, 1, 4, "300")
+        ' The same code on another row clears that row.
+        TypeCell(grid, 2, 0, "20041")
+        Assert.Equal({"", ""}, {grid.TextMatrix(2, 0), grid.TextMatrix(2, 1)})
         Dim seen As New List(Of String)
         AnswerMessage(DialogResult.OK, seen)
         form.Button1.PerformClick()
@@ -429,6 +432,117 @@ Public Class AccountsTests
         Assert.Equal(all, ReportRows("rptPaymentReminder"))
         Assert.True(all > month)
         CloseScreen(form)
+    End Sub
+
+    ' Deleting marks the rows deleted: the voucher list, the ledger and the balance in the chart
+    ' of accounts leave them out.
+    <Fact>
+    Public Sub DeletedVoucherIsLeftOutOfListsAndBalances()
+        NewAccount(50091, "بلال", "خرید کنندہ")
+        Receipt(50091, 400, Today)
+        Dim id = Receipt(50091, 900, Today)
+        db.Voucher("delete", Today, "وصولی", "", New VoucherEntry(id, 50091, "", 0, 0), New VoucherEntry(id + 1, 10001, "", 0, 0))
+        Dim list As accounts.frmVouchers = program.Open("_frmRecivedVoucher")
+        Assert.DoesNotContain(id, ListedIds(list))
+        CloseScreen(list)
+        Dim statement = Ledger(50091)
+        Assert.Equal({"1", "400"}, {statement.txtTotalRows.Text, statement.txtTotal.Text})
+        CloseScreen(statement)
+        Dim chart As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
+        Assert.Equal(400.0, CDbl(chart.MetroGrid1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = 50091).Cells(5).Value))
+        CloseScreen(chart)
+    End Sub
+
+    ' The voucher form's own checks: both accounts, an amount of at least 1 and both descriptions.
+    <Fact>
+    Public Sub VoucherWithoutAccountOrAmountIsRefused()
+        NewAccount(50093, "اشرف", "خرید کنندہ")
+        Dim form As accounts.frmVouchers = program.Open("_frmRecivedVoucher")
+        Dim seen As New List(Of String)
+        Answer(Of accounts.frmVouchersInput)(
+            Sub(f)
+                For Each fill As Action In {Sub() f.CtlAccountPicker2.id = "50093", Sub() f.CtlAccountPicker1.id = "10001", Sub() f.TextBox1.Text = "0.5", Sub() f.TextBox1.Text = "500", Sub() f.TextBox2.Text = "جمع"}
+                    AnswerMessage(DialogResult.OK, seen)
+                    f.Button1.PerformClick()
+                    fill()
+                Next
+                f.Button3.PerformClick()
+            End Sub)
+        form.Button8.PerformClick()
+        Assert.Equal({"دوسرا کھاتہ سلیکٹ کریں", "پہلا کھاتہ سلیکٹ کریں", "رقم کا درست اندراج کریں", "رقم کا درست اندراج کریں", "کھاتہ کی تفصیل کا اندراج کریں"}, seen.Select(Function(m) m.Split("|"c)(1)).ToArray())
+        Assert.Equal(0, Rows("SELECT ID FROM tblTransactionAC WHERE AccID=50093").Rows.Count)
+        CloseScreen(form)
+    End Sub
+
+    ' The account form's own checks: a type and a name are needed, and an account with ledger
+    ' rows is not deleted.
+    <Fact>
+    Public Sub AccountWithoutTypeOrNameOrWithEntriesIsRefused()
+        NewAccount(50094, "سہیل", "خرید کنندہ")
+        Receipt(50094, 100, Today)
+        Dim form As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
+        Dim seen As New List(Of String)
+        Answer(Of accounts.frmAccountsCreate)(
+            Sub(f)
+                f.TextBox2.Text = "عامر"
+                AnswerMessage(DialogResult.OK, seen)
+                f.Button1.PerformClick()
+                f.ComboBox1.SelectedIndex = 0
+                f.TextBox2.Text = "ع"
+                AnswerMessage(DialogResult.OK, seen)
+                f.Button1.PerformClick()
+                f.Button3.PerformClick()
+            End Sub)
+        form.Button1.PerformClick()
+        SelectRow(form.MetroGrid1, 50094)
+        Answer(Of accounts.frmAccountsCreate)(
+            Sub(f)
+                AnswerMessage(DialogResult.OK, seen)
+                f.Button1.PerformClick()
+                f.Button3.PerformClick()
+            End Sub)
+        form.Button3.PerformClick()
+        Assert.Equal({"کھاتہ کی قسم سلیکٹ کریں", "کھاتہ کے نام کا اندراج کریں", "اس کھاتہ میں اندراج موجود ہیں۔ یہ کھاتہ ڈیلیٹ نہیں ہو سکتا"}, seen.Select(Function(m) m.Split("|"c)(1)).ToArray())
+        Assert.Equal(0, Rows("SELECT ID FROM tblaccounts WHERE AcTitle=N'ع' OR AcTitle=N'عامر'").Rows.Count)
+        Assert.Equal(1, Rows("SELECT ID FROM tblaccounts WHERE ID=50094").Rows.Count)
+        CloseScreen(form)
+    End Sub
+
+    ' Reminders: no past day, no reminder without an account or a note; the chart of accounts
+    ' offers one only for buyer and seller accounts.
+    <Fact>
+    Public Sub ReminderInPastOrWithoutAccountAndNoteIsRefused()
+        Dim calendar As accounts.frmPaymentReminderCalendar = program.Open("_frmReminderCalendar")
+        Dim seen As New List(Of String)
+        calendar.btnPrevMonth.PerformClick()
+        AnswerMessage(DialogResult.OK, seen)
+        Dim first_day = calendar.flDays.Controls.Cast(Of Control)().Single(Function(c) CInt(c.Tag) = 1)
+        first_day.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(first_day, {EventArgs.Empty})
+        Answer(Of helper.frmPaymentReminderAdd)(
+            Sub(f)
+                AnswerMessage(DialogResult.OK, seen)
+                f.Button1.PerformClick()
+                f.Button3.PerformClick()
+            End Sub)
+        calendar.Button6.PerformClick()
+        Assert.Equal({"آپ پرانی تاریخ میں اندارج نہیں کر سکتے", "آپ نے  کھاتہ کا انتخاب نہیں کیا اور نہ کوئی تفصیل لکھی ہے۔"}, seen.Select(Function(m) m.Split("|"c)(1)).ToArray())
+        CloseScreen(calendar)
+
+        NewAccount(50095, "جاوید", "خرید کنندہ")
+        Dim chart As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
+        Dim offered As String = Nothing
+        Answer(Of helper.frmPaymentReminderAdd)(
+            Sub(f)
+                offered = f.CtlAccountPicker2.id
+                f.Button3.PerformClick()
+            End Sub)
+        SelectRow(chart.MetroGrid1, 10001)
+        chart.Button6.PerformClick()
+        Assert.Null(offered)
+        SelectRow(chart.MetroGrid1, 50095)
+        chart.Button6.PerformClick()
+        Assert.Equal("50095", offered)
+        CloseScreen(chart)
     End Sub
 
 #Region "Helpers"

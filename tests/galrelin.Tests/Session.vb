@@ -2,7 +2,13 @@
 ''' The start form's steps as a user takes them, shared by the start tests and the job fixture.
 ''' </summary>
 Public Module Session
+    ''' <summary>What MyModule.main does before its first form: the user cache (and its folder) is read.</summary>
+    Public Sub Launch()
+        default_object = default_object.LoadObject()
+    End Sub
+
     Public Function SignIn(login As String, data_folder As String) As frm_Start
+        Launch()
         IO.Directory.CreateDirectory(data_folder)
         Common.database_path = data_folder
         Dim start As New frm_Start

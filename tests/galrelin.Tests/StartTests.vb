@@ -7,6 +7,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub FirstRunSavesDataFolderAndLogin()
+        Launch()
         Dim form As New frm_DataDirectory
         form.Show()
         Dim seen As New List(Of String)
@@ -79,5 +80,31 @@ Public Class StartTests
         Assert.Equal(menu, main_window.MenuStrip1.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).Take(menu.Count).ToList())
         Assert.False(start.Visible)
         main_window.Hide()
+    End Sub
+
+    ' J07: a request for a new program goes to the vendor from the start form, which shows again after.
+    <Fact>
+    Public Sub ContactRequestIsSentAndStartFormReturns()
+        Dim start As New frm_Start
+        start.Show()
+        start.btnContact.PerformClick()
+        Dim contact = Application.OpenForms.OfType(Of frm_contact)().Single()
+        Assert.False(start.Visible)
+        Dim seen As New List(Of String)
+        AnswerMessage(DialogResult.OK, seen)
+        contact.MetroButton2.PerformClick()
+        Assert.Contains("قسم کو منتخب کریں", seen.Single())
+
+        contact.MetroComboBox1.Text = "فروٹ منڈی"
+        contact.MetroTextBox6.Text = "Ali traders"
+        contact.MetroTextBox5.Text = "Shop 4, market"
+        contact.MetroTextBox4.Text = "03001234567"
+        AnswerMessage(DialogResult.OK, seen)
+        contact.MetroButton2.PerformClick()
+        Assert.Contains("آپ کی معلومات کا اندراج ہو گیا ہے", seen(1))
+        Assert.True(contact.IsDisposed OrElse Not contact.Visible)
+        Assert.True(StartForm.Visible)
+        StartForm.Hide()
+        start.Dispose()
     End Sub
 End Class

@@ -478,6 +478,10 @@ Public Class dbConnectionController
     '3 delete
     Public Function UpdateAccountClosingBalnce(ByVal Account_id As Double) As Integer
         Dim final_result As Integer = 0
+        ' obalance, the balance the chart of accounts shows, is the live ledger rows' debits less credits.
+        Dim cmd As SqlCommand = getConnectionCommand("UPDATE tblaccounts SET obalance=(SELECT Coalesce(Sum(Debit),0)-Coalesce(Sum(Credit),0) FROM tblTransactionAC WHERE AccID=@1 AND Coalesce(IsDeleted,0)=0) WHERE ID=@1")
+        cmd.Parameters.AddWithValue("@1", Account_id)
+        ExecuteConnectionCommand(cmd)
         Return final_result
 
     End Function

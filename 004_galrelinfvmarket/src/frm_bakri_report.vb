@@ -45,7 +45,7 @@ Public Class frm_bakri_report
                    _report.SetParameterValue("rTitle", MetroLabel1.Text)
                    _report.ShowView(False, False)
 
-                   Me.Close()
+                   Me.DialogResult = DialogResult.OK
                End Sub)
     End Sub
 End Class

@@ -67,7 +67,7 @@ Public Class frm_rpt_PurchaseVender
                       rpt.SetParameterValue("expenceLabel4", helper.common.Common.DefaultRefValue("Bill_Expence_4_Caption", ""))
                       rpt.ShowView(False, False)
 
-                      Me.Close()
+                      Me.DialogResult = DialogResult.OK
                   End Sub)
     End Sub
 

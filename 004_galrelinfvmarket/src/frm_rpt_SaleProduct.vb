@@ -62,7 +62,7 @@ Public Class frm_rpt_SaleProduct
                       _report.SetParameterValue("GroupSaleDetails2", "")
                       _report.ShowView(False, False)
 
-                      Me.Close()
+                      Me.DialogResult = DialogResult.OK
                   End Sub)
     End Sub
 

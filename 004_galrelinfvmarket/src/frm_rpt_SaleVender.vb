@@ -64,7 +64,7 @@ Public Class frm_rpt_SaleVender
                    _report.SetParameterValue("GroupSaleDetails2", "")
                    _report.ShowView(False, False)
 
-                   Me.Close()
+                   Me.DialogResult = DialogResult.OK
                End Sub)
     End Sub
 

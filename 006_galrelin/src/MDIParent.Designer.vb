@@ -262,6 +262,7 @@ Partial Class MDIParent
         Me.Controls.Add(Me.open_form_title)
         Me.Controls.Add(Me.MetroLabel3)
         Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Controls.Add(Me.MetroLabel1)
         Me.IsMdiContainer = True
         Me.MinimumSize = New System.Drawing.Size(1024, 725)

@@ -8,9 +8,14 @@ Public Class MarketTests
     Private ReadOnly program As ProgramFixture
     Private ReadOnly db As dbConnectionController = MyModule.db
 
-    ' Item 901: 5 percent commission on a price per unit. Item 902: commission per unit (Rs 8 cash, Rs 10 credit, Rs 20 on the bill) and Rs 3 market fee per unit.
+    ' Item 901: 5 percent commission on a price per unit. Item 902: commission per unit (Rs 8 cash,
+    ' Rs 10 credit, Rs 20 on the bill) and Rs 3 market fee per unit.
     Public Sub New(fixture As ProgramFixture)
         program = fixture
+        ' A screen left open by a failed test would be reused by its menu item.
+        For Each child In program.main.MdiChildren
+            CloseScreen(child)
+        Next
         If Count("SELECT ID FROM tblproducts WHERE ID=901") = 0 Then
             Exec("INSERT INTO tblproducts(ID,pTitle,Packing,CommType,ScommNet,ScommCr,PurcComm,PAmountType,SAmountType,smarketfee) VALUES(901,N'آم',N'پیٹی',2,5,5,0,2,2,0)")
             Exec("INSERT INTO tblproducts(ID,pTitle,Packing,CommType,ScommNet,ScommCr,PurcComm,PAmountType,SAmountType,smarketfee) VALUES(902,N'کیلا',N'درجن',1,8,10,20,2,2,3)")
@@ -31,8 +36,8 @@ Public Class MarketTests
     End Function
 
     ''' <summary>A seller (20000s) or buyer (50000s) account, as the chart of accounts saves it.</summary>
-    Private Sub Account(id As Integer, title As String, Optional city As String = "")
-        Exec("INSERT INTO tblaccounts(ID,AcTitle,Type,City,Type1,Type2,obalance) VALUES(" & id & ",N'" & title & "',N'" & IIf(id < 50000, "فروخت کنندہ", "خرید کنندہ") & "',N'" & city & "',0,0,0)")
+    Private Sub Account(id As Integer, title As String)
+        Exec("INSERT INTO tblaccounts(ID,AcTitle,Type,Type1,Type2,obalance) VALUES(" & id & ",N'" & title & "',N'" & IIf(id < 50000, "فروخت کنندہ", "خرید کنندہ") & "',0,0,0)")
     End Sub
 
     ''' <summary>Sets a setting and returns its old value (Nothing when it had none).</summary>
@@ -52,6 +57,29 @@ Public Class MarketTests
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyEventArgs(key)})
     End Sub
 
+    ''' <summary>
+    ''' Closes a screen after disposing the dialogs it opened and closed: they stay owned by it, and
+    ''' Mono's finalizer of an undisposed owned form lays out its finalized owner and fails.
+    ''' </summary>
+    Private Shared Sub CloseScreen(form As Form)
+        For Each owned In form.OwnedForms.Where(Function(f) Not f.Visible)
+            owned.Dispose()
+        Next
+        form.Close()
+    End Sub
+
+    Private Shared Function Controls(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+
+    ''' <summary>The rows the report viewer shows for the named report; the viewer is closed.</summary>
+    Private Function Viewed(name As String) As DataView
+        Dim view = program.main.MdiChildren.OfType(Of helper.Viewer.ReportView)().Single()
+        Assert.Equal(name, Controls(view).OfType(Of TabPage)().Single().Text)
+        Viewed = CType(Controls(view).OfType(Of DataGridView)().Single().DataSource, DataView)
+        view.Close()
+    End Function
+
     Private Shared Sub PressChar(control As Control, key As Char)
         GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {New KeyPressEventArgs(key)})
     End Sub
@@ -67,7 +95,7 @@ Public Class MarketTests
 
     ''' <summary>A click on a list's cell (a tick box column or a row).</summary>
     Private Shared Sub ClickCell(grid As DataGridView, col As Integer, row As Integer)
-        grid.CurrentCell = grid.Rows(row).Cells(Math.Max(col, 1))
+        grid.CurrentCell = grid.Rows(row).Cells(col)
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(col, row)})
     End Sub
 
@@ -132,7 +160,7 @@ Public Class MarketTests
     Private Function MakeSale(seller As Integer, item As Integer, ParamArray buyers As String()()) As Integer
         Dim form = SaleScreen(seller, item, buyers)
         MakeSale = SaveSale(form)
-        form.Close()
+        CloseScreen(form)
     End Function
 
     ''' <summary>Ticks a sale in the unbilled sales of a seller.</summary>
@@ -146,15 +174,17 @@ Public Class MarketTests
     ''' (commission, expenses ...), "Save" and the two questions answered. Returns the bill number
     ''' the sale is linked to (0 when the save was refused) and keeps the messages in seen.
     ''' </summary>
-    Private Function NewBill(vendor As Integer, saleId As Integer, fill As Action(Of fvmarket.frmPurchaseBillDetails), Optional seen As List(Of String) = Nothing, Optional ticks As Integer = 1) As Integer
+    Private Function NewBill(vendor As Integer, saleId As Integer, fill As Action(Of fvmarket.frmPurchaseBillDetails), Optional seen As List(Of String) = Nothing, Optional untick As Integer = 0) As Integer
         seen = If(seen, New List(Of String))
         Dim messages = seen
         Dim view As fvmarket.frmPurchaseView = program.Open("_formkhareed")
         Answer(Of fvmarket.frmPurchaseBillDetails)(Sub(bill)
                                                        Answer(Of fvmarket.frmSaleRemainingForBill)(Sub(pick)
-                                                                                                       For i = 1 To ticks
-                                                                                                           TickSale(pick, saleId)
-                                                                                                       Next
+                                                                                                       If untick > 0 Then
+                                                                                                           TickSale(pick, untick)
+                                                                                                           TickSale(pick, untick)
+                                                                                                       End If
+                                                                                                       TickSale(pick, saleId)
                                                                                                        pick.Button1.PerformClick()
                                                                                                    End Sub)
                                                        bill.CtlAccountPickerSmall1.id = vendor
@@ -165,7 +195,7 @@ Public Class MarketTests
                                                        If bill.Visible Then bill.Close()
                                                    End Sub)
         view.Button1.PerformClick()
-        view.Close()
+        CloseScreen(view)
         Return Val(Rows("SELECT PurchaseID FROM tblSalePurchaseTran WHERE ID=" & saleId).Rows(0)(0).ToString())
     End Function
 
@@ -178,8 +208,51 @@ Public Class MarketTests
                                                        If bill.Visible Then bill.Close()
                                                    End Sub)
         If delete Then view.Button3.PerformClick() Else view.Button2.PerformClick()
-        view.Close()
+        CloseScreen(view)
     End Sub
+
+    ''' <summary>Ticks a bill in the commission-return list and pays the return through its detail dialog; returns the return number.</summary>
+    Private Function PayReturn(billId As Integer, Optional seen As List(Of String) = Nothing) As Integer
+        seen = If(seen, New List(Of String))
+        Dim messages = seen
+        Dim form As fvmarket.frmPurchaseCommReturn = program.Open("_formcomisionwapsi")
+        Dim row = form.MetroGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("ID").Value) = billId)
+        ClickCell(form.MetroGrid1, 0, row.Index)
+        Answer(Of fvmarket.frmPurchaseCommReturnDetail)(Sub(detail)
+                                                            Dim answers = AnswerMessages(messages, DialogResult.Yes, DialogResult.OK)
+                                                            detail.Button3.PerformClick()
+                                                            answers.Stop()
+                                                            If detail.Visible Then detail.Close()
+                                                        End Sub)
+        form.Button4.PerformClick()
+        CloseScreen(form)
+        Return Val(Rows("SELECT PurchaseComm_rID FROM tblSalePurchaseTran WHERE ID=" & billId).Rows(0)(0).ToString())
+    End Function
+
+    ''' <summary>The daily report's day totals as its labels show them.</summary>
+    Private Function ReportTotals() As Dictionary(Of String, Double)
+        Dim report As fvmarket.frm_rpt_DailyReport = program.Open("_formeDailyReportFVMarket")
+        Dim totals As New Dictionary(Of String, Double)
+        For Each label As Label In {report.lblnetSale, report.lblNetSaleComm, report.lblCreditSale, report.lblCreditSaleComm, report.lblTotalAmount,
+                                    report.lblpAmt, report.lblbCommAmt, report.bRentAmt, report.Recived}
+            totals(label.Name) = CDbl(label.Text)
+        Next
+        CloseScreen(report)
+        Return totals
+    End Function
+
+    ''' <summary>Runs the main window's not-paid alert timer once and returns the alert's text.</summary>
+    Private Function NotPaidAlert() As String
+        Dim seen = Application.OpenForms.OfType(Of helper.NotifyUI)().ToList()
+        program.main.Timer3.Interval = 100
+        program.main.Timer3.Enabled = True
+        WaitUntil(Function() Application.OpenForms.OfType(Of helper.NotifyUI)().Except(seen).Any(), 5)
+        program.main.Timer3.Enabled = False
+        Dim alert = Application.OpenForms.OfType(Of helper.NotifyUI)().Except(seen).FirstOrDefault()
+        If alert Is Nothing Then Return ""
+        alert.Close()
+        Return alert.Message.Text
+    End Function
 
     Private Function Ledger(docNo As Integer, type As String) As DataTable
         Return Rows("SELECT AccID, Debit, Credit FROM tblTransactionAC WHERE Coalesce(IsDeleted,0)=0 AND DocNo=" & docNo & " AND Type=N'" & type & "' ORDER BY id")
@@ -214,10 +287,10 @@ Public Class MarketTests
         Assert.Equal(100.0, Amount(posted, 80654, "Debit"))
         ' The screen is cleared for the next sale.
         Assert.Equal("", form.CtlAccountPickerSmall1.id)
-        form.Close()
+        CloseScreen(form)
     End Sub
 
-    ' J62: the record list finds the sale by its entry number and loads it back for a change.
+    ' J62: the record list shows the sale's rows, and "Change" loads it back into the sale screen.
     <Fact>
     Public Sub SaleIsFoundInTheListAndLoadedForChange()
         Account(20062, "نذیر")
@@ -231,7 +304,7 @@ Public Class MarketTests
         Assert.Equal("50062", form.C1FlexGridClassic1.TextMatrix(1, 0))
         Assert.Equal("4", form.C1FlexGridClassic1.TextMatrix(2, 2))
         Assert.Equal("2,600", form.lbltotamt.Text)
-        form.Close()
+        CloseScreen(form)
     End Sub
 
     ' J63: a changed sale soft-deletes its old rows, posts the new ones and logs the difference.
@@ -251,7 +324,7 @@ Public Class MarketTests
         Assert.Equal(1, Count("SELECT id FROM tblsaledetails WHERE IsDeleted=1 AND sKey=" & id & " AND Qty=10"))
         Assert.Equal(1, Count("SELECT id FROM tbltranlog WHERE DocNo=" & id & " AND AccID=50064 AND OldValue=2100 AND NewValue=0"))
         Assert.Equal(1, Count("SELECT id FROM tbltranlog WHERE DocNo=" & id & " AND AccID=50064 AND OldValue=0 AND NewValue=2520"))
-        form.Close()
+        CloseScreen(form)
     End Sub
 
     ' J64: a deleted sale leaves no live ledger or detail rows and is logged as deleted.
@@ -272,7 +345,25 @@ Public Class MarketTests
         Assert.Equal(0, Count("SELECT id FROM tblsaledetails WHERE Coalesce(IsDeleted,0)=0 AND sKey=" & id))
         Assert.Equal(DBNull.Value, Rows("SELECT SaleStatus FROM tblSalePurchaseTran WHERE ID=" & id).Rows(0)(0))
         Assert.Equal(1, Count("SELECT id FROM tbltranlog WHERE IsDeleted=1 AND DocNo=" & id & " AND AccID=50065 AND OldValue=2100"))
-        form.Close()
+        CloseScreen(form)
+    End Sub
+
+    ' J65: "Print" in the record list shows the listed sales in the report viewer.
+    <Fact>
+    Public Sub SaleListIsPrinted()
+        Account(20066, "مشتاق")
+        Account(50066, "اشفاق")
+        Dim form = SaleScreen(20066, 901, {"50066", "10", "200"})
+        Dim id = SaveSale(form)
+        Answer(Of fvmarket.frmDailySaleView)(Sub(f)
+                                                 f.Button4.PerformClick()
+                                                 f.Button5.PerformClick()
+                                             End Sub)
+        form.Button2.PerformClick()
+        CloseScreen(form)
+        Dim printed = Viewed("sale_date_to_date").Cast(Of DataRowView)().Single(Function(r) CInt(r("CustomerID")) = 50066)
+        Assert.Equal(id, CInt(printed("ID")))
+        Assert.Equal(2100.0, CDbl(printed("TotlaAmount")))
     End Sub
 
     ' J67: a bill made from a ticked sale, with commission, rent and an expense, posted to the ledger.
@@ -280,6 +371,7 @@ Public Class MarketTests
     Public Sub BillFromSaleIsSavedWithExpensesAndCommission()
         Account(20067, "اکرم")
         Account(50067, "اسلم")
+        Dim other = MakeSale(20067, 901, {"50067", "4", "150"})
         Dim sale = MakeSale(20067, 901, {"50067", "10", "200"})
         Dim shown As String = Nothing
         Dim billId = NewBill(20067, sale, Sub(bill)
@@ -287,8 +379,7 @@ Public Class MarketTests
                                               bill.TextBox100.Text = "5"
                                               bill.TextBox103.Text = "150"
                                               bill.TextBox105.Text = "50"
-                                          End Sub, ticks:=3)
-        ' Ticked, unticked and ticked again: the sale is on the bill once.
+                                          End Sub, untick:=other)
         Assert.Equal("10|2,000", shown)
         Assert.True(billId > 0)
 
@@ -300,6 +391,8 @@ Public Class MarketTests
         Assert.Equal(1700.0, CDbl(head("TotalPurchaseAmount")))
         Assert.Equal(1, Count("SELECT pd.ID FROM tblpurchasedetails pd INNER JOIN tblpurchasedetails_sl sl ON sl.pdKey=pd.ID WHERE pd.pKey=" & billId & " AND pd.ItemID=901 AND pd.Qty=10 AND pd.Amount=2000 AND sl.SaleID=" & sale))
         Assert.Equal(1, Count("SELECT id FROM tblpurchaseexpence WHERE PurchaseID=" & billId & " AND VehicleRent=150 AND AccountantFee=50"))
+        ' The sale ticked and unticked first is not on the bill.
+        Assert.Equal(DBNull.Value, Rows("SELECT PurchaseID FROM tblSalePurchaseTran WHERE ID=" & other).Rows(0)(0))
         Dim posted = Ledger(billId, "خرید")
         Assert.Equal(2000.0, Amount(posted, 20067, "Debit"))
         Assert.Equal(300.0, Amount(posted, 20067, "Credit"))
@@ -310,7 +403,7 @@ Public Class MarketTests
 
         Dim view As fvmarket.frmPurchaseView = program.Open("_formkhareed")
         Assert.Contains(view.MetroGrid1.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells(1).Value) = billId)
-        view.Close()
+        CloseScreen(view)
     End Sub
 
     ' J68: a changed bill soft-deletes its old rows, posts the new ones and logs the difference.
@@ -413,12 +506,13 @@ Public Class MarketTests
                                                        bill.Button3.PerformClick()
                                                    End Sub)
         view.Button1.PerformClick()
-        view.Close()
+        CloseScreen(view)
         Assert.Equal(6.0, CDbl(Rows("SELECT cRate FROM tblaccounts WHERE ID=20071").Rows(0)(0)))
         Assert.Equal("6|120", shown)
     End Sub
 
-    ' J72: goods sold as loaded (bakri) are listed by day and buyer; the amount collected is posted, and a changed amount updates the same entry.
+    ' J72: goods sold as loaded (bakri) are listed by day and buyer; the amount collected is posted,
+    ' and a changed amount updates the same entry.
     <Fact>
     Public Sub LoadedGoodsCollectionIsPostedAndChanged()
         Account(20072, "منیر")
@@ -430,7 +524,7 @@ Public Class MarketTests
             form.C1FlexGridClassic1.Select(1, 8)
             PressChar(form.C1FlexGridClassic1, " "c)
             sale = SaveSale(form)
-            form.Close()
+            CloseScreen(form)
         Finally
             Setting("SaleAsSupply", old)
         End Try
@@ -453,26 +547,8 @@ Public Class MarketTests
         Assert.Equal(1200.0, CDbl(received.Rows(0)("rAmount")))
         Assert.Equal(0, Count("SELECT id FROM tblTransactionAC WHERE Coalesce(IsDeleted,0)=0 AND Type=N'بکری' AND AccID IN (50072,10001) AND Debit=1500"))
         Assert.Equal(1200.0, CDbl(Rows("SELECT Debit FROM tblTransactionAC WHERE Coalesce(IsDeleted,0)=0 AND Type=N'بکری' AND AccID=50072").Rows(0)(0)))
-        bakri.Close()
+        CloseScreen(bakri)
     End Sub
-
-    ''' <summary>Ticks a bill in the commission-return list and pays the return through its detail dialog; returns the return number.</summary>
-    Private Function PayReturn(billId As Integer, Optional seen As List(Of String) = Nothing) As Integer
-        seen = If(seen, New List(Of String))
-        Dim messages = seen
-        Dim form As fvmarket.frmPurchaseCommReturn = program.Open("_formcomisionwapsi")
-        Dim row = form.MetroGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("ID").Value) = billId)
-        ClickCell(form.MetroGrid1, 0, row.Index)
-        Answer(Of fvmarket.frmPurchaseCommReturnDetail)(Sub(detail)
-                                                            Dim answers = AnswerMessages(messages, DialogResult.Yes, DialogResult.OK)
-                                                            detail.Button3.PerformClick()
-                                                            answers.Stop()
-                                                            If detail.Visible Then detail.Close()
-                                                        End Sub)
-        form.Button4.PerformClick()
-        form.Close()
-        Return Val(Rows("SELECT PurchaseComm_rID FROM tblSalePurchaseTran WHERE ID=" & billId).Rows(0)(0).ToString())
-    End Function
 
     ' J74: the commission return of a bill is paid to its seller and the bill is marked as returned.
     <Fact>
@@ -510,7 +586,7 @@ Public Class MarketTests
         Dim answers = AnswerMessages(seen, DialogResult.Yes, DialogResult.OK)
         form.Button3.PerformClick()
         answers.Stop()
-        form.Close()
+        CloseScreen(form)
         Assert.Contains("واپسی کا اندارج نمبر " & returnId, seen.First())
         Assert.Contains("ریکارڈ ڈلیٹ", seen.Last())
 
@@ -518,18 +594,6 @@ Public Class MarketTests
         Assert.Equal(0, Ledger(returnId, "واپسی").Rows.Count)
         Assert.Equal(DBNull.Value, Rows("SELECT PurchaseComm_rID FROM tblSalePurchaseTran WHERE ID=" & billId).Rows(0)(0))
     End Sub
-
-    ''' <summary>The daily report's day totals as its labels show them.</summary>
-    Private Function ReportTotals() As Dictionary(Of String, Double)
-        Dim report As fvmarket.frm_rpt_DailyReport = program.Open("_formeDailyReportFVMarket")
-        Dim totals As New Dictionary(Of String, Double)
-        For Each label As Label In {report.lblnetSale, report.lblNetSaleComm, report.lblCreditSale, report.lblCreditSaleComm, report.lblTotalAmount,
-                                    report.lblpAmt, report.lblbCommAmt, report.bRentAmt, report.Recived}
-            totals(label.Name) = CDbl(label.Text)
-        Next
-        report.Close()
-        Return totals
-    End Function
 
     ' J76: the daily report's totals grow by a cash and a credit sale and by their bill.
     <Fact>
@@ -569,7 +633,261 @@ Public Class MarketTests
                                                          f.Button1.PerformClick()
                                                      End Sub)
         report.Btn5.PerformClick()
-        report.Close()
+        CloseScreen(report)
         Assert.Equal("وسیم|آم 10/200|2100", listed)
+    End Sub
+
+    ' J79: the daily sale summary lists the day's buyers, and ticking one marks it for the agrai
+    ' sheet with a note in the log.
+    <Fact>
+    Public Sub DailySaleSummaryListsAndMarksBuyers()
+        Account(20079, "یوسف")
+        Account(50079, "یونس")
+        MakeSale(20079, 901, {"50079", "10", "200"})
+        Dim form As fvmarket.frm_rpt_DailySaleSummary = program.Open("_formgariees")
+        form.RadioButton2.Checked = True
+        Dim grid = form.C1FlexGridClassic1
+        Dim row = Enumerable.Range(1, grid.Rows - 1).First(Function(r) grid.TextMatrix(r, 0) = "50079")
+        Assert.Equal("100|2100", grid.TextMatrix(row, 3) & "|" & grid.TextMatrix(row, 4))
+        grid.Select(row, 6)
+        PressChar(grid, " "c)
+        CloseScreen(form)
+        Assert.Equal(1, CInt(Rows("SELECT Type2 FROM tblaccounts WHERE ID=50079").Rows(0)(0)))
+        Assert.Equal(1, Count("SELECT id FROM tbltranlog WHERE Type=N'نوٹ' AND AccID=50079 AND PayDesc LIKE N'یونس%'"))
+    End Sub
+
+    ' J80: the agrai print shows the day's buyers with what they bought, and its recovery table
+    ' holds the buyers who owe but bought nothing today, three to a row.
+    <Fact>
+    Public Sub AgraiSheetShowsBuyersAndRecoveryTable()
+        Account(20080, "راشد")
+        Account(50080, "شاہد")
+        Account(50084, "زاہد")
+        db.Voucher("new", Today.AddDays(-1), "ابتدائی رقم", "", New VoucherEntry(0, 50080, "opening", 0, 700), New VoucherEntry(0, 80601, "opening", 700, 0))
+        MakeSale(20080, 901, {"50084", "10", "200"})
+        Dim form As fvmarket.frm_rpt_DailySaleSummary = program.Open("_formgariees")
+        form.RadioButton1.Checked = True
+        form.Button3.PerformClick()
+        CloseScreen(form)
+        Dim printed = Viewed("city_wise_sale_1").Cast(Of DataRowView)().ToDictionary(Function(r) CInt(r("AccID")), Function(r) CDbl(r("SaleAmount")))
+        Assert.Equal(2100.0, printed(50084))
+        Assert.False(printed.ContainsKey(50080))
+        Dim sheet = Rows("SELECT AccId1, PrevBalance1, AccId2, PrevBalance2, AccId3, PrevBalance3 FROM tblsalesummery")
+        Dim cells = sheet.Rows.Cast(Of DataRow)().SelectMany(Function(r) r.ItemArray).Select(Function(v) v.ToString()).ToList()
+        Assert.Equal("700", cells(cells.IndexOf("50080") + 1))
+        Assert.DoesNotContain("50084", cells)
+    End Sub
+
+    ' J81: buyers who took goods in the last month but paid in less are listed with what they bought
+    ' and paid.
+    <Fact>
+    Public Sub NotPaidListShowsBuyersWhoPaidLess()
+        Account(20081, "مجید")
+        Account(50081, "حمید")
+        Account(50082, "سعید")
+        MakeSale(20081, 901, {"50081", "10", "200", "500"}, {"50082", "10", "200", "2100"})
+        Dim form As fvmarket.frmCustomerListNotRecived = program.Open("_form_customernotreceived")
+        Dim listed = form.MetroGrid1.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CInt(r.Cells("AccID").Value), Function(r) r.Cells("SaleAmount").Value & "|" & r.Cells("RecivedAmount").Value & "|" & r.Cells("Percentage").Value)
+        CloseScreen(form)
+        Assert.Equal("2100|500|24", listed(50081))
+        Assert.False(listed.ContainsKey(50082))
+    End Sub
+
+    ' J82: the active vendor list shows the sellers whose goods were sold, with the items and
+    ' quantities.
+    <Fact>
+    Public Sub ActiveVendorListShowsSellersWithTheirItems()
+        Account(20082, "جاوید")
+        Account(50083, "نوید")
+        MakeSale(20082, 901, {"50083", "10", "200"})
+        Dim form As fvmarket.frmActiveVenderList = program.Open("_form_faharist_seasonal")
+        Dim row = form.MetroGrid1.Rows.Cast(Of DataGridViewRow)().FirstOrDefault(Function(r) CInt(r.Cells(0).Value) = 20082)
+        Dim items = row?.Cells(6).Value.ToString()
+        CloseScreen(form)
+        Assert.Equal("آم پیٹی 10", items)
+    End Sub
+
+    ' J17: the main window's alert counts the buyers who took goods this month and paid nothing; a
+    ' buyer who paid part is not counted.
+    <Fact>
+    Public Sub NotPaidAlertCountsBuyersWhoPaidNothing()
+        Account(20017, "قادر")
+        Account(50017, "ناظر")
+        Account(50018, "شاکر")
+        MakeSale(20017, 901, {"50017", "10", "200"})
+        Dim first = Text.RegularExpressions.Regex.Match(NotPaidAlert(), "- (\d+) -")
+        Assert.True(first.Success)
+        MakeSale(20017, 901, {"50018", "5", "200", "100"})
+        MakeSale(20017, 901, {"50018", "5", "200"})
+        Dim second = Text.RegularExpressions.Regex.Match(NotPaidAlert(), "- (\d+) -")
+        Assert.Equal(CInt(first.Groups(1).Value), CInt(second.Groups(1).Value))
+        Account(50019, "ذاکر")
+        MakeSale(20017, 901, {"50019", "5", "200"})
+        Dim third = Text.RegularExpressions.Regex.Match(NotPaidAlert(), "- (\d+) -")
+        Assert.Equal(CInt(first.Groups(1).Value) + 1, CInt(third.Groups(1).Value))
+    End Sub
+
+    ' Rules of a sale: commission per unit from the item (cash and credit rates), rounded up to the
+    ' sale rounding step when posted, and the market fee per unit charged to the buyer.
+    <Fact>
+    Public Sub SaleCommissionIsRoundedAndMarketFeeCharged()
+        Account(20090, "رحیم")
+        Account(50090, "کلیم")
+        Dim oldFee = Setting("sMarketfee", "1")
+        Dim oldRound = Setting("sRoundValue", "25")
+        Dim id As Integer
+        Try
+            Dim form = SaleScreen(20090, 902, {"50090", "7", "100"}, {"00", "5", "100"})
+            ' The fee column left empty is worked out from the item.
+            TypeIn(form.C1FlexGridClassic1, 1, 7, "")
+            TypeIn(form.C1FlexGridClassic1, 2, 7, "")
+            Assert.Equal("770|21", form.C1FlexGridClassic1.TextMatrix(1, 5) & "|" & form.C1FlexGridClassic1.TextMatrix(1, 7))
+            Assert.Equal("540|15", form.C1FlexGridClassic1.TextMatrix(2, 5) & "|" & form.C1FlexGridClassic1.TextMatrix(2, 7))
+            id = SaveSale(form)
+        Finally
+            Setting("sMarketfee", oldFee)
+            Setting("sRoundValue", oldRound)
+        End Try
+
+        Dim posted = Ledger(id, "فروخت")
+        Assert.Equal(796.0, Amount(posted, 50090, "Credit"))
+        Assert.Equal(565.0, Amount(posted, 10001, "Debit"))
+        Assert.Equal(500.0, Amount(posted, 80651, "Debit"))
+        Assert.Equal(700.0, Amount(posted, 80652, "Debit"))
+        Assert.Equal(50.0, Amount(posted, 80653, "Debit"))
+        Assert.Equal(75.0, Amount(posted, 80654, "Debit"))
+        Assert.Equal(36.0, Amount(posted, 80655, "Debit"))
+        Assert.Equal(1, Count("SELECT id FROM tblsaledetails WHERE sKey=" & id & " AND CustomerID=50090 AND CommAmount=75 AND smarketfee=21"))
+    End Sub
+
+    ' Rules of a bill's commission: per item from the item's bill rate when the settings say so,
+    ' or the seller's percentage; either way rounded up to the bill rounding step.
+    <Fact>
+    Public Sub BillCommissionPerItemOrSellerIsRounded()
+        Account(20091, "ساجد")
+        Account(20092, "ماجد")
+        Account(50091, "زاہد")
+        Dim perItem = MakeSale(20091, 902, {"50091", "7", "100"})
+        Dim perSeller = MakeSale(20092, 901, {"50091", "7", "100"})
+        Dim oldType = Setting("gPurchaseCommType", "asItem")
+        Dim oldRound = Setting("pRoundValue", "50")
+        Dim first, second As Integer
+        Try
+            first = NewBill(20091, perItem, Sub(bill) Return)
+            Setting("gPurchaseCommType", "asVender")
+            second = NewBill(20092, perSeller, Sub(bill) bill.TextBox100.Text = "5")
+        Finally
+            Setting("gPurchaseCommType", oldType)
+            Setting("pRoundValue", oldRound)
+        End Try
+
+        Dim head = Rows("SELECT PurchaseCommAmount, TotalPurchaseAmount FROM tblSalePurchaseTran WHERE ID=" & first).Rows(0)
+        Assert.Equal(150.0, CDbl(head("PurchaseCommAmount")))
+        Assert.Equal(550.0, CDbl(head("TotalPurchaseAmount")))
+        Assert.Equal(150.0, Amount(Ledger(first, "خرید"), 80663, "Debit"))
+        Assert.Equal(50.0, CDbl(Rows("SELECT PurchaseCommAmount FROM tblSalePurchaseTran WHERE ID=" & second).Rows(0)(0)))
+    End Sub
+
+    ' The bill screen's own checks: a seller, the billed quantity equal to the quantity sold, and
+    ' the bill total confirmed; each refusal saves nothing.
+    <Fact>
+    Public Sub BillChecksStopTheSave()
+        Account(20093, "عادل")
+        Account(50093, "فاضل")
+        Dim sale = MakeSale(20093, 901, {"50093", "10", "200"})
+        Dim seen As New List(Of String)
+        Dim view As fvmarket.frmPurchaseView = program.Open("_formkhareed")
+        Answer(Of fvmarket.frmPurchaseBillDetails)(Sub(bill)
+                                                       Dim answers = AnswerMessages(seen, DialogResult.OK)
+                                                       bill.Button1.PerformClick()
+                                                       answers.Stop()
+                                                       Answer(Of fvmarket.frmSaleRemainingForBill)(Sub(pick)
+                                                                                                       TickSale(pick, sale)
+                                                                                                       pick.Button1.PerformClick()
+                                                                                                   End Sub)
+                                                       bill.CtlAccountPickerSmall1.id = 20093
+                                                       TypeIn(bill.C1FlexGridClassic1, 1, 2, "12")
+                                                       answers = AnswerMessages(seen, DialogResult.OK)
+                                                       bill.Button1.PerformClick()
+                                                       answers.Stop()
+                                                       TypeIn(bill.C1FlexGridClassic1, 1, 2, "10")
+                                                       answers = AnswerMessages(seen, DialogResult.No)
+                                                       bill.Button1.PerformClick()
+                                                       answers.Stop()
+                                                       bill.Close()
+                                                   End Sub)
+        view.Button1.PerformClick()
+        CloseScreen(view)
+        Assert.Equal(3, seen.Count)
+        Assert.Equal("کھاتہ|زمیندار/بوپاری کا اندراج کریں۔ ", seen(0))
+        Assert.Contains("بل کی تعدا/مقدار فروخت سے زیادہ ہے", seen(1))
+        Assert.Contains("بل کی کل رقم چیک کر لیں۔2000", seen(2))
+        Assert.Equal(0, Count("SELECT ID FROM tblSalePurchaseTran WHERE vID=20093 AND PurchaseStatus='YES'"))
+        Assert.Equal(DBNull.Value, Rows("SELECT PurchaseID FROM tblSalePurchaseTran WHERE ID=" & sale).Rows(0)(0))
+    End Sub
+
+    ' The sale screen's own checks: seller, item, a row with a buyer, and the quantity limit of the
+    ' group.
+    <Fact>
+    Public Sub SaleInputChecksStopTheSave()
+        Account(20094, "انور")
+        Account(50094, "اختر")
+        Dim form As fvmarket.frmDailySale = program.Open("_formsales")
+        Dim seen As New List(Of String)
+        AnswerMessage(DialogResult.OK, seen)
+        form.Button1.PerformClick()
+        form.CtlAccountPickerSmall1.id = 20094
+        AnswerMessage(DialogResult.OK, seen)
+        form.Button1.PerformClick()
+        form.CtlItemPickerSmall1.id = 901
+        ' A seller's code is no buyer: the row loses its code and sells nothing.
+        TypeIn(form.C1FlexGridClassic1, 1, 0, "20094")
+        TypeIn(form.C1FlexGridClassic1, 1, 2, "10")
+        TypeIn(form.C1FlexGridClassic1, 1, 3, "200")
+        Assert.Equal("", form.C1FlexGridClassic1.TextMatrix(1, 0))
+        AnswerMessage(DialogResult.OK, seen)
+        form.Button1.PerformClick()
+        TypeIn(form.C1FlexGridClassic1, 1, 0, "50094")
+        TypeIn(form.C1FlexGridClassic1, 1, 2, "10")
+        Answer(Of fvmarket.frmGroupAndQtyLimit)(Sub(f)
+                                                    f.TextBox1.Text = "15"
+                                                    f.Button1.PerformClick()
+                                                End Sub)
+        form.MetroButton1.PerformClick()
+        AnswerMessage(DialogResult.OK, seen)
+        form.Button1.PerformClick()
+        CloseScreen(form)
+
+        Assert.Equal({"کھاتہ|فروخت کندہ کا اندراج کریں۔ ", "اشیاء|اشیاء کا اندراج کریں ", "رقم|آپ نے کوئی بھی مال فروخت نہیں کیا۔ ", "معلومات درست نہیں|تعداد یا مقدار درست نہیں ہے۔ "}, seen)
+        Assert.Equal(0, Count("SELECT ID FROM tblSalePurchaseTran WHERE vID=20094"))
+    End Sub
+
+    ' "Bill goods" on a new sale opens the bill with that sale on it; the saved bill is the sale's
+    ' next number, and the sale, when loaded again, shows it billed.
+    <Fact>
+    Public Sub SaleWithBillGoodsIsBilledAtOnce()
+        Account(20095, "غفور")
+        Account(50095, "شکور")
+        Dim form = SaleScreen(20095, 901, {"50095", "10", "200"})
+        form.CheckBox1.Checked = True
+        Dim lines As String = Nothing
+        Answer(Of fvmarket.frmPurchaseBillDetails)(Sub(bill)
+                                                       lines = bill.C1FlexGridClassic1.TextMatrix(1, 2) & "|" & bill.TextBox20.Text
+                                                       bill.Button1.PerformClick()
+                                                   End Sub)
+        Dim seen As New List(Of String)
+        Dim answers = AnswerMessages(seen, DialogResult.Yes, DialogResult.OK)
+        form.Button1.PerformClick()
+        answers.Stop()
+        Assert.Equal("10|2,000", lines)
+        Dim numbers = Text.RegularExpressions.Regex.Matches(seen.Last(), "\d+").Cast(Of Text.RegularExpressions.Match)().Select(Function(m) CInt(m.Value)).ToList()
+        Dim sale = numbers(0), billId = numbers(1)
+        Assert.Equal(sale + 1, billId)
+        Assert.Equal(billId, CInt(Rows("SELECT PurchaseID FROM tblSalePurchaseTran WHERE ID=" & sale).Rows(0)(0)))
+        Assert.Equal(2000.0, CDbl(Rows("SELECT PurchaseAmount FROM tblSalePurchaseTran WHERE ID=" & billId & " AND PurchaseStatus='YES' AND vID=20095").Rows(0)(0)))
+
+        PickSale(form, sale, False)
+        Assert.True(form.CheckBox1.Checked)
+        CloseScreen(form)
     End Sub
 End Class

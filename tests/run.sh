@@ -15,7 +15,9 @@ sql=$!
 dotnet stubs/vendorapi/bin/Release/net10.0/vendorapi.dll 14380 "$(mktemp -d)" > /dev/null &
 vendor=$!
 trap 'kill $sql $vendor 2>/dev/null' EXIT
-sleep 2
+for port in 14330 14380; do
+  for i in $(seq 100); do (echo > /dev/tcp/127.0.0.1/$port) 2>/dev/null && break; sleep 0.2; done
+done
 export MONO_IOMAP=all NTLM_USER_FILE="$(pwd)/stubs/sqlserver/ntlm_user.txt"
 passed=0
 failed=0

@@ -1,6 +1,3 @@
-Imports System.Security.Cryptography
-Imports System.Text
-
 ''' <summary>
 ''' TripleDES string cipher: the key text is hashed with MD5 into a 16-byte key; text in, Base64 text out.
 ''' </summary>
@@ -8,17 +5,17 @@ Public Class __3Des
     Private ReadOnly _key As Byte()
 
     Public Sub New(key As String)
-        Using md5 As New MD5CryptoServiceProvider()
-            _key = md5.ComputeHash(Encoding.UTF8.GetBytes(key))
+        Using md5 As New Security.Cryptography.MD5CryptoServiceProvider()
+            _key = md5.ComputeHash(System.Text.Encoding.UTF8.GetBytes(key))
         End Using
     End Sub
 
-    Private Function Provider() As TripleDESCryptoServiceProvider
-        Return New TripleDESCryptoServiceProvider() With {.Key = _key, .Mode = CipherMode.ECB, .Padding = PaddingMode.PKCS7}
+    Private Function Provider() As Security.Cryptography.TripleDESCryptoServiceProvider
+        Return New Security.Cryptography.TripleDESCryptoServiceProvider() With {.Key = _key, .Mode = Security.Cryptography.CipherMode.ECB, .Padding = Security.Cryptography.PaddingMode.PKCS7}
     End Function
 
     Public Function Encrypt(text As String) As String
-        Dim data = Encoding.UTF8.GetBytes(If(text, ""))
+        Dim data = System.Text.Encoding.UTF8.GetBytes(If(text, ""))
         Using des = Provider()
             Return Convert.ToBase64String(des.CreateEncryptor().TransformFinalBlock(data, 0, data.Length))
         End Using
@@ -27,7 +24,7 @@ Public Class __3Des
     Public Function Decrypt(text As String) As String
         Dim data = Convert.FromBase64String(If(text, ""))
         Using des = Provider()
-            Return Encoding.UTF8.GetString(des.CreateDecryptor().TransformFinalBlock(data, 0, data.Length))
+            Return System.Text.Encoding.UTF8.GetString(des.CreateDecryptor().TransformFinalBlock(data, 0, data.Length))
         End Using
     End Function
 End Class

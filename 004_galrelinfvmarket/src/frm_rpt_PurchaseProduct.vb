@@ -14,6 +14,7 @@ Public Class frm_rpt_PurchaseProduct
 
         dtp1.Value = Today.AddDays(-30)
         dtp2.Value = Today
+        CtlItemPickerSmall1.MyParent = Me
         ' The form's caption becomes the on-screen heading and, later, the report title (rTitle).
         Me.MetroLabel1.Text = Me.Text
         Me.Text = Nothing

@@ -58,7 +58,9 @@ Public Class frmAccountsCreate
         Next
 
         If id > 0 Then
-            Dim dv As DataView = _db.SQLtoDataView("SELECT * FROM tblaccounts WHERE ID=" & id, Nothing)
+            Dim cmd As SqlClient.SqlCommand = _db.getConnectionCommand("SELECT * FROM tblaccounts WHERE ID=@1")
+            cmd.Parameters.AddWithValue("@1", id)
+            Dim dv As DataView = _db.SQLtoDataView(cmd)
             If dv.Count > 0 Then
                 TextBox1.Text = dv(0)("ID").ToString
                 ComboBox1.SelectedIndex = ComboBox1.FindStringExact(dv(0)("Type").ToString)
@@ -105,7 +107,9 @@ Public Class frmAccountsCreate
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If btnStatus = "Delete" Then
             ' Accounts have no IsDeleted column: one with live ledger rows is kept.
-            Dim dvTran As DataView = _db.SQLtoDataView("SELECT TOP 1 id FROM tblTransactionAC WHERE AccID=" & id & " AND Coalesce(IsDeleted, 0) = 0", Nothing)
+            Dim cmdTran As SqlClient.SqlCommand = _db.getConnectionCommand("SELECT TOP 1 id FROM tblTransactionAC WHERE AccID=@1 AND Coalesce(IsDeleted, 0) = 0")
+            cmdTran.Parameters.AddWithValue("@1", id)
+            Dim dvTran As DataView = _db.SQLtoDataView(cmdTran)
             If dvTran.Count > 0 Then
                 MetroFramework.MetroMessageBox.Show(Me, "اس کھاتہ میں اندراج موجود ہیں۔ یہ کھاتہ ڈیلیٹ نہیں ہو سکتا", "ڈیلیٹ نہیں", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, True)
                 Exit Sub

@@ -43,18 +43,21 @@ Public Class frmGroupSaleDetails
         RecordFetchTime.Start()
         Dim DateCriteria As String = ""
         If dtp1.Checked = True And dtp2.Checked = False Then
-            DateCriteria = " AND eDate={d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'}"
+            DateCriteria = " AND eDate=@1"
         End If
         If dtp1.Checked = True And dtp2.Checked = True Then
-            DateCriteria = " AND (eDate BETWEEN {d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'} AND {d'" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'})"
+            DateCriteria = " AND (eDate BETWEEN @1 AND @2)"
         End If
 
-        Dim dv As DataView
+        Dim cmd As SqlClient.SqlCommand
         If forReport Then
-            dv = _db.SQLtoDataView("SELECT * FROM QrySaleDetails WHERE 1=1" & DateCriteria, "fvsale_date_to_date")
+            cmd = _db.getConnectionCommand("SELECT * FROM QrySaleDetails WHERE 1=1" & DateCriteria)
         Else
-            dv = _db.SQLtoDataView("SELECT FORMAT(eDate, 'dd/MM/yyyy') as eDate, ID, vID, VenderName, iID, pTitle, Packing, CustomerID, AcTitle, Qty, Rate, CommAmount, TotlaAmount, RecivedAmount, EntryGroup FROM QrySaleDetails WHERE 1=1" & DateCriteria & " ORDER BY ID DESC", Nothing)
+            cmd = _db.getConnectionCommand("SELECT FORMAT(eDate, 'dd/MM/yyyy') as eDate, ID, vID, VenderName, iID, pTitle, Packing, CustomerID, AcTitle, Qty, Rate, CommAmount, TotlaAmount, RecivedAmount, EntryGroup FROM QrySaleDetails WHERE 1=1" & DateCriteria & " ORDER BY ID DESC")
         End If
+        If dtp1.Checked = True Then cmd.Parameters.AddWithValue("@1", dtp1.Value.Date.ToString("yyyy-MM-dd"))
+        If dtp1.Checked = True And dtp2.Checked = True Then cmd.Parameters.AddWithValue("@2", dtp2.Value.Date.ToString("yyyy-MM-dd"))
+        Dim dv As DataView = _db.SQLtoDataView(cmd, If(forReport, "fvsale_date_to_date", Nothing))
         dv.RowFilter = "EntryGroup='" & Trim(ComboBox1.Text).Replace("'", "''") & "'"
         Return dv
     End Function

@@ -7,6 +7,8 @@ Public Class frmPurchaseView
     Dim RecordFetchTime As Stopwatch = New Stopwatch()
     Dim default_sql_record_fetch As String = ""
     Dim sql_record_fetch As String = ""
+    ' The bill or seller number the filter in sql_record_fetch (@3) stands for.
+    Dim record_fetch_id As Double = 0
     Dim FormOpening As Boolean = False
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -47,17 +49,21 @@ Public Class frmPurchaseView
         ' Start alone gives a single day; both checked give an inclusive range; with the start
         ' picker unchecked there is no date filter.
         If dtp1.Checked = True And dtp2.Checked = False Then
-            DateCriteria = " AND tr.eDate={d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'}"
+            DateCriteria = " AND tr.eDate=@1"
         End If
         If dtp1.Checked = True And dtp2.Checked = True Then
-            DateCriteria = " AND (tr.eDate BETWEEN {d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'} AND {d'" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'})"
+            DateCriteria = " AND (tr.eDate BETWEEN @1 AND @2)"
         End If
 
         Dim SQL As String = "SELECT FORMAT(tr.eDate, 'dd/MM/yyyy') as eDate, tr.ID, tr.vID, a.AcTitle, tr.NetSaleVenderName, tr.PurchaseQty, tr.PurchaseAmount, tr.PurchaseCommAmount, tr.TotalPurchaseExpence, tr.TotalPurchaseAmount, tr.PayAmount, tr.pNote" &
                             " FROM tblsalepurchasetran tr INNER JOIN tblaccounts a ON (tr.vID = a.ID)" &
                             " WHERE Coalesce(tr.IsDeleted, 0) = 0 AND tr.PurchaseStatus='YES' AND Coalesce(tr.SaleStatus, '')<>'YES'" & DateCriteria & lastWhere &
                             " ORDER BY tr.ID DESC"
-        Return _db.SQLtoDataView(SQL, Nothing)
+        Dim cmd As SqlClient.SqlCommand = _db.getConnectionCommand(SQL)
+        If dtp1.Checked = True Then cmd.Parameters.AddWithValue("@1", dtp1.Value.Date.ToString("yyyy-MM-dd"))
+        If dtp1.Checked = True And dtp2.Checked = True Then cmd.Parameters.AddWithValue("@2", dtp2.Value.Date.ToString("yyyy-MM-dd"))
+        If Len(lastWhere) > 0 Then cmd.Parameters.AddWithValue("@3", record_fetch_id)
+        Return _db.SQLtoDataView(cmd)
     End Function
 
     Private Sub gridDataShow(ByVal dv As DataView)
@@ -122,9 +128,11 @@ Public Class frmPurchaseView
         If Asc(e.KeyChar) = Keys.Return Then
             ' One filter applies, bill number first, then seller; both blank clears it.
             If Val(MaskedTextBox1.Text) > 0 Then
-                sql_record_fetch = " AND tr.ID=" & Val(MaskedTextBox1.Text)
+                sql_record_fetch = " AND tr.ID=@3"
+                record_fetch_id = Val(MaskedTextBox1.Text)
             ElseIf Val(MaskedTextBox4.Text) > 0 Then
-                sql_record_fetch = " AND tr.vID=" & Val(MaskedTextBox4.Text)
+                sql_record_fetch = " AND tr.vID=@3"
+                record_fetch_id = Val(MaskedTextBox4.Text)
             Else
                 sql_record_fetch = ""
             End If

@@ -6,6 +6,8 @@
 Public Class frm_rpt_PurchaseBillDetails
     Dim RecordFetchTime As Stopwatch = New Stopwatch()
     Dim sql_record_fetch As String = ""
+    ' The bill, item or seller number the filter in sql_record_fetch (@3) stands for.
+    Dim record_fetch_id As Double = 0
     Dim FormOpening As Boolean = False
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -35,16 +37,22 @@ Public Class frm_rpt_PurchaseBillDetails
         RecordFetchTime.Start()
         Dim DateCriteria As String = ""
         If dtp1.Checked = True And dtp2.Checked = False Then
-            DateCriteria = " AND eDate={d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'}"
+            DateCriteria = " AND eDate=@1"
         End If
         If dtp1.Checked = True And dtp2.Checked = True Then
-            DateCriteria = " AND (eDate BETWEEN {d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'} AND {d'" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'})"
+            DateCriteria = " AND (eDate BETWEEN @1 AND @2)"
         End If
 
+        Dim cmd As SqlClient.SqlCommand
         If forReport Then
-            Return _db.SQLtoDataView("SELECT * FROM QryPurchaseDetails WHERE 1=1" & DateCriteria & lastWhere, "fv_QryPurchaseDetails")
+            cmd = _db.getConnectionCommand("SELECT * FROM QryPurchaseDetails WHERE 1=1" & DateCriteria & lastWhere)
+        Else
+            cmd = _db.getConnectionCommand("SELECT FORMAT(eDate, 'dd/MM/yyyy') as eDate, ID, vID, AcTitle, NetSaleVenderName, ItemID, pTitle, Packing, Qty, Rate, Amount FROM QryPurchaseDetails WHERE 1=1" & DateCriteria & lastWhere & " ORDER BY ID DESC")
         End If
-        Return _db.SQLtoDataView("SELECT FORMAT(eDate, 'dd/MM/yyyy') as eDate, ID, vID, AcTitle, NetSaleVenderName, ItemID, pTitle, Packing, Qty, Rate, Amount FROM QryPurchaseDetails WHERE 1=1" & DateCriteria & lastWhere & " ORDER BY ID DESC", Nothing)
+        If dtp1.Checked = True Then cmd.Parameters.AddWithValue("@1", dtp1.Value.Date.ToString("yyyy-MM-dd"))
+        If dtp1.Checked = True And dtp2.Checked = True Then cmd.Parameters.AddWithValue("@2", dtp2.Value.Date.ToString("yyyy-MM-dd"))
+        If Len(lastWhere) > 0 Then cmd.Parameters.AddWithValue("@3", record_fetch_id)
+        Return _db.SQLtoDataView(cmd, If(forReport, "fv_QryPurchaseDetails", Nothing))
     End Function
 
     Private Sub gridDataShow(ByVal dv As DataView)
@@ -101,11 +109,14 @@ Public Class frm_rpt_PurchaseBillDetails
         If Asc(e.KeyChar) = Keys.Return Then
             ' One filter applies, checked in this order: bill, item, seller; all blank clears it.
             If Val(MaskedTextBox1.Text) > 0 Then
-                sql_record_fetch = " AND ID=" & Val(MaskedTextBox1.Text)
+                sql_record_fetch = " AND ID=@3"
+                record_fetch_id = Val(MaskedTextBox1.Text)
             ElseIf Val(MaskedTextBox2.Text) > 0 Then
-                sql_record_fetch = " AND ItemID=" & Val(MaskedTextBox2.Text)
+                sql_record_fetch = " AND ItemID=@3"
+                record_fetch_id = Val(MaskedTextBox2.Text)
             ElseIf Val(MaskedTextBox4.Text) > 0 Then
-                sql_record_fetch = " AND vID=" & Val(MaskedTextBox4.Text)
+                sql_record_fetch = " AND vID=@3"
+                record_fetch_id = Val(MaskedTextBox4.Text)
             Else
                 sql_record_fetch = ""
             End If

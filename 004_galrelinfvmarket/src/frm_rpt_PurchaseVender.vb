@@ -44,10 +44,13 @@ Public Class frm_rpt_PurchaseVender
         ' Invoke runs the whole body on the UI thread, because it reads the form's controls and
         ' opens the report.
         Me.Invoke(Sub()
-                      ' Dates are written as yyyy-MM-dd inside {d'...'} so the filter does not
-                      ' follow the pickers' display or the machine's culture.
-                      Dim exp As String = "vID=" & CLng(Val(CtlAccountPicker1.id)) & " AND (eDate BETWEEN {d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'} AND {d'" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'})"
-                      Dim dv As DataView = _db.SQLtoDataView("SELECT * FROM QryPurchaseDetails WHERE " & exp, "fv_QryPurchaseDetails")
+                      ' Dates are passed as yyyy-MM-dd text so the filter does not follow the
+                      ' pickers' display or the machine's culture.
+                      Dim cmd As SqlClient.SqlCommand = _db.getConnectionCommand("SELECT * FROM QryPurchaseDetails WHERE vID=@1 AND (eDate BETWEEN @2 AND @3)")
+                      cmd.Parameters.AddWithValue("@1", CLng(Val(CtlAccountPicker1.id)))
+                      cmd.Parameters.AddWithValue("@2", dtp1.Value.Date.ToString("yyyy-MM-dd"))
+                      cmd.Parameters.AddWithValue("@3", dtp2.Value.Date.ToString("yyyy-MM-dd"))
+                      Dim dv As DataView = _db.SQLtoDataView(cmd, "fv_QryPurchaseDetails")
 
                       ' Both layouts get the same rows; only the report design differs.
                       Dim rpt As helper.Viewer.Report

@@ -45,10 +45,11 @@ Public Class frm_rpt_SaleProduct
                       Dim _commName As String = helper.common.Common.DefaultRefValue("SalecommText", "")
                       ' Both bounds take the date part only, so the first and last days are included
                       ' whole.
-                      Dim whr As String = "iID=" & CLng(Val(CtlItemPickerSmall1.id))
-                      whr += " AND eDate>='" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'"
-                      whr += " AND eDate<='" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'"
-                      Dim dt As DataTable = _db.SQLtoDataTables("SELECT * FROM QrySaleDetails WHERE " & whr, "fvsale_date_to_date")
+                      Dim cmd As SqlClient.SqlCommand = _db.getConnectionCommand("SELECT * FROM QrySaleDetails WHERE iID=@1 AND eDate>=@2 AND eDate<=@3")
+                      cmd.Parameters.AddWithValue("@1", CLng(Val(CtlItemPickerSmall1.id)))
+                      cmd.Parameters.AddWithValue("@2", dtp1.Value.Date.ToString("yyyy-MM-dd"))
+                      cmd.Parameters.AddWithValue("@3", dtp2.Value.Date.ToString("yyyy-MM-dd"))
+                      Dim dt As DataTable = _db.SQLtoDataView(cmd, "fvsale_date_to_date").Table
 
                       ' The item's sales use the sale-by-date layout, with the item named in the title.
                       Dim _report As New helper.Viewer.Report("fvMarket", MetroLabel1.Text, "sale_date_to_date")

@@ -46,10 +46,11 @@ Public Class frm_rpt_SaleVender
                    Dim _commName As String = helper.common.Common.DefaultRefValue("SalecommText", "")
                    ' Only the date part is kept and written as yyyy-MM-dd, so both ends take in the
                    ' whole day.
-                   Dim whr As String = "vID=" & CLng(Val(CtlAccountPicker1.id))
-                   whr += " AND eDate>='" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'"
-                   whr += " AND eDate<='" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'"
-                   Dim dt As DataTable = _db.SQLtoDataTables("SELECT * FROM QrySaleDetails WHERE " & whr, "fvsale_date_to_date")
+                   Dim cmd As SqlClient.SqlCommand = _db.getConnectionCommand("SELECT * FROM QrySaleDetails WHERE vID=@1 AND eDate>=@2 AND eDate<=@3")
+                   cmd.Parameters.AddWithValue("@1", CLng(Val(CtlAccountPicker1.id)))
+                   cmd.Parameters.AddWithValue("@2", dtp1.Value.Date.ToString("yyyy-MM-dd"))
+                   cmd.Parameters.AddWithValue("@3", dtp2.Value.Date.ToString("yyyy-MM-dd"))
+                   Dim dt As DataTable = _db.SQLtoDataView(cmd, "fvsale_date_to_date").Table
 
                    ' The seller's sales use the sale-by-date layout, with the seller named in the
                    ' title.

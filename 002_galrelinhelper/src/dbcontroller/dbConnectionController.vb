@@ -272,6 +272,36 @@ Public Class dbConnectionController
     Public Function SQLtoDataView(ByVal sql As String, Optional ByVal schema_name As String = Nothing) As DataView
         Return New DataView(SQLtoDataTables(sql, schema_name))
     End Function
+
+    ''' <summary>
+    ''' The same for a SELECT from getConnectionCommand whose values are its parameters.
+    ''' </summary>
+    Public Function SQLtoDataView(ByVal cmd As SqlCommand, Optional ByVal schema_name As String = Nothing) As DataView
+        Dim ds As New DataSet
+        Dim da As New SqlDataAdapter(cmd)
+        Try
+            SelectedDataDB.Open()
+            da.Fill(ds)
+            If Not schema_name = Nothing Then 'for schema
+                If Not Directory.Exists("DataSet") Then
+                    Directory.CreateDirectory("DataSet")
+                End If
+                ds.Tables(0).TableName = schema_name
+                ds.WriteXmlSchema(Common.AppData & "\" & schema_name & ".xml")
+            End If
+        Catch ex As SqlException
+            WriteError(cmd.CommandText)
+            WriteError(ex.ToString())
+        Finally
+            da.Dispose()
+            SelectedDataDB.Close()
+        End Try
+        If ds.Tables.Count > 0 Then
+            Return New DataView(ds.Tables(0))
+        Else
+            Return New DataView(New DataTable)
+        End If
+    End Function
 #End Region
 
 #Region "Command transactions"

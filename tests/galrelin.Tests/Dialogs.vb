@@ -17,6 +17,27 @@ Public Module Dialogs
                     End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Answers the next message boxes one after another with the given buttons and keeps their
+    ''' "caption|text". Stop the returned timer when the click is over, so a box the code did not
+    ''' show is never answered later.
+    ''' </summary>
+    Public Function AnswerMessages(seen As List(Of String), ParamArray results As DialogResult()) As Timer
+        Dim answered As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(f))
+                                   If box Is Nothing Then Return
+                                   answered.Add(box)
+                                   Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                   seen.Add(box.Text & "|" & CStr(text?.GetValue(box)))
+                                   box.DialogResult = results(Math.Min(answered.Count, results.Length) - 1)
+                                   If answered.Count = results.Length Then timer.Stop()
+                               End Sub
+        timer.Start()
+        Return timer
+    End Function
+
     ''' <summary>Closes the next modal window that opens (a report dialog, a message box) and notes its caption.</summary>
     Public Sub CloseEveryDialog(seen As List(Of String))
         AnswerWhere(Function(f) f.Modal, Sub(f)

@@ -105,7 +105,7 @@ Public Class HelperTests
 
         SelectItem(items, row("ID"))
         Answer(Of helper.frmItemCreate)(Sub(f)
-                                            AnswerInTurn(seen, DialogResult.Yes, DialogResult.OK)
+                                            AnswerMessages(seen, DialogResult.Yes, DialogResult.OK)
                                             f.Button1.PerformClick()
                                         End Sub)
         items.Button3.PerformClick()
@@ -216,21 +216,6 @@ Public Class HelperTests
     Private Sub SelectItem(items As helper.frmItem, id As Object)
         Dim row = items.MetroGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) r.Cells(0).Value.ToString() = id.ToString())
         items.MetroGrid1.CurrentCell = row.Cells(1)
-    End Sub
-
-    ''' <summary>Answers the message boxes the code shows one after another, in order.</summary>
-    Private Sub AnswerInTurn(seen As List(Of String), ParamArray results As DialogResult())
-        Dim answered = seen.Count
-        AnswerMessage(results(0), seen)
-        If results.Length = 1 Then Return
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   If seen.Count > answered Then
-                                       timer.Stop()
-                                       AnswerInTurn(seen, results.Skip(1).ToArray())
-                                   End If
-                               End Sub
-        timer.Start()
     End Sub
 
     ''' <summary>

@@ -135,27 +135,6 @@ Public Class MarketTests
         Return listed
     End Function
 
-    ''' <summary>
-    ''' Answers the next message boxes one after another with the given buttons and keeps their
-    ''' "caption|text". Stop the returned timer when the click is over, so a box the code did not
-    ''' show is never answered later.
-    ''' </summary>
-    Private Shared Function AnswerMessages(seen As List(Of String), ParamArray results As DialogResult()) As Timer
-        Dim answered As New HashSet(Of Form)
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm" AndAlso Not answered.Contains(f))
-                                   If box Is Nothing Then Return
-                                   answered.Add(box)
-                                   Dim text = box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                   seen.Add(box.Text & "|" & CStr(text?.GetValue(box)))
-                                   box.DialogResult = results(Math.Min(answered.Count, results.Length) - 1)
-                                   If answered.Count = results.Length Then timer.Stop()
-                               End Sub
-        timer.Start()
-        Return timer
-    End Function
-
     ''' <summary>One sale through the sale screen, which is closed again; returns its entry number.</summary>
     Private Function MakeSale(seller As Integer, item As Integer, ParamArray buyers As String()()) As Integer
         Dim form = SaleScreen(seller, item, buyers)

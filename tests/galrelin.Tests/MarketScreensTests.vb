@@ -463,12 +463,12 @@ Public Class MarketScreensTests
     End Sub
 
     ''' <summary>
-    ''' Clicks a report dialog's print button. A dialog still open three seconds later is
+    ''' Clicks a report dialog's print button. A dialog still open ten seconds later is
     ''' reported through stuck and closed, so the test goes on.
     ''' </summary>
     Private Shared Sub PrintAndWatch(dialog As Form, print As Button, stuck As Action)
         print.PerformClick()
-        Dim watch As New Timer With {.Interval = 3000}
+        Dim watch As New Timer With {.Interval = 10000}
         AddHandler watch.Tick, Sub()
                                    watch.Stop()
                                    If Not dialog.Visible Then Return

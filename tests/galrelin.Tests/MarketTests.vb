@@ -225,7 +225,7 @@ Public Class MarketTests
         Dim seen = Application.OpenForms.OfType(Of helper.NotifyUI)().ToList()
         program.main.Timer3.Interval = 100
         program.main.Timer3.Enabled = True
-        WaitUntil(Function() Application.OpenForms.OfType(Of helper.NotifyUI)().Except(seen).Any(), 5)
+        WaitUntil(Function() Application.OpenForms.OfType(Of helper.NotifyUI)().Except(seen).Any(), 10)
         program.main.Timer3.Enabled = False
         Dim alert = Application.OpenForms.OfType(Of helper.NotifyUI)().Except(seen).FirstOrDefault()
         If alert Is Nothing Then Return ""

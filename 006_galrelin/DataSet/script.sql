@@ -293,6 +293,12 @@ CREATE TABLE tblcoldstock (
     PayDesc NVARCHAR(400) NULL
 )
 GO
+-- The chart's balance (obalance) of every account a ledger row is written to, changed or taken from: debits less credits of its live rows.
+CREATE TRIGGER trgTransactionACBalance ON tblTransactionAC AFTER INSERT, UPDATE, DELETE AS
+UPDATE tblaccounts SET obalance = (SELECT COALESCE(SUM(Debit), 0) - COALESCE(SUM(Credit), 0) FROM tblTransactionAC
+                                   WHERE AccID = tblaccounts.ID AND COALESCE(IsDeleted, 0) = 0)
+WHERE ID IN (SELECT AccID FROM inserted UNION SELECT AccID FROM deleted)
+GO
 -- Accounts with their balance: debits less credits of the live ledger rows (Debit is shown as jama).
 CREATE VIEW QryAccounts AS
 SELECT a.ID, a.AcTitle, a.AcTitleEng, a.Type, a.Type1, a.Type2, a.City, a.Address, a.MobileNo, a.PhoneNo, a.obalance,

@@ -70,10 +70,17 @@ Public Module TSqlTranslator
         "ARITHABORT", "IDENTITY_INSERT", "XACT_ABORT", "DATEFORMAT", "CONCAT_NULL_YIELDS_NULL", "NUMERIC_ROUNDABORT",
         "TRANSACTION", "LANGUAGE", "DATEFIRST"}
 
-    ''' <summary>Turns one T-SQL batch (no GO) into SQLite SQL text (several statements may be separated by ;).</summary>
-    Public Function Translate(sql As String) As String
+    ''' <summary>
+    ''' Turns one T-SQL batch (no GO) into SQLite SQL text (several statements may be separated by ;).
+    ''' columnsOf gives a table's column names (for a trigger's inserted and deleted rows).
+    ''' </summary>
+    Public Function Translate(sql As String, Optional columnsOf As Func(Of String, List(Of String)) = Nothing) As String
         Dim parts As New List(Of String)
-        For Each stmt In SplitStatements(Tokenize(sql))
+        Dim all = Tokenize(sql)
+        Dim f = NextSig(all, -1)
+        ' CREATE TRIGGER stands alone in its batch.
+        If f >= 0 AndAlso all(f).IsWord("CREATE") AndAlso IsWordAt(all, NextSig(all, f), "TRIGGER") Then Return TranslateCreateTrigger(all, f, columnsOf)
+        For Each stmt In SplitStatements(all)
             Dim s = TranslateStatement(stmt)
             If s.Trim() <> "" Then parts.Add(s)
         Next
@@ -945,6 +952,41 @@ Public Module TSqlTranslator
         Dim s = Render(Slice(t, 0, f)) & "CREATE VIEW " & Render(Trimmed(head)) & " AS" & Render(body)
         If replace Then s = "DROP VIEW IF EXISTS " & t(nameAt).Text & ";" & vbLf & s
         Return s
+    End Function
+
+    ''' <summary>
+    ''' CREATE TRIGGER name ON table AFTER|FOR INSERT, UPDATE, DELETE AS statements. SQL Server runs them
+    ''' once per statement with the changed rows in inserted and deleted; SQLite runs a trigger once per
+    ''' row, so each event gets its own trigger, where inserted is the NEW row and deleted the OLD one,
+    ''' each a one-row subquery (an empty one where the event has no such row).
+    ''' </summary>
+    Private Function TranslateCreateTrigger(t As List(Of Tok), f As Integer, columnsOf As Func(Of String, List(Of String))) As String
+        Dim nameAt = NextSig(t, NextSig(t, f))
+        Dim tableAt = NextSig(t, NextSig(t, nameAt))
+        Dim a = tableAt
+        Dim events As New List(Of String)
+        While Not t(a).IsWord("AS")
+            If t(a).IsWord("INSERT", "UPDATE", "DELETE") Then events.Add(t(a).Text.ToUpperInvariant())
+            a = NextSig(t, a)
+        End While
+        Dim columns = columnsOf(t(tableAt).Bare)
+        Dim body = Render(Slice(t, a + 1, t.Count))
+        Dim triggers As New List(Of String)
+        For Each ev In events
+            Dim b = Tokenize(body)
+            For i = b.Count - 1 To 0 Step -1
+                If b(i).IsWord("inserted", "deleted") Then
+                    Dim row = If(b(i).IsWord("inserted"), If(ev = "DELETE", "", "NEW"), If(ev = "INSERT", "", "OLD"))
+                    Dim values = columns.Select(Function(c) If(row = "", "NULL", row & ".[" & c & "]") & " AS [" & c & "]")
+                    b.RemoveAt(i)
+                    b.InsertRange(i, Made("(SELECT " & String.Join(", ", values) & If(row = "", " WHERE 0", "") & ")"))
+                End If
+            Next
+            Dim statements = SplitStatements(b).Select(Function(s) TranslateStatement(s)).Where(Function(s) s.Trim() <> "")
+            triggers.Add("CREATE TRIGGER [" & t(nameAt).Bare & "_" & ev & "] AFTER " & ev & " ON " & t(tableAt).Text &
+                         " FOR EACH ROW BEGIN " & String.Join("; ", statements) & "; END")
+        Next
+        Return String.Join(";" & vbLf, triggers)
     End Function
 
     ''' <summary>

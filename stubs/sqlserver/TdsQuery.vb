@@ -52,7 +52,7 @@ Partial Public Class TdsSession
 
     Private Sub RunSqlite(text As String, params As List(Of KeyValuePair(Of String, Object)), w As TdsWriter, done As Integer)
         Using cmd = conn.CreateCommand()
-            cmd.CommandText = TSqlTranslator.Translate(text)
+            cmd.CommandText = TSqlTranslator.Translate(text, AddressOf ColumnsOf)
             cmd.Transaction = tran
             If params IsNot Nothing Then
                 For Each p In params
@@ -84,6 +84,22 @@ Partial Public Class TdsSession
             End Using
         End Using
     End Sub
+
+    ''' <summary>A table's column names, in order.</summary>
+    Private Function ColumnsOf(table As String) As List(Of String)
+        Dim names As New List(Of String)
+        Using cmd = conn.CreateCommand()
+            cmd.CommandText = "SELECT name FROM pragma_table_info($table)"
+            cmd.Parameters.AddWithValue("$table", table)
+            cmd.Transaction = tran
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    names.Add(r.GetString(0))
+                End While
+            End Using
+        End Using
+        Return names
+    End Function
 
     ''' <summary>A DONE with the rows changed since the last report (INSERT/UPDATE/DELETE counts).</summary>
     Private Shared Sub ReportCount(count As Integer, ByRef lastCount As Integer, w As TdsWriter, done As Integer)

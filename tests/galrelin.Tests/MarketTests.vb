@@ -237,6 +237,15 @@ Public Class MarketTests
         Return Rows("SELECT AccID, Debit, Credit FROM tblTransactionAC WHERE Coalesce(IsDeleted,0)=0 AND DocNo=" & docNo & " AND Type=N'" & type & "' ORDER BY id")
     End Function
 
+    ''' <summary>The balance the chart of accounts shows for an account, and its live ledger rows' debits less credits.</summary>
+    Private Function ChartAndLedger(acc As Integer) As Double()
+        Dim chart As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
+        Assert.True(WaitUntil(Function() chart.MetroGrid1.Rows.Count > 0))
+        Dim shown = CDbl(chart.MetroGrid1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CInt(r.Cells(0).Value) = acc).Cells(5).Value)
+        CloseScreen(chart)
+        Return {shown, CDbl(Rows("SELECT Coalesce(Sum(Debit-Credit),0) FROM tblTransactionAC WHERE Coalesce(IsDeleted,0)=0 AND AccID=" & acc).Rows(0)(0))}
+    End Function
+
     Private Shared Function Amount(ledger As DataTable, acc As Integer, column As String) As Double
         Return ledger.Rows.Cast(Of DataRow)().Where(Function(r) CInt(r("AccID")) = acc).Sum(Function(r) CDbl(r(column)))
     End Function
@@ -306,13 +315,14 @@ Public Class MarketTests
         CloseScreen(form)
     End Sub
 
-    ' J64: a deleted sale leaves no live ledger or detail rows and is logged as deleted.
+    ' J64: a deleted sale leaves no live ledger or detail rows and is logged as deleted; the chart's balance follows the ledger.
     <Fact>
     Public Sub DeletedSaleIsMarkedDeletedAndLogged()
         Account(20065, "ناصر")
         Account(50065, "طاہر")
         Dim form = SaleScreen(20065, 901, {"50065", "10", "200"})
         Dim id = SaveSale(form)
+        Assert.Equal({-2100.0, -2100.0}, ChartAndLedger(50065))
         PickSale(form, id, True)
         Assert.Equal("ڈیلیٹ", form.Button1.Text)
         Dim seen As New List(Of String)
@@ -324,6 +334,7 @@ Public Class MarketTests
         Assert.Equal(0, Count("SELECT id FROM tblsaledetails WHERE Coalesce(IsDeleted,0)=0 AND sKey=" & id))
         Assert.Equal(DBNull.Value, Rows("SELECT SaleStatus FROM tblSalePurchaseTran WHERE ID=" & id).Rows(0)(0))
         Assert.Equal(1, Count("SELECT id FROM tbltranlog WHERE IsDeleted=1 AND DocNo=" & id & " AND AccID=50065 AND OldValue=2100"))
+        Assert.Equal({0.0, 0.0}, ChartAndLedger(50065))
         CloseScreen(form)
     End Sub
 

@@ -54,7 +54,7 @@ Public Class AghraiMultiColumn
             cmd.Parameters.AddWithValue("@t" & c, IIf(mAcTitle(c) Is Nothing, DBNull.Value, mAcTitle(c)))
             cmd.Parameters.AddWithValue("@c" & c, IIf(mCity(c) Is Nothing, DBNull.Value, mCity(c)))
             cmd.Parameters.AddWithValue("@d" & c, IIf(mAddress(c) Is Nothing, DBNull.Value, mAddress(c)))
-            cmd.Parameters.AddWithValue("@p" & c, IIf(mPrevBalance(c) Is Nothing, DBNull.Value, mPrevBalance(c)))
+            cmd.Parameters.AddWithValue("@p" & c, IIf(mPrevBalance(c) Is Nothing, 0, mPrevBalance(c)))
             cmd.Parameters.AddWithValue("@s" & c, IIf(mSaleAmount(c) Is Nothing, DBNull.Value, mSaleAmount(c)))
         Next
         _db.ExecuteConnectionCommand(cmd)

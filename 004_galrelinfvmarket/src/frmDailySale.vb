@@ -723,6 +723,8 @@ Public Class frmDailySale
             If resultQ = DialogResult.Yes Then
                 Dim detele As DoWorkEventHandler = AddressOf LongRunningTaskDelete
                 Common.ShowWaitDialog(Me, detele)
+            Else
+                Button1.Enabled = True
             End If
         ElseIf btnStatus = "Update" Then
             Dim p As Permission = New Permission(Me.Tag, 0)

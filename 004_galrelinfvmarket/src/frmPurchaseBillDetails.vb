@@ -956,6 +956,8 @@ Public Class frmPurchaseBillDetails
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         Obj.NetSaleVenderName = FlexAccountRef.TextMatrix(0, 0)
+        Obj.Note = txtNote.Text
+        Obj.VehicleNumber = TextBox102.Text
 
         ' Checked in order: vendor, quantity, then the sale check with exact quantity match.
         If Val(CtlAccountPickerSmall1.id) <= 0 Then

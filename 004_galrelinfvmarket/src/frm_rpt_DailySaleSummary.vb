@@ -622,9 +622,9 @@ Public Class frm_rpt_DailySaleSummary
 
         Dim prevValue As DataView
         prevValue = New DataView
-        ' In SQL, SUM over a column with no non-null value is NULL, and adding NULL makes
-        ' prevTotal NULL as a whole. ToString of that is empty, so Val returns 0. The total covers
-        ' only the accounts this run wrote into the table.
+        ' Empty slots are saved as 0 (AghraiMultiColumn), so no column sums to NULL; with no rows
+        ' prevTotal is NULL and Val returns 0. The total covers only the accounts this run wrote
+        ' into the table.
         prevValue = _db.SQLtoDataView("SELECT Sum(PrevBalance1)+Sum(PrevBalance2)+Sum(PrevBalance3) AS prevTotal FROM tblsalesummery", Nothing)
         If prevValue.Count > 0 Then TotalPrevBalance = Val(prevValue(0)("prevTotal").ToString)
 

@@ -247,7 +247,7 @@ Partial Public Module fvMarket
         For Each r As PurchaseObject.PurchaseRowItemDetails In obj.Rows
             list.Add(Command("INSERT INTO tblpurchasedetails(ID,pKey,ItemID,Qty,Rate,Amount,eDate) VALUES(@1,@2,@3,@4,@5,@6,@7)",
                              detailId, id, CLng(r.Id), r.Qty, r.Rate, r.Amount, eDate))
-            For Each s As String In Split(r.SaleId, ",")
+            For Each s As String In Split(r.SaleId, ",").Distinct()
                 Dim saleId As Long = CLng(Val(s))
                 If saleId > 0 Then
                     list.Add(Command("INSERT INTO tblpurchasedetails_sl(pdKey,SaleID) VALUES(@1,@2)", detailId, saleId))

@@ -358,9 +358,11 @@ LEFT JOIN (SELECT sl.SaleID, SUM(pd.Qty) AS PurchaseQty, STRING_AGG(CONVERT(NVAR
            GROUP BY sl.SaleID) b ON b.SaleID = s.ID
 WHERE s.SaleStatus = 'YES' AND COALESCE(s.IsDeleted, 0) = 0
 GO
--- The same list for all sellers at once (the full view of frmSaleRemainingForBill).
+-- The same list for all sellers at once (the full view of frmSaleRemainingForBill, which leaves out the rows whose
+-- PurchaseQty is SaleQty*2): a sale billed in full answers SaleQty*2 there, any other its billed quantity.
 CREATE VIEW QrySaleRemainingBillsCombine AS
-SELECT eDate, SaleId, VenderId, VenderName, ItemId, ItemName, Amount, SaleQty, PurchaseQty, RemainingQty, PurchaseIds
+SELECT eDate, SaleId, VenderId, VenderName, ItemId, ItemName, Amount, SaleQty,
+       CASE WHEN PurchaseQty >= SaleQty THEN SaleQty * 2 ELSE PurchaseQty END AS PurchaseQty, RemainingQty, PurchaseIds
 FROM QrySaleRemainingBills
 GO
 -- Fixed accounts: cash, the opening-balance contra account and the accounts the settings default to.

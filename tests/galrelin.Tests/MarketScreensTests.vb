@@ -55,6 +55,29 @@ Public Class MarketScreensTests
         CloseScreen(view)
     End Sub
 
+    ' J66's full view: "sales not yet billed" lists a sale until its whole quantity is on bills.
+    <Fact>
+    Public Sub FullViewListsSalesUntilBilledInFull()
+        Account(20168, "ثاقب")
+        Account(50168, "عاقب")
+        Dim billed = NewSale(20168, 50168, 10, 200)
+        NewBill(20168, billed)
+        Dim part = NewSale(20168, 50168, 10, 200)
+        Exec("UPDATE tblpurchasedetails SET Qty=4 WHERE pKey=@1", NewBill(20168, part))
+        Dim unbilled = NewSale(20168, 50168, 10, 200)
+        Dim view As fvmarket.frmPurchaseView = program.Open("_formkhareed")
+        Dim listed As Dictionary(Of Integer, String) = Nothing
+        Answer(Of fvmarket.frmSaleRemainingForBill)(Sub(pick)
+                                                       listed = pick.MetroGrid1.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CInt(r.Cells("SaleId").Value), Function(r) r.Cells("PurchaseQty").Value.ToString())
+                                                       pick.Close()
+                                                   End Sub)
+        view.Button6.PerformClick()
+        CloseScreen(view)
+        Assert.False(listed.ContainsKey(billed))
+        Assert.Equal("4", listed(part))
+        Assert.Equal("", listed(unbilled))
+    End Sub
+
     ' J67's payment dialog: with "ask payment on save" on, the bill amount is shown, letters are
     ' refused, and the amount paid is kept on the bill and paid out of cash.
     <Fact>

@@ -325,6 +325,10 @@ Public Class MarketTests
         Assert.Equal({-2100.0, -2100.0}, ChartAndLedger(50065))
         PickSale(form, id, True)
         Assert.Equal("ڈیلیٹ", form.Button1.Text)
+        ' "No" keeps the sale and the button.
+        AnswerMessage(DialogResult.No)
+        form.Button1.PerformClick()
+        Assert.True(form.Button1.Enabled)
         Dim seen As New List(Of String)
         AnswerMessage(DialogResult.Yes, seen)
         form.Button1.PerformClick()
@@ -369,18 +373,21 @@ Public Class MarketTests
                                               bill.TextBox100.Text = "5"
                                               bill.TextBox103.Text = "150"
                                               bill.TextBox105.Text = "50"
+                                              bill.txtNote.Text = "دوسری گاڑی"
+                                              bill.TextBox102.Text = "LHR-123"
                                           End Sub, untick:=other)
         Assert.Equal("10|2,000", shown)
         Assert.True(billId > 0)
 
-        Dim head = Rows("SELECT vID, PurchaseStatus, PurchaseAmount, PurchaseCommAmount, TotalPurchaseExpence, TotalPurchaseAmount FROM tblSalePurchaseTran WHERE ID=" & billId).Rows(0)
+        Dim head = Rows("SELECT vID, PurchaseStatus, PurchaseAmount, PurchaseCommAmount, TotalPurchaseExpence, TotalPurchaseAmount, pNote FROM tblSalePurchaseTran WHERE ID=" & billId).Rows(0)
         Assert.Equal("YES", head("PurchaseStatus"))
+        Assert.Equal("دوسری گاڑی", head("pNote"))
         Assert.Equal(2000.0, CDbl(head("PurchaseAmount")))
         Assert.Equal(100.0, CDbl(head("PurchaseCommAmount")))
         Assert.Equal(200.0, CDbl(head("TotalPurchaseExpence")))
         Assert.Equal(1700.0, CDbl(head("TotalPurchaseAmount")))
         Assert.Equal(1, Count("SELECT pd.ID FROM tblpurchasedetails pd INNER JOIN tblpurchasedetails_sl sl ON sl.pdKey=pd.ID WHERE pd.pKey=" & billId & " AND pd.ItemID=901 AND pd.Qty=10 AND pd.Amount=2000 AND sl.SaleID=" & sale))
-        Assert.Equal(1, Count("SELECT id FROM tblpurchaseexpence WHERE PurchaseID=" & billId & " AND VehicleRent=150 AND AccountantFee=50"))
+        Assert.Equal(1, Count("SELECT id FROM tblpurchaseexpence WHERE PurchaseID=" & billId & " AND VehicleRent=150 AND AccountantFee=50 AND VehicleNumber='LHR-123'"))
         ' The sale ticked and unticked first is not on the bill.
         Assert.Equal(DBNull.Value, Rows("SELECT PurchaseID FROM tblSalePurchaseTran WHERE ID=" & other).Rows(0)(0))
         Dim posted = Ledger(billId, "خرید")
@@ -394,6 +401,19 @@ Public Class MarketTests
         Dim view As fvmarket.frmPurchaseView = program.Open("_formkhareed")
         Assert.Contains(view.MetroGrid1.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells(1).Value) = billId)
         CloseScreen(view)
+    End Sub
+
+    ' J67: a bill line covering two buyers' rows at one rate links the sale once, so it is billed once.
+    <Fact>
+    Public Sub BillLineOfTwoBuyersAtOneRateBillsTheSaleOnce()
+        Account(20073, "عارف")
+        Account(50073, "آصف")
+        Account(50078, "واصف")
+        Dim sale = MakeSale(20073, 901, {"50073", "10", "200"}, {"50078", "14", "200"})
+        Dim billId = NewBill(20073, sale, Sub(bill) Return)
+        Assert.True(billId > 0)
+        Assert.Equal(1, Count("SELECT sl.id FROM tblpurchasedetails_sl sl INNER JOIN tblpurchasedetails pd ON pd.ID=sl.pdKey WHERE pd.pKey=" & billId & " AND sl.SaleID=" & sale))
+        Assert.Equal(0.0, CDbl(Rows("SELECT RemainingQty FROM QrySaleRemainingBills WHERE SaleId=" & sale).Rows(0)(0)))
     End Sub
 
     ' J68: a changed bill soft-deletes its old rows, posts the new ones and logs the difference.
@@ -666,6 +686,26 @@ Public Class MarketTests
         Dim cells = sheet.Rows.Cast(Of DataRow)().SelectMany(Function(r) r.ItemArray).Select(Function(v) v.ToString()).ToList()
         Assert.Equal("700", cells(cells.IndexOf("50080") + 1))
         Assert.DoesNotContain("50084", cells)
+    End Sub
+
+    ' J80's one-column sheet: the total owed printed with it is the sum of the balances on the sheet.
+    <Fact>
+    Public Sub OneColumnAgraiSheetTotalsTheBalances()
+        Account(50085, "ناظم")
+        db.Voucher("new", Today.AddDays(-1), "ابتدائی رقم", "", New VoucherEntry(0, 50085, "opening", 0, 710), New VoucherEntry(0, 80601, "opening", 710, 0))
+        Dim form As fvmarket.frm_rpt_DailySaleSummary = program.Open("_formgariees")
+        form.CheckBox10.Checked = True
+        Try
+            form.Button3.PerformClick()
+            Dim view = program.main.MdiChildren.OfType(Of helper.Viewer.ReportView)().Single()
+            Dim printed = Controls(view).OfType(Of ListBox)().Single().Items.Cast(Of String)().Single(Function(l) l.StartsWith("PrevBalance: "))
+            view.Close()
+            Assert.Equal(1, Count("SELECT id FROM tblsalesummery WHERE AccId1=50085 AND PrevBalance1=710"))
+            Assert.Equal("PrevBalance: " & CDbl(Rows("SELECT Sum(PrevBalance1) FROM tblsalesummery").Rows(0)(0)), printed)
+        Finally
+            form.CheckBox10.Checked = False
+            CloseScreen(form)
+        End Try
     End Sub
 
     ' J81: buyers who took goods in the last month but paid in less are listed with what they bought

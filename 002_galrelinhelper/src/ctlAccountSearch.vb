@@ -45,7 +45,7 @@ Public Class ctlAccountSearch
         Me.Visible = False
     End Sub
     Private Sub MetroGrid1_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles MetroGrid1.CellFormatting
-        If e.ColumnIndex = 10 Then
+        If e.ColumnIndex = 3 Then
             If e.Value IsNot Nothing Then
                 Dim s As Integer = Val(e.Value.ToString)
                 If s > 0 Then
@@ -140,15 +140,15 @@ Public Class ctlAccountSearch
             Flexgrid.TextMatrix(Flexgrid.Row, 1) = MetroGrid1.Rows(RowIndex).Cells(1).Value
             If oType1 > 0 Then 'opening
                 Dim ttype1 As String = ""
-                If IsDBNull(MetroGrid1.Rows(RowIndex).Cells(10).Value) = False Then
-                    If Val(MetroGrid1.Rows(RowIndex).Cells(10).Value) > 0 Then
+                If IsDBNull(MetroGrid1.Rows(RowIndex).Cells(3).Value) = False Then
+                    If Val(MetroGrid1.Rows(RowIndex).Cells(3).Value) > 0 Then
                         ttype1 = "جمع"
                     Else
                         ttype1 = "بنام"
                     End If
                 End If
-                Flexgrid.TextMatrix(Flexgrid.Row, 2) = ttype1 & MetroGrid1.Rows(RowIndex).Cells(10).Value
-                Flexgrid.TextMatrix(Flexgrid.Row, 5) = MetroGrid1.Rows(RowIndex).Cells(10).Value
+                Flexgrid.TextMatrix(Flexgrid.Row, 2) = ttype1 & MetroGrid1.Rows(RowIndex).Cells(3).Value
+                Flexgrid.TextMatrix(Flexgrid.Row, 5) = MetroGrid1.Rows(RowIndex).Cells(3).Value
             End If
 
             Me.Visible = False : Flexgrid.Focus()

@@ -106,9 +106,10 @@ Public Class frmAccountsCreate
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If btnStatus = "Delete" Then
-            ' Accounts have no IsDeleted column: one with live ledger rows is kept.
-            Dim cmdTran As SqlClient.SqlCommand = _db.getConnectionCommand("SELECT TOP 1 id FROM tblTransactionAC WHERE AccID=@1 AND Coalesce(IsDeleted, 0) = 0")
+            ' Accounts have no IsDeleted column: one with live ledger rows, other than its rename rows, is kept.
+            Dim cmdTran As SqlClient.SqlCommand = _db.getConnectionCommand("SELECT TOP 1 id FROM tblTransactionAC WHERE AccID=@1 AND Coalesce(IsDeleted, 0) = 0 AND Type<>@2")
             cmdTran.Parameters.AddWithValue("@1", id)
+            cmdTran.Parameters.AddWithValue("@2", "نام تبدیلی")
             Dim dvTran As DataView = _db.SQLtoDataView(cmdTran)
             If dvTran.Count > 0 Then
                 MetroFramework.MetroMessageBox.Show(Me, "اس کھاتہ میں اندراج موجود ہیں۔ یہ کھاتہ ڈیلیٹ نہیں ہو سکتا", "ڈیلیٹ نہیں", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, True)

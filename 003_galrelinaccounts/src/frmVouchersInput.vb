@@ -383,7 +383,7 @@ Public Class frmVouchersInput
             ' The message assumes the two rows get consecutive numbers: the returned value for the
             ' first account and the next number for the second. The returned DialogResult is
             ' converted to Boolean, so any non-zero result, OK included, closes the form.
-            If MetroMessageBox.Show(Me, CtlAccountPicker1.account_name + " کے کھاتہ کا اندراج نمبر " + LastRowInserted.ToString + vbLf + CtlAccountPicker2.account_name + " کا اندراج نمبر " + (LastRowInserted + 1).ToString, "محفوظ ہو چکا ہے۔ اندراج نمبر نوٹ کر لیں", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, True) Then
+            If MetroMessageBox.Show(Me, CtlAccountPicker2.account_name + " کے کھاتہ کا اندراج نمبر " + LastRowInserted.ToString + vbLf + CtlAccountPicker1.account_name + " کا اندراج نمبر " + (LastRowInserted + 1).ToString, "محفوظ ہو چکا ہے۔ اندراج نمبر نوٹ کر لیں", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, True) Then
                 SaveStatusForReopenForm = True
                 Me.DialogResult = DialogResult.OK
                 Me.Close()

@@ -437,7 +437,6 @@ INSERT INTO users_permission ([user], [key], [value]) VALUES
 (1, N'_frmGeneralVoucher', N'AAAAA'),
 (1, N'_frmExpenceVoucher', N'AAAAA'),
 (1, N'_frmWagesVoucher', N'AAAAA'),
-(1, N'_frmWagesVouchers', N'AAAAA'),
 (1, N'_frmCrDrNoteVoucher', N'AAAAA'),
 (1, N'_frmChartOfTrans', N'AAAAA'),
 (1, N'_foritemss', N'AAAAA'),

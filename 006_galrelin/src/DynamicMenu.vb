@@ -609,7 +609,7 @@ Public Class DynamicMenu
         ' gives 6. A value beyond the Integer range throws OverflowException.
         Dim accId As Integer = CInt(Val(DefaultRefValue("Wages_account", "")))
 
-        _frmWagesVouchers.Tag = "_frmWagesVouchers"
+        _frmWagesVouchers.Tag = "_frmWagesVoucher"
         _frmWagesVouchers.Text = text
         _frmWagesVouchers.MdiParent = _mdi
 

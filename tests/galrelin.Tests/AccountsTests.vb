@@ -71,15 +71,17 @@ Public Class AccountsTests
         ' A rename leaves the old name in the ledger for the renamed-accounts list.
         Assert.Equal(1, Rows("SELECT id FROM tblTransactionAC WHERE AccID=" & aslam & " AND PayDesc=N'پرانا نام اسلم'").Rows.Count)
 
-        SelectRow(form.MetroGrid1, akram)
+        ' The old-name row is no entry: the renamed account can still be deleted.
+        SelectRow(form.MetroGrid1, aslam)
         Answer(Of accounts.frmAccountsCreate)(
             Sub(f)
                 AnswerMessage(DialogResult.OK, seen)
                 f.Button1.PerformClick()
+                If f.Visible Then f.Button3.PerformClick()
             End Sub)
         form.Button3.PerformClick()
-        Assert.Equal(0, Rows("SELECT ID FROM tblaccounts WHERE ID=" & akram).Rows.Count)
-        Assert.DoesNotContain(form.MetroGrid1.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells(0).Value) = akram)
+        Assert.Equal(0, Rows("SELECT ID FROM tblaccounts WHERE ID=" & aslam).Rows.Count)
+        Assert.DoesNotContain(form.MetroGrid1.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells(0).Value) = aslam)
         CloseScreen(form)
     End Sub
 
@@ -93,7 +95,7 @@ Public Class AccountsTests
         db.VoucherSingelEntry("new", Today, "نام تبدیلی", "", New VoucherEntry(0, 10001, "پرانا نام خزانہ", 0, 0))
         Answer(Of accounts.frmAccountsListPrint)(Sub(f) f.Button2.PerformClick())
         form.Button4.PerformClick()
-        Assert.Equal(Rows("SELECT ID FROM tblTransactionAC WHERE PayDesc LIKE N'پرانا نام%'").Rows.Count, ReportRows("accounts_namechange"))
+        Assert.Equal(Rows("SELECT t.ID FROM tblTransactionAC t JOIN tblaccounts a ON a.ID=t.AccID WHERE t.PayDesc LIKE N'پرانا نام%'").Rows.Count, ReportRows("accounts_namechange"))
         CloseScreen(form)
     End Sub
 
@@ -193,6 +195,30 @@ Public Class AccountsTests
         Assert.Equal({400.0, 10001, 400}, {CDbl(received.Rows.Cast(Of DataRow)().Single()("Debit")), CDbl(received.Rows(0)("AccID")), CDbl(received.Rows(0)("CashDebit"))})
     End Sub
 
+    ' J42's pop-up: a buyer picked with "..." brings its balance into the row, so a receipt within it is taken.
+    <Fact>
+    Public Sub BulkReceiptTakesTheBalanceOfABuyerPickedInThePopUp()
+        NewAccount(50044, "ساجد", "خرید کنندہ")
+        db.Voucher("new", Today, "ابتدائی رقم", "", New VoucherEntry(0, 50044, "ابتدائی رقم", 0, 900), New VoucherEntry(0, 80601, "ابتدائی رقم", 900, 0))
+        Dim form As accounts.frmMultiTran_Recived = program.Open("_form_wasooli")
+        Dim grid = form.C1FlexGridClassic1
+        grid.Select(1, 0)
+        form.GetType().GetMethod("C1FlexGridClassic1_CellButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {grid, New C1.Win.C1FlexGrid.RowColEventArgs(1, 0)})
+        Dim pick = Controls(form).OfType(Of helper.ctlAccountSearch)().Single()
+        pick.TextBox1.Text = "50044"
+        PressChar(pick.TextBox1, ChrW(13))
+        pick.MetroGrid1.CurrentCell = pick.MetroGrid1.Rows(0).Cells(0)
+        Press(pick.MetroGrid1, Keys.Enter)
+        Assert.Equal({"50044", "ساجد"}, {grid.TextMatrix(1, 0), grid.TextMatrix(1, 1)})
+        Dim seen As New List(Of String)
+        Dim refusal = AnswerMessages(seen, DialogResult.OK)
+        TypeCell(grid, 1, 4, "400")
+        refusal.Stop()
+        Assert.Empty(seen)
+        Assert.Equal("400", grid.TextMatrix(1, 4))
+        CloseScreen(form)
+    End Sub
+
     ' J43-J47: a voucher of each kind posts two cross-linked rows of its type, dated today.
     <Theory>
     <InlineData("_frmRecivedVoucher", "وصولی", 10001, 50043, 500.0, 0.0, 500.0, 0.0)>
@@ -225,7 +251,8 @@ Public Class AccountsTests
         Assert.Equal(posted("ID"), posted("BackNo"))
         Assert.Equal({debit2, credit2, debit1, credit1}, {CDbl(posted("Debit")), CDbl(posted("Credit")), CDbl(posted("Debit1")), CDbl(posted("Credit1"))})
         Assert.Equal(Today, CDate(posted("eDate")))
-        Assert.Contains("اندراج نمبر " & CStr(posted("ID")), seen.Single())
+        ' The message gives each account its own entry number.
+        Assert.Contains(Rows("SELECT AcTitle FROM tblaccounts WHERE ID=" & second).Rows(0)(0) & " کے کھاتہ کا اندراج نمبر " & CStr(posted("ID")), seen.Single())
         Assert.Contains(form.DataGridView1.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("tid").Value) = CStr(posted("ID")))
         CloseScreen(form)
     End Sub

@@ -20,6 +20,8 @@ Public Class HelperTests
         Dim rows = ViewerRows(view)
         Assert.Equal(chart.MetroGrid1.Rows.Count, rows.Count)
         Assert.Contains(rows, Function(r) r.Cells(0).Value.ToString() = "10001")
+        ' The letterhead: the firm's details drawn over icons\report_header.jpg, saved under AppData.
+        Assert.True(IO.File.Exists(IO.Path.Combine(Common.AppData, "header.jpg")))
         view.Close()
         chart.Close()
     End Sub
@@ -117,7 +119,7 @@ Public Class HelperTests
 
     ' Rules: a menu routine opens its screen, and each button uses its right, exactly when the
     ' user's own users_permission letter is "A" ("B" and "C" refuse, another user's row counts
-    ' for nothing), with one refusal per path; the admin has every right whatever its rows say.
+    ' for nothing), with one refusal per path; the admin's rights are its own rows, as any user's.
     <Fact>
     Public Sub ScreensOpenExactlyWhenUsersPermissionGrants()
         Dim item = db.getConnectionCommand("INSERT INTO tblproducts(ID, pTitle) VALUES(900, N'آلو')")
@@ -137,15 +139,28 @@ Public Class HelperTests
                           items.Close()
                       End Sub)
 
-        Grant("1", "_foritemss", "CCCCC")
+        Grant("1", "_foritemss", "ACAAA")
         Try
             Assert.Empty(DialogsOf(Sub() program.Open("_foritemss")))
             Dim items = Application.OpenForms.OfType(Of helper.frmItem)().Single()
-            Assert.Equal({"نئی اشیاء"}, DialogsOf(Sub() items.Button1.PerformClick()))
+            Assert.Equal({"اجازت نہیں"}, DialogsOf(Sub() items.Button1.PerformClick()))
             items.Close()
         Finally
             Grant("1", "_foritemss", "AAAAA")
         End Try
+    End Sub
+
+    ' The wages vouchers check their buttons under their menu routine, where the users screen keeps
+    ' their rights: a user given them may start a new wages voucher.
+    <Fact>
+    Public Sub WagesVoucherRightsAreTheMenuRoutines()
+        Dim clerk = AddUser("wagesclerk")
+        Grant(clerk, "_frmWagesVoucher", "AAAAA")
+        AsUser(clerk, Sub()
+                          Dim form As accounts.frmVouchers = program.Open("_frmWagesVoucher")
+                          Assert.Equal({"تنخواہ-نئی رسید"}, DialogsOf(Sub() form.Button8.PerformClick()))
+                          form.Close()
+                      End Sub)
     End Sub
 
     ''' <summary>Opens the chart's print dialog, picks the whole list and returns the viewer it opens.</summary>

@@ -130,9 +130,9 @@ Public Class Report
     ''' drawing succeeded.
     ''' </summary>
     Private Function GenerateHeader() As String
-        Dim outputFileName As String = common.Common.AppData & "\header.jpg"
+        Dim outputFileName As String = common.Common.AppData & "/header.jpg"
         Try
-            Dim Image As Bitmap = System.Drawing.Image.FromFile("icons\report_header.jpg")
+            Dim Image As Bitmap = System.Drawing.Image.FromFile("icons/report_header.jpg")
             Dim obj As New Bitmap(Image.Width, Image.Height)
             ' Draw the new text onto the background image
             Dim grap_obj As Graphics = Graphics.FromImage(obj)

@@ -17,10 +17,6 @@ Public Class Permission
         AEDelete_ = 3
     End Enum
 
-    ' Admin (the database user named "admin", as frm_User recognises it) has every right while
-    ' checking the current user.
-    Private admin As Boolean = False
-
     ' ref is taken as Object (callers pass a form's Tag), so that a flag picks one of these
     ' overloads instead of narrowing into the user id.
     Sub New(ByVal ref As Object, ByVal level As enumPermissionLevel.enumPermissionLevel)
@@ -32,7 +28,6 @@ Public Class Permission
 
     Sub New(ByVal ref As Object, Optional user As Integer = 0)
         ' A user of zero or less falls back to the id of the currently selected database user.
-        If user <= 0 Then admin = (Common._selected_db_user.username = "admin")
         user = IIf(user > 0, user, Common._selected_db_user.id)
 
         _ref = ref
@@ -52,7 +47,6 @@ Public Class Permission
     ''' grants; "C" or anything else denies. For example, "AACCA" allows open, new and list.
     ''' </summary>
     Private Function getValue(index As Integer) As Boolean
-        If admin Then Return True
         If Len(value) > 0 Then
             Return IIf(value.Chars(index) = "C", False, IIf(value.Chars(index) = "A", True, False))
         End If

@@ -45,7 +45,7 @@ Public Module Common
     Public ReadOnly AppData As String =
         Environment.GetFolderPath(
             Environment.SpecialFolder.ApplicationData
-            ) & "\Galrelin"
+            ) & "/Galrelin"
     Public WebViewTempDataFolder As String = Nothing
 
     Public BaseApplicationURL As String = UrlSetting("BaseApplicationURL", "https://galrelin.example")

@@ -140,6 +140,7 @@ Public Class MDIParent
         '_______________________________________________
         Timer3.Enabled = IIf(Val(helper.common.Common.DefaultRefValue("NotProperRecovery", "")) = 1, True, False)
         Timer6.Enabled = IIf(Val(helper.common.Common.DefaultRefValue("PaymentDateReminder", "")) = 1, True, False)
+        Timer4.Enabled = True
         ' Timer7 is off in the designer and turns itself off on its first tick, so its check runs
         ' once, 500 ms after load.
         Timer7.Enabled = True

@@ -281,6 +281,38 @@ Public Class ProgramScreensTests
                                                    End Sub)
         home.MetroButton16.PerformClick()
         Assert.Equal("فروخت بمطابق" & Environment.NewLine & "تاریخ", title)
+
+        ' The general firm (type "default") has tiles of its own.
+        Dim market_type = selected_firm.type
+        selected_firm.type = "default"
+        Dim general As New HomeScreen With {.MdiParent = program.main}
+        Try
+            general.Show()
+            Assert.True(WaitUntil(Function() general.MetroButton10.Enabled))
+            Assert.Equal("لدان" & Environment.NewLine & "خرید", general.MetroButton10.Text)
+            general.MetroButton10.PerformClick()
+            CloseScreen(program.main.MdiChildren.OfType(Of inventory.frm_Purchase)().Single())
+        Finally
+            selected_firm.type = market_type
+            general.Close()
+        End Try
+    End Sub
+
+    ' J09: with the firm's last server backup more than a day old, the main window asks for a backup.
+    <Fact>
+    Public Sub BackupReminderGivesTheDaysSinceTheLastBackup()
+        Dim seen = Application.OpenForms.OfType(Of helper.NotifyUI)().ToList()
+        Dim days = last_backup_days_count
+        last_backup_days_count = 5
+        program.main.Timer4.Interval = 100
+        Try
+            Assert.True(WaitUntil(Function() Application.OpenForms.OfType(Of helper.NotifyUI)().Except(seen).Any(), 10))
+            Dim alert = Application.OpenForms.OfType(Of helper.NotifyUI)().Except(seen).First()
+            Assert.StartsWith("آخری دفعہ بیک اپ 5 دن پہلے لیا۔", alert.Title.Text)
+            alert.Close()
+        Finally
+            last_backup_days_count = days
+        End Try
     End Sub
 
     ' J14: the contacts item on the status bar lists the fee payments made, with a close box.

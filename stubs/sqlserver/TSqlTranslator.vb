@@ -74,7 +74,7 @@ Public Module TSqlTranslator
     ''' Turns one T-SQL batch (no GO) into SQLite SQL text (several statements may be separated by ;).
     ''' columnsOf gives a table's column names (for a trigger's inserted and deleted rows).
     ''' </summary>
-    Public Function Translate(sql As String, Optional columnsOf As Func(Of String, List(Of String)) = Nothing) As String
+    Public Function Translate(sql As String, columnsOf As Func(Of String, List(Of String))) As String
         Dim parts As New List(Of String)
         Dim all = Tokenize(sql)
         Dim f = NextSig(all, -1)

@@ -117,7 +117,11 @@ Public Class frmAccountsCreate
             End If
             Dim cmdDelete As SqlClient.SqlCommand = _db.getConnectionCommand("DELETE FROM tblaccounts WHERE ID=@1")
             cmdDelete.Parameters.AddWithValue("@1", id)
-            If _db.ExecuteConnectionCommand(cmdDelete) Then
+            ' Its rename rows go with it, so a later account given this number starts with none.
+            Dim cmdDeleteRenames As SqlClient.SqlCommand = _db.getConnectionCommand("DELETE FROM tblTransactionAC WHERE AccID=@1 AND Type=@2")
+            cmdDeleteRenames.Parameters.AddWithValue("@1", id)
+            cmdDeleteRenames.Parameters.AddWithValue("@2", "نام تبدیلی")
+            If _db.ExecuteConnectionCommand(New List(Of SqlClient.SqlCommand) From {cmdDeleteRenames, cmdDelete}) Then
                 MetroFramework.MetroMessageBox.Show(Me, "کھاتہ نمبر " & id & " " & TextBox2.Text, "ڈیلیٹ ہو چکا ہے", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, True)
                 Me.DialogResult = DialogResult.OK
                 Me.Close()

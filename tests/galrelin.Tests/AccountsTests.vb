@@ -81,6 +81,8 @@ Public Class AccountsTests
             End Sub)
         form.Button3.PerformClick()
         Assert.Equal(0, Rows("SELECT ID FROM tblaccounts WHERE ID=" & aslam).Rows.Count)
+        ' Its rename row went with it: a later account given this number starts with no ledger rows.
+        Assert.Equal(0, Rows("SELECT id FROM tblTransactionAC WHERE AccID=" & aslam).Rows.Count)
         Assert.DoesNotContain(form.MetroGrid1.Rows.Cast(Of DataGridViewRow)(), Function(r) CInt(r.Cells(0).Value) = aslam)
         CloseScreen(form)
     End Sub

@@ -37,6 +37,8 @@ Public Class updateAccountBalance
             newDB.close()
         Catch ex As Exception
             msglog(ex.Message, "Threed tbl Update Error ")
+        Finally
+            newDB.close()
         End Try
         Dim dv As New DataView
         ' The LEFT JOIN keeps accounts that have no transactions, and IFNULL gives them a balance
@@ -63,6 +65,8 @@ Public Class updateAccountBalance
                     newDB.close()
                 Catch ex As Exception
                     msglog(ex.Message, "Threed tbl Update Error ")
+                Finally
+                    newDB.close()
                 End Try
             Next
         End If

@@ -22,12 +22,12 @@ Public Class Control_SampleListItem
     ''' sets it again.
     ''' </summary>
     Private Sub Control_FirmListItem_MouseLeave(sender As Object, e As EventArgs) Handles Me.MouseLeave, Label1.MouseLeave, Label3.MouseLeave, Label4.MouseLeave, Label2.MouseLeave, CloseBtn.MouseLeave
-        ' Label2 goes back to White, not to BackColorSmallDigit. Label1 is never recoloured on
-        ' hover.
+        ' Label2 goes back to BackColorSmallDigit, or White when none is set. Label1 is never
+        ' recoloured on hover.
         Me.BackColor = Color.Transparent
         Label3.BackColor = Color.Transparent
         Label4.BackColor = Color.Transparent
-        Label2.BackColor = Color.White
+        Label2.BackColor = If(_BackColorSmallDigit.IsEmpty, Color.White, _BackColorSmallDigit)
     End Sub
     Private Sub Control_FirmListItem_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter, Label1.MouseEnter, Label3.MouseEnter, Label4.MouseEnter, Label2.MouseEnter, CloseBtn.MouseEnter
 
@@ -212,10 +212,12 @@ Public Class Control_SampleListItem
 
 #Region "Painting"
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
-        Dim PenBorder As New Pen(_BorderColor)
+        MyBase.OnPaint(e)
+        Using PenBorder As New Pen(_BorderColor)
         ' DrawRectangle draws one pixel past the given size, so Width - 1 keeps the outline inside
         ' the control. Padding(1) leaves that ring uncovered by the panels.
         e.Graphics.DrawRectangle(PenBorder, New Rectangle(0, 0, Me.Width - 1, Me.Height - 1))
+        End Using
     End Sub
 #End Region
 End Class

@@ -41,9 +41,13 @@ Public Class DefaultObject
 
             Try
                 object_from_file = JsonConvert.DeserializeObject(Of DefaultObject)(converted_text)
-            Catch ex As JsonSerializationException
+            Catch ex As JsonException
                 got_an_error = True
             End Try
+            If object_from_file Is Nothing Then
+                object_from_file = New DefaultObject
+                got_an_error = True
+            End If
 
         Catch ex As IO.IOException
             CreateFolderAndFile()

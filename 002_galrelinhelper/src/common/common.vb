@@ -38,6 +38,7 @@ Public Module Common
     Private PrograssWaitForm As frmPrograssWait = New frmPrograssWait
     Private Sub MyDoWorkCompletedEventHandler(
     sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs)
+        If e.Error IsNot Nothing Then log.WriteError(e.Error.ToString)
         PrograssWaitForm.Close()
     End Sub
 
@@ -459,7 +460,9 @@ Public Module Common
                 System.IO.FileMode.Open,
                 System.IO.FileAccess.Read
             )
-                Dim result As Image = System.Drawing.Image.FromStream(fs)
+                Dim ms As New System.IO.MemoryStream()
+                fs.CopyTo(ms)
+                Dim result As Image = System.Drawing.Image.FromStream(ms)
                 Return result
             End Using
         End If
@@ -472,6 +475,12 @@ Public Module Common
         End If
         Dim imagePath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, file)
         ImageFromFile(showPopup.PictureBox1.Image, imagePath, True)
+        Dim popupImage As Image = showPopup.PictureBox1.Image
+        AddHandler showPopup.Disposed, Sub()
+                                           If popupImage IsNot Nothing Then
+                                               popupImage.Dispose()
+                                           End If
+                                       End Sub
         showPopup.Title.Text = If(title = Nothing, Nothing, title & " - ")
         showPopup.Message.Text = body
         showPopup.Show()
@@ -522,7 +531,7 @@ Public Module Common
     Sub ImageFromFile(ByRef img As Image, ByVal ref As String, Optional full_path As Boolean = False)
         If full_path Then
             If File.Exists(ref) Then
-                img = System.Drawing.Image.FromFile(ref)
+                img = SafeImageFromFile(ref)
             End If
         Else
             If File.Exists("icons\" & ref) Then

@@ -114,10 +114,10 @@ Public Class ctlItemSearch
         ' Writes into whichever row of the entry grid is current. Flexgrid must be set through
         ' AxVsFlexGrid before a row is picked or Escape is pressed.
         Flexgrid.TextMatrix(Flexgrid.Row, 0) = CStr(MetroGrid1.Rows(index).Cells(0).Value)
-        Flexgrid.TextMatrix(Flexgrid.Row, 1) = CStr(MetroGrid1.Rows(index).Cells(1).Value)
+        Flexgrid.TextMatrix(Flexgrid.Row, 1) = Convert.ToString(MetroGrid1.Rows(index).Cells(1).Value)
         ' Packing goes into column 2 only when DataLoad was called with oType above zero.
         If oType > 0 Then
-            Flexgrid.TextMatrix(Flexgrid.Row, 2) = CStr(MetroGrid1.Rows(index).Cells(2).Value)
+            Flexgrid.TextMatrix(Flexgrid.Row, 2) = Convert.ToString(MetroGrid1.Rows(index).Cells(2).Value)
 
         End If
         Me.Visible = False

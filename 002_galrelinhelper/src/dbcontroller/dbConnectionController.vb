@@ -336,7 +336,7 @@ Public Class dbConnectionController
         Catch ex As SqlException
             WriteError(latestSql)
             WriteError(ex.ToString())
-            transaction.Rollback()
+            If transaction IsNot Nothing Then transaction.Rollback()
         Finally
             SelectedDataDB.Close()
         End Try
@@ -364,7 +364,7 @@ Public Class dbConnectionController
             cmd.Dispose()
             transaction.Commit()
         Catch ex As SqlException
-            transaction.Rollback()
+            If transaction IsNot Nothing Then transaction.Rollback()
             WriteError(ex.ToString())
         Finally
             cmd.Dispose()
@@ -404,7 +404,7 @@ Public Class dbConnectionController
             result = True
         Catch ex As SqlException
             WriteError(ex.ToString())
-            If SqlTransactionRollback Then
+            If SqlTransactionRollback AndAlso transaction IsNot Nothing Then
                 transaction.Rollback()
             End If
         Finally
@@ -559,7 +559,7 @@ Public Class dbConnectionController
                 Invoice_Cmd_Second.ExecuteNonQuery()
                 Invoice_Transaction.Commit()
             Catch ex As Exception
-                Invoice_Transaction.Rollback()
+                If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
                 WriteError("Error Voucher INSERT INTO : " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()
@@ -590,7 +590,7 @@ Public Class dbConnectionController
                 Invoice_Cmd_Second.ExecuteNonQuery()
                 Invoice_Transaction.Commit()
             Catch ex As Exception
-                Invoice_Transaction.Rollback()
+                If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
                 WriteError("Error Voucher UPDATE: " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()
@@ -611,7 +611,7 @@ Public Class dbConnectionController
                 Invoice_Cmd_Second.ExecuteNonQuery()
                 Invoice_Transaction.Commit()
             Catch ex As Exception
-                Invoice_Transaction.Rollback()
+                If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
                 WriteError("Error Voucher UPDATE: " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()
@@ -654,7 +654,7 @@ Public Class dbConnectionController
                 Invoice_Cmd_First.ExecuteNonQuery()
                 Invoice_Transaction.Commit()
             Catch ex As Exception
-                Invoice_Transaction.Rollback()
+                If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
                 WriteError("Error Voucher INSERT INTO : " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()
@@ -675,7 +675,7 @@ Public Class dbConnectionController
                 Invoice_Cmd_First.ExecuteNonQuery()
                 Invoice_Transaction.Commit()
             Catch ex As Exception
-                Invoice_Transaction.Rollback()
+                If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
                 WriteError("Error Voucher UPDATE: " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()
@@ -691,7 +691,7 @@ Public Class dbConnectionController
                 Invoice_Cmd_First.ExecuteNonQuery()
                 Invoice_Transaction.Commit()
             Catch ex As Exception
-                Invoice_Transaction.Rollback()
+                If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
                 WriteError("Error Voucher UPDATE: " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()

@@ -44,27 +44,27 @@ Public Class frmItem
             .Columns(3).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
 
             .Columns(4).HeaderCell.Value = "کمیشن قسم"
-            .Columns(3).Width = 100
+            .Columns(4).Width = 100
             .Columns(4).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(4).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
 
             .Columns(5).HeaderCell.Value = " نقد"
-            .Columns(3).Width = 100
+            .Columns(5).Width = 100
             .Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(5).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
 
             .Columns(6).HeaderCell.Value = " ادھار"
-            .Columns(3).Width = 100
+            .Columns(6).Width = 100
             .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(6).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
 
             .Columns(7).HeaderCell.Value = "خرید رقم"
-            .Columns(3).Width = 100
+            .Columns(7).Width = 100
             .Columns(7).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(7).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
 
             .Columns(8).HeaderCell.Value = "فروخت رقم"
-            .Columns(3).Width = 100
+            .Columns(8).Width = 100
             .Columns(8).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             .Columns(8).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
 
@@ -106,6 +106,7 @@ Public Class frmItem
             If Frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 sDataLoad("")
             End If
+            Frm.Dispose()
         End If
     End Sub
 
@@ -124,6 +125,7 @@ Public Class frmItem
                 If Frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                     sDataLoad("")
                 End If
+                Frm.Dispose()
             End If
         End If
     End Sub
@@ -141,6 +143,7 @@ Public Class frmItem
                 If Frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                     sDataLoad("")
                 End If
+                Frm.Dispose()
             End If
         End If
     End Sub

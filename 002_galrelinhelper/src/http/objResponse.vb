@@ -52,6 +52,10 @@ Public Class objResponse
             user = getUserObject(data)
         Catch e As IOException
             log.log.WriteError(e.ToString())
+        Catch e As FormatException
+            log.log.WriteError(e.ToString())
+        Catch e As System.Security.Cryptography.CryptographicException
+            log.log.WriteError(e.ToString())
 
         End Try
 
@@ -61,7 +65,7 @@ Public Class objResponse
 
     Public Function SaveUserObject(user As User) As Boolean
         Dim flag As Boolean = True
-        user.sync = CStr(New Date())
+        user.sync = CStr(Date.Now)
 
         Dim json = System.Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(user.ToString))
         Try

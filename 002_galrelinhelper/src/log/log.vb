@@ -19,8 +19,8 @@ Public Module log
         LogEntry("Success", text, "Access")
     End Sub
     Public Sub Clear()
-        Dim path As String = common.Common.AppData & "\" & String.Format("{0}.log", "Access")
-        Dim path_err As String = common.Common.AppData & "\" & String.Format("{0}.log", "Error")
+        Dim path As String = common.Common.database_path & "\" & String.Format("{0}.log", "Access")
+        Dim path_err As String = common.Common.database_path & "\" & String.Format("{0}.log", "Error")
         If (System.IO.File.Exists(path)) Then
             System.IO.File.Delete(path)
         End If

@@ -272,6 +272,9 @@ Public Class frmAccountTran
             If dtp1.Checked And dtp2.Checked = False Then
                 dateandCashRef = " AND c.eDate={d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'} "
             End If
+            If dtp1.Checked = False And dtp2.Checked Then
+                dateandCashRef = " AND c.eDate={d'" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'} "
+            End If
 
             If dtp1.Checked And dtp2.Checked Then
                 dateandCashRef = " AND (c.eDate BETWEEN {d'" & dtp1.Value.Date.ToString("yyyy-MM-dd") & "'} AND {d'" & dtp2.Value.Date.ToString("yyyy-MM-dd") & "'}) "
@@ -358,7 +361,7 @@ Public Class frmAccountTran
                    rpt.SetParameterValue("rSubTitle", subTitle)
                    rpt.SetParameterValue("pBalance", CStr(pBalance))
                    rpt.SetParameterValue("ItemDetail", itemDetail)
-                   rpt.SetParameterValue("Phone", CStr(IIf(phone.Count > 0, phone(0)("MobileNo").ToString, "")))
+                   rpt.SetParameterValue("Phone", CStr(If(phone.Count > 0, phone(0)("MobileNo").ToString, "")))
 
                    rpt.ShowView(False, False)
 
@@ -378,8 +381,15 @@ Public Class frmAccountTran
                 pBalance = Val(dv(dv.Count - 1)("cBalance").ToString)
             End If
         End If
-        lbl_total_cbalance.TextAlign = ContentAlignment.MiddleCenter
-        lbl_total_cbalance.Text = "تاریخ سے پہلے کا بقایا " & FormatNumber(Math.Abs(pBalance), 0, TriState.False, TriState.False, TriState.UseDefault) & " " & IIf(pBalance >= 0, "جمع", "بنام")
+        Dim showBalance As Action = Sub()
+                                        lbl_total_cbalance.TextAlign = ContentAlignment.MiddleCenter
+                                        lbl_total_cbalance.Text = "تاریخ سے پہلے کا بقایا " & FormatNumber(Math.Abs(pBalance), 0, TriState.False, TriState.False, TriState.UseDefault) & " " & IIf(pBalance >= 0, "جمع", "بنام")
+                                    End Sub
+        If lbl_total_cbalance.InvokeRequired Then
+            Invoke(showBalance)
+        Else
+            showBalance()
+        End If
         Return pBalance
     End Function
     Private Sub FlexAccountRef_CellButtonClick(sender As Object, e As RowColEventArgs) Handles FlexAccountRef.CellButtonClick

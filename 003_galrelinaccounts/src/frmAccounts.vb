@@ -162,6 +162,7 @@ Handles Me.GotFocus
                     nac.Dispose()
                     sDataLoad()
                 Else
+                    nac.Dispose()
                     Exit Do
                 End If
             Loop
@@ -173,29 +174,34 @@ Handles Me.GotFocus
         If New Permission(Tag, 0)._edit(True) Then
             ' Needs a selected row. MultiSelect is off and selection is by full row, so
             ' SelectedCells(0) gives that row, and its column 0 holds the id.
+            If MetroGrid1.SelectedCells.Count = 0 Then Exit Sub
             Dim id As String = Trim(CStr(MetroGrid1.Rows(MetroGrid1.SelectedCells(0).RowIndex).Cells(0).Value))
             Dim nac As New frmAccountsCreate
             nac.setParam("Edit", "تبدیل", id)
             If nac.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 sDataLoad()
             End If
+            nac.Dispose()
         End If
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         If New Permission(Tag, 0)._delete(True) Then
+            If MetroGrid1.SelectedCells.Count = 0 Then Exit Sub
             Dim id As String = Trim(CStr(MetroGrid1.Rows(MetroGrid1.SelectedCells(0).RowIndex).Cells(0).Value))
             Dim nac As New frmAccountsCreate
             nac.setParam("Delete", "ڈیلیٹ", id)
             If nac.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 sDataLoad()
             End If
+            nac.Dispose()
         End If
     End Sub
 
     Private Sub MetroGrid1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles MetroGrid1.CellDoubleClick
         ' A double-click on the balance column opens the account's transactions. Any other column
         ' opens the edit dialog.
+        If MetroGrid1.SelectedCells.Count = 0 Then Exit Sub
         If e.ColumnIndex = 5 Then
             Dim frmAccountTranSubForm As New frmAccountTran
             frmAccountTranSubForm.Text = Trim(CStr(MetroGrid1.Rows(MetroGrid1.SelectedCells(0).RowIndex).Cells(1).Value)) & "٭کھاتہ کی تفصیل"
@@ -279,11 +285,19 @@ Handles Me.GotFocus
 
     End Sub
 
+    Private Shared Function EscapeLike(s As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In s
+            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then sb.Append("[").Append(c).Append("]") Else sb.Append(c)
+        Next
+        Return sb.ToString()
+    End Function
+
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
         If e.KeyCode = Keys.Enter Then
             If Len(TextBox1.Text) > 0 Then
                 ' Doubles single quotes so they stay literal inside the filter expression.
-                Dim searchText As String = Replace(TextBox1.Text, "'", "''")
+                Dim searchText As String = EscapeLike(Replace(TextBox1.Text, "'", "''"))
                 Dim eVal As String = "AcTitle LIKE '%" & searchText & "%' OR AcTitleEng LIKE '%" & searchText & "%' OR type LIKE '%" & searchText & "%' OR Address LIKE '%" & searchText & "%' OR City LIKE '%" & searchText & "%'"
                 Try
                     ' A positive whole number searches by id only, e.g. "42" gives "id =42". Zero,
@@ -292,6 +306,7 @@ Handles Me.GotFocus
                         eVal = " id =" & Trim(TextBox1.Text)
                     End If
                 Catch ex As FormatException
+                Catch ex As OverflowException
                 End Try
                 _dvTitleFilter = eVal
             Else
@@ -375,6 +390,7 @@ Handles Me.GotFocus
                 acId = Val(id)
             End If
         Catch ex As FormatException
+        Catch ex As ArgumentOutOfRangeException
         End Try
         Common.DailyTaskReminderPopup(acId, Me)
     End Sub

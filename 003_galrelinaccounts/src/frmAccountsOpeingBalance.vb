@@ -207,7 +207,7 @@ Public Class frmAccountsOpeingBalance
             C1FlexGrid1.TextMatrix(e.Row, 4) = 0
         End If
         If e.Col = 4 Or e.Col = 5 Then
-            If Val(C1FlexGrid1.TextMatrix(e.Row, 4)) > 0 Or Val(C1FlexGrid1.TextMatrix(e.Row, 5)) > 0 Then
+            If Val(C1FlexGrid1.TextMatrix(e.Row, 4)) > 0 Or Val(C1FlexGrid1.TextMatrix(e.Row, 5)) > 0 Or Val(C1FlexGrid1.TextMatrix(e.Row, 6)) > 0 Then
 
 
                 ' Val returns a Double. Assigning it to Integer rounds, so fractional amounts are

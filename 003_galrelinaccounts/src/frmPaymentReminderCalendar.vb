@@ -66,9 +66,9 @@ Public Class frmPaymentReminderCalendar
     End Function
 
     Private Sub DisplayCurrentDate()
-        ' The comparisons expect English month names from the current culture. Any other name
+        ' The comparisons expect English month names, so the invariant culture is used. Any other name
         ' leaves m unset.
-        Dim s As String = currentDate.ToString("MMMM")
+        Dim s As String = currentDate.ToString("MMMM", System.Globalization.CultureInfo.InvariantCulture)
         Dim m As String
         If s = "January" Then m = "جنوری"
         If s = "February" Then m = "فروری"
@@ -96,6 +96,12 @@ Public Class frmPaymentReminderCalendar
     Private Sub AddLabelDayToFlDay(startDayAtFlNumber As Integer, totalDaysInMonth As Integer)
         'clear data in flDay first
         For Each flDay In listFlDay
+            For i = flDay.Controls.Count - 1 To 0 Step -1
+                Dim c As Control = flDay.Controls(i)
+                Dim f As Font = c.Font
+                c.Dispose()
+                If f IsNot flDay.Font Then f.Dispose()
+            Next
             flDay.Controls.Clear()
             ' Tag 0 marks a cell outside the month. Clicking it sends 0 to AddNewReminder, which
             ' then opens the entry form with no preset date.
@@ -117,7 +123,9 @@ Public Class frmPaymentReminderCalendar
             listFlDay(d - 1 + (startDayAtFlNumber - 1)).Controls.Add(lblDay)
             If New Date(currentDate.Year, currentDate.Month, d) = Date.Today Then
                 listFlDay(d - 1 + (startDayAtFlNumber - 1)).BackColor = Common.ThemeBackColor
-                lblDay.Font = New Font(lblDay.Font, FontStyle.Bold)
+                Dim regularFont As Font = lblDay.Font
+                lblDay.Font = New Font(regularFont, FontStyle.Bold)
+                regularFont.Dispose()
                 lblDay.ForeColor = Color.White
             End If
         Next
@@ -152,6 +160,9 @@ Public Class frmPaymentReminderCalendar
         Dim dtReminders As DataView = _db.SQLtoDataView(sql)
 
 
+        For i = FlowLayoutPanel1.Controls.Count - 1 To 0 Step -1
+            FlowLayoutPanel1.Controls(i).Dispose()
+        Next
         FlowLayoutPanel1.Controls.Clear()
         sidebar.AutoScroll = False
         sidebar.HorizontalScroll.Visible = False
@@ -224,11 +235,12 @@ Public Class frmPaymentReminderCalendar
         Dim bt As Button = DirectCast(sender, Button)
         Dim itemTag As String = bt.Tag
         If bt.Tag.ToString.Contains("EDIT") Then
-            Dim frm As New helper.frmPaymentReminderAdd
+            Using frm As New helper.frmPaymentReminderAdd
             frm.EditReminder(bt.Tag.ToString.Replace("EDIT", ""))
             If frm.ShowDialog(Me) = DialogResult.OK Then
                 DisplayCurrentDate()
             End If
+            End Using
         End If
 
         If bt.Tag.ToString.Contains("DELETE") Then
@@ -298,7 +310,7 @@ Public Class frmPaymentReminderCalendar
     End Sub
 
     Private Sub AddNewReminder(Optional Day As Integer = 0)
-        Dim x As New helper.frmPaymentReminderAdd
+        Using x As New helper.frmPaymentReminderAdd
         If Day > 0 Then
             Dim d As New Date(currentDate.Year, currentDate.Month, Day)
             ' Past dates are refused only when a day cell is clicked. Button6 opens the form with
@@ -316,6 +328,7 @@ Public Class frmPaymentReminderCalendar
                 DisplayCurrentDate()
             End If
         End If
+        End Using
     End Sub
 
     Private Sub ShowReminderDetail(sender As Object, e As EventArgs)

@@ -218,9 +218,11 @@ Partial Public Class frmVouchers
                 If t.SaveStatusForReopenForm Then
                     t.Dispose()
                 Else
+                    t.Dispose()
                     Exit Do
                 End If
             Else
+                t.Dispose()
                 Exit Do
             End If
         Loop

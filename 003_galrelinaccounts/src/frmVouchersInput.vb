@@ -287,6 +287,7 @@ Public Class frmVouchersInput
         Dim Credit1 As Double
         Dim Debit2 As Double
         Dim Debit1 As Double
+        Dim Amount As Double
 
         ' The second account is checked before the first, so that message appears first when both
         ' are missing.
@@ -303,7 +304,7 @@ Public Class frmVouchersInput
         ' voucher, the amount and both descriptions are required.
         If RadioButton3.Checked = False Then
             ' Val below 1 rejects amounts such as 0.5 as well as empty text.
-            If Val(TextBox1.Text) < 1 Then
+            If Val(TextBox1.Text) < 1 OrElse Not Double.TryParse(TextBox1.Text, Amount) Then
                 MetroMessageBox.Show(Me, "رقم کا درست اندراج کریں", "رقم کا اندراج", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, True)
                 Exit Sub
             End If

@@ -6,6 +6,7 @@ Public Class frmActiveVenderList
     Dim sDaysText As String = Nothing
     Dim SaleStatus As Boolean = False
     Dim SaleStatusText As String = Nothing
+    Private ReadOnly UrduCellFont As New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
     Private Sub frmActiveVenderList_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Me.StyleManager = Common.StyleManager()
@@ -42,7 +43,7 @@ Public Class frmActiveVenderList
             ' sDays is a negative day count: -7, -15, -30 or -90.
             Dim v As DataView = fvMarket.ActiveAccountList(sDays)
 
-            ' On an empty result the grid and Label6 keep whatever they showed before.
+            ' On an empty result the grid and Label6 show the empty view.
             If v.Count > 0 Then
                 Label6.Text = "ریکارڈ" & v.Count
                 MetroGrid1.DataSource = v
@@ -80,15 +81,18 @@ Public Class frmActiveVenderList
                     .Columns(9).DefaultCellStyle.Format = "N0"
                     .Columns(10).DefaultCellStyle.Format = "N0"
                     .Columns(1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-                    .Columns(1).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
+                    .Columns(1).DefaultCellStyle.Font = UrduCellFont
                     .Columns(5).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-                    .Columns(5).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
+                    .Columns(5).DefaultCellStyle.Font = UrduCellFont
                     .Columns(6).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-                    .Columns(6).DefaultCellStyle.Font = New Font("Jameel Noori Nastaleeq", 14, FontStyle.Regular)
+                    .Columns(6).DefaultCellStyle.Font = UrduCellFont
                     ' The last column takes whatever width the others leave.
                     .Columns(10).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                     .StyleManager = Common.StyleManager()
                 End With
+            Else
+                Label6.Text = "ریکارڈ" & v.Count
+                MetroGrid1.DataSource = v
             End If
         End If
     End Sub

@@ -15,8 +15,8 @@ Public Class frmCustomerListNotRecived
         If Not sDaysText Is Nothing And Not SaleStatusText Is Nothing Then
             Dim tmpView As DataView = ReportNotProperRecoveryList(sDays, SaleStatus)
 
-            ' When the query returns no rows, the grid and Label6 keep whatever they showed
-            ' before.
+            ' When the query returns no rows, the grid is bound to the empty view and Label6
+            ' shows a count of 0.
             If tmpView.Count > 0 Then
                 ' The count is appended with no separator, e.g. 42 rows gives "ریکارڈ42".
                 Label6.Text = "ریکارڈ" & tmpView.Count
@@ -75,6 +75,9 @@ Public Class frmCustomerListNotRecived
                     .Columns(10).AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
                     .StyleManager = helper.common.Common.StyleManager
                 End With
+            Else
+                Label6.Text = "ریکارڈ" & tmpView.Count
+                MetroGrid1.DataSource = tmpView
             End If
         End If
 
@@ -345,6 +348,7 @@ tmpView(i + 2).Item("cBalance"))
                 code = Val(ss)
             End If
         Catch ex As FormatException
+        Catch ex As ArgumentOutOfRangeException
         End Try
 
         helper.common.Common.DailyTaskReminderPopup(code, Me)
@@ -359,6 +363,7 @@ tmpView(i + 2).Item("cBalance"))
                 code = Val(ss)
             End If
         Catch ex As FormatException
+        Catch ex As ArgumentOutOfRangeException
         End Try
 
         helper.common.Common.DailyTaskReminderPopup(code, Me)

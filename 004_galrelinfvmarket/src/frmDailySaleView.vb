@@ -63,7 +63,7 @@ Public Class frmDailySaleView
     End Function
 
     Private Sub gridDataShow(ByVal dv As DataView)
-        SalecommText = ""
+        SalecommText = Common.DefaultRefValue("SalecommText", "")
 
         With MetroGrid1
             .DataSource = dv

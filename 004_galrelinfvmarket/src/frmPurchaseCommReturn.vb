@@ -168,6 +168,7 @@ Public Class frmPurchaseCommReturn
             Else
                 sql_record_fetch = ""
             End If
+            SelectedItemList.Clear()
             gridDataShow(ListViewQuery(sql_record_fetch, IIf(MetroToggle1.Checked, True, False)))
         End If
 
@@ -229,9 +230,8 @@ Public Class frmPurchaseCommReturn
         CalTotalSelectedRows()
     End Sub
     Private Sub CalTotalSelectedRows()
-        ' The sum is kept as an Integer, so it is rounded after each addition. For example, 2.5
-        ' gives 2, then adding 1.5 gives 3.5, which rounds to 4.
-        Dim AmountReturn As Integer = 0
+        ' The sum is kept as a Double, so fractional amounts are added without rounding.
+        Dim AmountReturn As Double = 0
         For Each item As ReturnObject In SelectedItemList
             AmountReturn = AmountReturn + item.ReturnAmount
         Next
@@ -252,6 +252,7 @@ Public Class frmPurchaseCommReturn
                 If dlg.ShowDialog(Me) = DialogResult.OK Then
                     ' After a refund is saved, the list reloads with only the date filter and
                     ' ignores any entry or account filter.
+                    SelectedItemList.Clear()
                     gridDataShow(ListViewQuery(default_sql_record_fetch))
                 End If
             Catch ex As Exception
@@ -274,6 +275,7 @@ Public Class frmPurchaseCommReturn
             Button4.Enabled = True
             MaskedTextBox1.Enabled = True
             SelectedItemList.Clear()
+            If sql_record_fetch.StartsWith(" AND r.ID=") Then sql_record_fetch = ""
             gridDataShow(ListViewQuery(sql_record_fetch))
         End If
 

@@ -121,7 +121,7 @@ Public Class frmSaleAsSupply_bAmount
     End Sub
 
     Private Sub C1FlexGridClassic1_RowColChange(sender As Object, e As EventArgs) Handles C1FlexGridClassic1.RowColChange
-        If C1FlexGridClassic1.Col <= 4 And C1FlexGridClassic1.Row > 1 Then
+        If C1FlexGridClassic1.Col <= 4 And C1FlexGridClassic1.Row >= 1 Then
             C1FlexGridClassic1.Col = 5
         Else
             ' This keeps the cell's value before editing so that a refused permission check can

@@ -3,6 +3,8 @@ Imports galrelin.helper.common
 Partial Public Class frm_rpt_DailyReport
     Inherits MetroFramework.Forms.MetroForm
 
+    Private ReadOnly statusToolTip As New ToolTip
+
     Private Sub frm_rpt_DailyReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Theme = Common.Theme
         Me.Style = Common.Style
@@ -61,10 +63,12 @@ Partial Public Class frm_rpt_DailyReport
 
             ' Zero or negative amounts get no tooltip.
             If val > 0 Then
-                Dim tp As New ToolTip
+                Dim tp = statusToolTip
 
                 ' Rounds to a whole number, e.g. 1234.6 shows as "1,235" under an English locale.
                 tp.SetToolTip(pb, FormatNumber(val, 0))
+            Else
+                statusToolTip.SetToolTip(pb, Nothing)
             End If
 
 

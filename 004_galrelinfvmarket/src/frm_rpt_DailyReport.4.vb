@@ -76,6 +76,7 @@ Partial Public Class frm_rpt_DailyReport
             ' The dialog blocks until it is closed, and its result does not change anything here.
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "NotProperRecoveryList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -127,6 +128,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "CreditAccountList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -163,6 +165,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "ActiveAccountList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -220,6 +223,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "CashAccountList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -256,6 +260,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "RecivedList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -292,6 +297,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PaymentsList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -328,6 +334,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "ExpenceList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -364,6 +371,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PuCommList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -406,6 +414,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PuRentList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -446,6 +455,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PuRateDefList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -486,6 +496,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PuEx1List" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -529,6 +540,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PuEx2List" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -569,6 +581,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PuEx3List" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -609,6 +622,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PuEx4List" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -649,6 +663,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "PaymentReminder" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -706,6 +721,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "TodayNetSaleList" Then
             Dim oForm As New frm_rpt_DailyReportLists
@@ -744,6 +760,7 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm)
 
         ElseIf oB.Tag = "TodaySaleList" Then
             MsgBox("TodaySaleList")
@@ -826,8 +843,20 @@ Partial Public Class frm_rpt_DailyReport
             End With
             If oForm.ShowDialog(Me) = DialogResult.OK Then
             End If
+            DisposeListForm(oForm, oForm.MetroGrid1.DefaultCellStyle.Font, oForm.MetroGrid1.ColumnHeadersDefaultCellStyle.Font)
 
         End If
 
+    End Sub
+
+    Private Sub DisposeListForm(oForm As frm_rpt_DailyReportLists, ParamArray oExtraFonts As Drawing.Font())
+        Dim oFonts As New List(Of Drawing.Font)(oExtraFonts)
+        For Each oCol As DataGridViewColumn In oForm.MetroGrid1.Columns
+            If oCol.HasDefaultCellStyle AndAlso oCol.DefaultCellStyle.Font IsNot Nothing Then oFonts.Add(oCol.DefaultCellStyle.Font)
+        Next
+        oForm.Dispose()
+        For Each oFont As Drawing.Font In oFonts
+            If oFont IsNot Nothing Then oFont.Dispose()
+        Next
     End Sub
 End Class

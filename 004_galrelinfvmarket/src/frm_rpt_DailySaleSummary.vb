@@ -153,8 +153,6 @@ Public Class frm_rpt_DailySaleSummary
     ''' <param name="e"></param>
     Private Sub ListRadioButton_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged, RadioButton1.CheckedChanged, RadioButton3.CheckedChanged
 
-        ' A group name of exactly two characters passes this check but fails the "> 2" tests
-        ' below, so it is listed without the group filter.
         If custom_group_list And Len(ComboBox2.Text) < 2 Then
             MetroFramework.MetroMessageBox.Show(MdiParent, "درجہ بندی کا انتخاب کریں۔ شکریہ", "خرید کنندہ کی درجہ بندی", MessageBoxButtons.OK, MessageBoxIcon.Information, True)
             Exit Sub
@@ -169,13 +167,13 @@ Public Class frm_rpt_DailySaleSummary
             CheckBox1.Enabled = False
             CheckBox1.Checked = False
             If CheckBox3.Checked Then 'city wise
-                If custom_group_list And Len(ComboBox2.Text) > 2 Then
+                If custom_group_list And Len(ComboBox2.Text) >= 2 Then
                     PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCustomerwise1", custom_group_list, ComboBox2.Text, Nothing, False))
                 Else
                     PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCustomerwise1", False, Nothing, Nothing, False))
                 End If
             Else
-                If custom_group_list And Len(ComboBox2.Text) > 2 Then
+                If custom_group_list And Len(ComboBox2.Text) >= 2 Then
                     PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCustomerwise", custom_group_list, ComboBox2.Text, Nothing, False))
                 Else
                     PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCustomerwise", False, Nothing, Nothing, False))
@@ -189,7 +187,7 @@ Public Class frm_rpt_DailySaleSummary
             ComboBox1.Text = Nothing
             CheckBox1.Enabled = True
             CheckBox1.Checked = False
-            If custom_group_list And Len(ComboBox2.Text) > 2 Then
+            If custom_group_list And Len(ComboBox2.Text) >= 2 Then
                 PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCustomerwise", custom_group_list, ComboBox2.Text, Nothing, False))
             Else
                 PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCustomerwise", False, Nothing, Nothing, False))
@@ -224,7 +222,7 @@ Public Class frm_rpt_DailySaleSummary
     End Sub
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         If ComboBox1.Text.Equals("ایک سے زیادہ علاقہ کا انتخاب") Then
-            Dim p As New frmCityPickListForDailySaleReport
+            Using p As New frmCityPickListForDailySaleReport
             If p.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim separator = ","
                 Dim strs As String = String.Join(separator, p.SelectedItemList.ToArray.Select(Function(item) "B!" & Trim(CStr(item)) & "!"))
@@ -246,13 +244,14 @@ Public Class frm_rpt_DailySaleSummary
                 Dim cmd = _db.getConnectionCommand(Common.DefaultRefPreparedStatement("DailySale_City_Name", DailySale_City_Name))
                 _db.ExecuteConnectionCommand(cmd)
             End If
+            End Using
         Else
             DailySale_City_Name = Trim(ComboBox1.Text)
             Dim cmd = _db.getConnectionCommand(Common.DefaultRefPreparedStatement("DailySale_City_Name", DailySale_City_Name))
             _db.ExecuteConnectionCommand(cmd)
         End If
 
-        If custom_group_list And Len(ComboBox2.Text) > 2 Then
+        If custom_group_list And Len(ComboBox2.Text) >= 2 Then
             PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCitywise", custom_group_list, ComboBox2.Text, Nothing, False))
         Else
             PopulateGrid(AccountListDailySaleSummary(working_date, "SaleCitywise", False, Nothing, Nothing, False))
@@ -429,7 +428,7 @@ Public Class frm_rpt_DailySaleSummary
             Exit Sub
         End If
 
-        ' LongRunningTask runs under the wait dialog. It reads the form's controls directly and
+        ' LongRunningTask runs under the wait dialog. It reads the area and group text and
         ' opens its reports through Invoke.
         Dim del As New System.ComponentModel.DoWorkEventHandler(AddressOf LongRunningTask)
         Common.ShowWaitDialog(Me, del)
@@ -551,13 +550,20 @@ Public Class frm_rpt_DailySaleSummary
         If ItemListOrder = "CODE" Then fld = "AccID"
         If ItemListOrder = "BALANCE" Then fld = "PrevBalance"
 
-        Dim cityname As String = ComboBox1.Text
-        If ComboBox1.Text.Equals("ایک سے زیادہ علاقہ کا انتخاب") Then cityname = DailySale_City_Name_Caption
+        Dim cityname As String = Nothing
+        Dim areaList As Boolean = False
+        Dim groupName As String = Nothing
+        Invoke(Sub()
+                   cityname = ComboBox1.Text
+                   If ComboBox1.Text.Equals("ایک سے زیادہ علاقہ کا انتخاب") Then cityname = DailySale_City_Name_Caption
+                   areaList = RadioButton3.Checked
+                   groupName = ComboBox2.Text
+               End Sub)
         Dim AgraiData As Common.fvMarketDailyReportData
         AgraiData = fvMarket.AghraiReportData()
         ' The heading adds the area only for the area list, and the group name only when groups
         ' are enabled.
-        AgraiData.ref = _db.CurrentWorkingDataset.ref & "  -  " & IIf(RadioButton3.Checked, cityname, Nothing) & " " & IIf(custom_group_list, ComboBox2.Text, Nothing)
+        AgraiData.ref = _db.CurrentWorkingDataset.ref & "  -  " & IIf(areaList, cityname, Nothing) & " " & IIf(custom_group_list, groupName, Nothing)
 
         Dim dv As New DataView(AgraiData.AgraiList)
         'Fill tblsalesummery

@@ -41,7 +41,7 @@ Public Class frm_rpt_SaleDatetoDate
                    _report.Parameters(dt, Nothing)
                    _report.SetParameterValue("tdate", dtp1.Value)
                    _report.SetParameterValue("fdate", dtp2.Value)
-                   _report.SetParameterValue("rTitle", Me.Text)
+                   _report.SetParameterValue("rTitle", MetroLabel1.Text)
                    _report.SetParameterValue("commName", _commName)
                    _report.SetParameterValue("GroupSaleDetails1", "")
                    _report.SetParameterValue("GroupSaleDetails2", "")

@@ -78,7 +78,7 @@ Module Module1
 
         Dim _DataView As New DataView
         _DataView = _db.SQLtoDataView("SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(tblTransactionAC.Debit)-Sum(tblTransactionAC.Credit) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID")
-        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IFNULL(tblTransactionAC.Debit,0))-Sum(IFNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
+        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IsNULL(tblTransactionAC.Debit,0))-Sum(IsNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
         If Not (oType > -1) Then
             sql = "SELECT tblAccounts.ID, tblAccounts.AcTitle FROM tblAccounts where tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0))
         End If
@@ -145,7 +145,7 @@ Module Module1
         Dim sum As Double = 0
         Try
             For Each dr As DataGridViewRow In dgv.Rows
-                If dr.IsNewRow = False Then
+                If dr.IsNewRow = False AndAlso IsNumeric(dr.Cells(columnIndex).Value) Then
                     sum += dr.Cells(columnIndex).Value
                 End If
             Next
@@ -184,7 +184,7 @@ Module Module1
 
     Public Sub TextBoxAccountData(ByVal ax As C1FlexGridClassic, ByVal ListType As String, ByVal oType As Integer)
         Dim _DataView As New DataView
-        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IFNULL(tblTransactionAC.Debit,0))-Sum(IFNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
+        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IsNULL(tblTransactionAC.Debit,0))-Sum(IsNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
         If Not (oType > -1) Then
             sql = "SELECT tblAccounts.ID, tblAccounts.AcTitle FROM tblAccounts where tblAccounts.ID =" & Val(ax.TextMatrix(ax.Row, 0))
         End If
@@ -225,7 +225,7 @@ Module Module1
         Dim recCount As Integer = _DataView.Count
         ax.Rows = recCount + 1
         Dim ii As Integer
-        Dim _Array(recCount) As StructureAccount
+        Dim _Array(recCount - 1) As StructureAccount
 
         For ii = 0 To recCount - 1
             ax.TextMatrix(ii + 1, 0) = _DataView.Item(ii).Item("ID").ToString

@@ -115,9 +115,11 @@ Public Class ctlItemSearch
             Exit Sub
         End If
 
-        ' Any key other than Escape or Enter sends focus back to the text box, so typing carries
-        ' on the search.
-        TextBox1.Focus()
+        ' Any key other than Escape, Enter or the Up and Down arrows sends focus back to the text
+        ' box, so typing carries on the search.
+        If e.KeyCode <> Keys.Up AndAlso e.KeyCode <> Keys.Down Then
+            TextBox1.Focus()
+        End If
 
     End Sub
     Private Sub dataOut()
@@ -167,6 +169,7 @@ Public Class ctlItemSearch
         SearchItem(li).smarketfee = Me.C1FlexGridClassic1.TextMatrix(Me.C1FlexGridClassic1.Row, 13)
 
         Me.Visible = False
+        Me.gBox.Enabled = True
         Flexgrid.Focus()
 
     End Sub

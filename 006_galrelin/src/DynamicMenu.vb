@@ -1024,6 +1024,7 @@ Public Class DynamicMenu
         ' The main form is passed as owner, not MdiParent, because a modal dialog cannot be an MDI
         ' child. For the same reason no Dock is set.
         _frmkhareedbyfk.ShowDialog(_mdi)
+        _frmkhareedbyfk.Dispose()
     End Sub
     Public Sub _formkhareedbydate(ByVal text As String)
 
@@ -1034,6 +1035,7 @@ Public Class DynamicMenu
 
         _frmkhareedbydate.Text = text
         _frmkhareedbydate.ShowDialog(_mdi)
+        _frmkhareedbydate.Dispose()
 
     End Sub
     Public Sub _formkhareedbyasia(ByVal text As String)
@@ -1047,6 +1049,7 @@ Public Class DynamicMenu
 
         _frmkhareedbyasia.Text = text
         _frmkhareedbyasia.ShowDialog(_mdi)
+        _frmkhareedbyasia.Dispose()
 
     End Sub
     Public Sub _formfarokht_by_kk(ByVal text As String)
@@ -1058,6 +1061,7 @@ Public Class DynamicMenu
 
         _frmfarokht_by_kk.Text = text
         _frmfarokht_by_kk.ShowDialog(_mdi)
+        _frmfarokht_by_kk.Dispose()
     End Sub
     Public Sub _formfarokhtbyasia(ByVal text As String)
 
@@ -1068,6 +1072,7 @@ Public Class DynamicMenu
 
         _frmfarokhtbyasia.Text = text
         _frmfarokhtbyasia.ShowDialog(_mdi)
+        _frmfarokhtbyasia.Dispose()
 
     End Sub
     Public Sub _formfarokht_by_date(ByVal text As String)
@@ -1079,6 +1084,7 @@ Public Class DynamicMenu
 
         _frmfarokht_by_date.Text = text
         _frmfarokht_by_date.ShowDialog(_mdi)
+        _frmfarokht_by_date.Dispose()
 
     End Sub
     Public Sub _formfarokht_by_fk(ByVal text As String)
@@ -1090,6 +1096,7 @@ Public Class DynamicMenu
 
         _frmfarokht_by_fk.Text = text
         _frmfarokht_by_fk.ShowDialog(_mdi)
+        _frmfarokht_by_fk.Dispose()
 
     End Sub
 

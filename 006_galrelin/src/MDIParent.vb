@@ -15,6 +15,7 @@ Public Class MDIParent
     Private Declare Auto Function GetWindowLong Lib "User32.Dll" (ByVal hWnd As IntPtr, ByVal nIndex As Integer) As Integer
 
     Private MenuFactory As MenuFactory
+    Private ReadOnly pendingLock As New Object
 
     Public Property TimDateCheck1 As Object
 
@@ -49,9 +50,9 @@ Public Class MDIParent
         Dim obj As New frm_AppClose
         obj.Show()
     End Sub
-    Private Sub MDIParent_MaximumSizeChanged(sender As Object, e As EventArgs) Handles Me.MaximumSizeChanged
+    Private Sub MDIParent_MaximumSizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         SizeChnaged()
-        If Not Client_Size.IsEmpty Then
+        If Not Client_Size.IsEmpty AndAlso MenuFactory IsNot Nothing Then
             MenuFactory.UpdateWindowSzie(MyModule.Client_Size)
         End If
     End Sub
@@ -169,7 +170,11 @@ Public Class MDIParent
             ' Image.FromStream needs its stream to stay open. Copying it into a new Bitmap lets
             ' the file be closed at End Using.
             Using fs As New FileStream(src, FileMode.Open)
-                picbox.Image = New Bitmap(Image.FromStream(fs))
+                Using img As Image = Image.FromStream(fs)
+                    Dim oldImage As Image = picbox.Image
+                    picbox.Image = New Bitmap(img)
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
+                End Using
                 picbox.Visible = True
             End Using
         Else
@@ -296,7 +301,10 @@ Public Class MDIParent
         Timer8.Enabled = False
         Dim pending As String = helper.common.Common.database_path + "\profile\pending.list"
         If File.Exists(pending) Then
-            Dim lines As List(Of String) = File.ReadAllLines(pending).ToList()
+            Dim lines As List(Of String)
+            SyncLock pendingLock
+                lines = File.ReadAllLines(pending).ToList()
+            End SyncLock
             ' Duplicate lines in pending.list are dropped, so each picture is posted at most once
             ' per pass.
             Dim uniqueSet As New HashSet(Of Object)
@@ -310,16 +318,17 @@ Public Class MDIParent
             For Each line In lines
                 ' Each line has the form "<account>_<name>.jpg". For example, "125_shop.jpg" sends
                 ' number "125" and firm "shop". Only the text between the first and second
-                ' underscore is used. A line with no underscore makes Split(...)(1) throw.
-                Dim acId As String = line.ToString().Split("_")(0)
-                Dim imgName As String = line.ToString().Split("_")(1).Replace(".jpg", "")
-                Dim imgData As String = Convert.ToBase64String(System.IO.File.ReadAllBytes(helper.common.Common.database_path + "\profile\" + line.ToString()))
-                Dim body As Object = "{""firm"":""" + imgName + """,""jpg"":""1"",""number"":""" + acId + """,""image"":""" + imgData + """}"
-                Dim te = (New helper.http.BaseClient(current_user_object).Post("firm/account-image", body))
+                ' underscore is used. A line with no underscore makes Split(...)(1) throw, and the error
+                ' is logged.
                 Try
+                    Dim acId As String = line.ToString().Split("_")(0)
+                    Dim imgName As String = line.ToString().Split("_")(1).Replace(".jpg", "")
+                    Dim imgData As String = Convert.ToBase64String(System.IO.File.ReadAllBytes(helper.common.Common.database_path + "\profile\" + line.ToString()))
+                    Dim body As Object = "{""firm"":""" + imgName + """,""jpg"":""1"",""number"":""" + acId + """,""image"":""" + imgData + """}"
+                    Dim te = (New helper.http.BaseClient(current_user_object).Post("firm/account-image", body))
                     ' The listener runs on a thread-pool thread when the post finishes. t.Result
-                    ' rethrows failures inside the continuation, so this Try only sees errors
-                    ' raised while scheduling. A line stays pending until its response arrives, so
+                    ' rethrows failures inside the continuation, so this Try does not see those
+                    ' errors. A line stays pending until its response arrives, so
                     ' a slow reply lets the next pass, 3 s later, post it again.
                     te.ContinueWith(Sub(t) image_response_listener(t.Result))
                 Catch ex As Exception
@@ -339,11 +348,12 @@ Public Class MDIParent
                 If ma.Success Then
                     Dim fileUploaded = ma.Groups(1).Value
                     Dim filePath As String = helper.common.Common.database_path + "\profile\pending.list"
-                    Dim lines As List(Of String) = File.ReadAllLines(filePath).ToList()
-                    ' Every pending line that contains the returned name is removed, including
-                    ' lines where it appears only as a substring.
-                    Dim filteredLines As List(Of String) = lines.Where(Function(line) Not line.Contains(fileUploaded)).ToList()
-                    File.WriteAllLines(filePath, filteredLines)
+                    SyncLock pendingLock
+                        Dim lines As List(Of String) = File.ReadAllLines(filePath).ToList()
+                        ' Every pending line equal to the returned name is removed.
+                        Dim filteredLines As List(Of String) = lines.Where(Function(line) line <> fileUploaded).ToList()
+                        File.WriteAllLines(filePath, filteredLines)
+                    End SyncLock
                 End If
             End If
         Catch ex As Exception

@@ -181,7 +181,7 @@ Public Class MenuFactory
     Class MyRenderer : Inherits ToolStripProfessionalRenderer
         Protected Overrides Sub OnRenderMenuItemBackground(e As ToolStripItemRenderEventArgs)
             Dim menuRectangle As New Rectangle(0, 0, e.Item.Width, e.Item.Height)
-            Dim myBrush As New LinearGradientBrush(menuRectangle, ThemeBackColor, Color.Transparent, LinearGradientMode.Vertical)
+            Using myBrush As New LinearGradientBrush(menuRectangle, ThemeBackColor, Color.Transparent, LinearGradientMode.Vertical), borderPen As New Pen(ThemeBackColor, 1), clearBrush As New SolidBrush(Color.Transparent)
 
 
             ' The rectangle is 2 pixels smaller so the 1-pixel border stays inside the item's
@@ -190,15 +190,16 @@ Public Class MenuFactory
             If (e.Item.Selected) Then
                 If (e.Item.Enabled) Then
                     e.Graphics.FillRectangle(myBrush, menuRectangle)
-                    e.Graphics.DrawRectangle(New Pen(ThemeBackColor, 1), borderRectangle)
+                    e.Graphics.DrawRectangle(borderPen, borderRectangle)
 
                 Else
-                    e.Graphics.FillRectangle(New SolidBrush(Color.Transparent), menuRectangle)
-                    e.Graphics.DrawRectangle(New Pen(ThemeBackColor, 1), borderRectangle)
+                    e.Graphics.FillRectangle(clearBrush, menuRectangle)
+                    e.Graphics.DrawRectangle(borderPen, borderRectangle)
                 End If
             Else
-                e.Graphics.FillRectangle(New SolidBrush(Color.Transparent), menuRectangle)
+                e.Graphics.FillRectangle(clearBrush, menuRectangle)
             End If
+            End Using
 
         End Sub
 

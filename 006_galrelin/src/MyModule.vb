@@ -30,14 +30,17 @@ Module MyModule
     Public Function PrevInstance() As Process
         Dim currentProcess As Process = Process.GetCurrentProcess()
         Dim prevProcess As Process
+        Dim found As Process = Nothing
         For Each prevProcess In Process.GetProcessesByName(currentProcess.ProcessName)
-            If (prevProcess.Id <> currentProcess.Id) Then
+            If found Is Nothing AndAlso (prevProcess.Id <> currentProcess.Id) Then
                 If (prevProcess.MainModule.FileName = currentProcess.MainModule.FileName) Then
-                    Return prevProcess
+                    found = prevProcess
                 End If
             End If
+            If prevProcess IsNot found Then prevProcess.Dispose()
         Next prevProcess
-        Return Nothing
+        currentProcess.Dispose()
+        Return found
     End Function
     Public Client_Size As Drawing.Size
     Public selected_firm As New helper.Objects.Firm
@@ -78,7 +81,7 @@ Module MyModule
     End Sub
     Public StartForm As New frm_Start
     Public Function IsInternetConnected() As Boolean
-        Dim ping As New Ping
+        Using ping As New Ping
         helper.log.log.WriteError("check server.example server...")
         Try
             ' Only a Success status returns True. A timeout returns False without throwing.
@@ -87,6 +90,7 @@ Module MyModule
             helper.log.log.WriteError(ex.ToString())
             Return False
         End Try
+        End Using
     End Function
     Public Sub FormLogo(ByRef img As Image)
         ' 6 is the same value setAppColorTheme writes when the .style file is missing. The logo
@@ -138,7 +142,11 @@ Module MyModule
         GC.WaitForPendingFinalizers()
         If (Environment.OSVersion.Platform = PlatformID.Win32NT) Then
             ' Passing -1 for both sizes asks Windows to trim as much of the working set as it can.
-            SetProcessWorkingSetSize32Bit(Process.GetCurrentProcess().Handle, -1, -1)
+            If (Environment.Is64BitProcess) Then
+                SetProcessWorkingSetSize64Bit(Process.GetCurrentProcess().Handle, -1, -1)
+            Else
+                SetProcessWorkingSetSize32Bit(Process.GetCurrentProcess().Handle, -1, -1)
+            End If
             helper.log.log.WriteError("clear memeory ")
         End If
         If (Environment.Is64BitProcess) Then

@@ -42,7 +42,7 @@ Public Class frm_User
             If Not prm._edit(False) And Not selected_db_user.id = Trim(MetroGrid1.Rows(rowIndex).Cells(0).Value) Then
                 prm.DisplayMessage()
             Else
-                Dim frm As frm_UserDetail = New frm_UserDetail()
+                Using frm As frm_UserDetail = New frm_UserDetail()
                 frm.Id = Trim(MetroGrid1.Rows(rowIndex).Cells(0).Value)
                 frm.Fullname = Trim(MetroGrid1.Rows(rowIndex).Cells(1).Value)
                 frm.Username = Trim(MetroGrid1.Rows(rowIndex).Cells(2).Value)
@@ -54,7 +54,7 @@ Public Class frm_User
                 If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                     LoadDBList()
                 End If
-
+                End Using
             End If
         Catch ex As Exception
             log.WriteError(ex.ToString)
@@ -189,7 +189,12 @@ Public Class frm_User
                 PrevSelectedUser = user_id
                 Label9.Text = "استعمال کندہ : " & Trim(MetroGrid1.Rows(rowIndex).Cells(2).Value)
                 ' Cleared first so the new user's rows do not pile onto the previous ones.
+                Dim oldItems(FlowLayoutPanel1.Controls.Count - 1) As Control
+                FlowLayoutPanel1.Controls.CopyTo(oldItems, 0)
                 FlowLayoutPanel1.Controls.Clear()
+                For Each oldItem As Control In oldItems
+                    oldItem.Dispose()
+                Next
                 LoadList(user_id)
             End If
         Catch ex As Exception

@@ -42,7 +42,7 @@ Partial Class frm_UserDetail
         '
         'Button1
         '
-        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.None
         Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Button1.Font = New System.Drawing.Font("Jameel Noori Nastaleeq", 14.0!)
         Me.Button1.ForeColor = System.Drawing.Color.YellowGreen

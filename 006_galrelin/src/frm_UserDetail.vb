@@ -52,15 +52,15 @@ Public Class frm_UserDetail
         ' Len counts untrimmed text, so "  a" passes the three-character minimum.
         If Len(txtUserFull.Text) < 3 Then
             MetroFramework.MetroMessageBox.Show(Me, "مکمل نام کا درست اندراج کریں", "نوٹ", MessageBoxButtons.OK, MessageBoxIcon.Error, True)
-        ElseIf Len(txtUser.Text) < 3 Then
+        ElseIf Len(Trim(txtUser.Text)) < 3 Then
             MetroFramework.MetroMessageBox.Show(Me, "استعمال کنندہ کا درست اندراج کریں", "نوٹ", MessageBoxButtons.OK, MessageBoxIcon.Error, True)
         ElseIf Len(txtPass.Text) < 3 Then
             MetroFramework.MetroMessageBox.Show(Me, "کوڈ/پاس ورڈ کا درست اندراج کریں", "نوٹ", MessageBoxButtons.OK, MessageBoxIcon.Error, True)
         Else
-            Dim dv = db.SQLtoDataView("SELECT * FROM users where username=N'" + Replace(Trim(txtUser.Text), "'", "''") + "'", Nothing)
-            ' A taken login name blocks only a new user. An edit (_id above zero) saves even when
-            ' the name matches a row, its own included.
-            If (dv.Count > 0 And _id <= 0) Then
+            Dim dv = db.SQLtoDataView("SELECT * FROM users where username=N'" + Replace(Trim(txtUser.Text), "'", "''") + "' AND id<>" & _id, Nothing)
+            ' A login name taken by any other row blocks the save. The row being edited
+            ' (_id above zero) may keep its own name.
+            If (dv.Count > 0) Then
                 MetroFramework.MetroMessageBox.Show(Me, "استعمال کنندہ کا اندارج پہلے سے موجود ہے تبدیل کریں۔", "نوٹ", MessageBoxButtons.OK, MessageBoxIcon.Error, True)
             Else
                 ' An Id above zero updates that row. Zero or below inserts a new one.

@@ -32,16 +32,16 @@ Public Class frm_contact
                 ' The description must stay on one line, so CR and LF are removed from every
                 ' field; in the notes they become spaces so separate lines don't run together. The
                 ' phone is sent twice, inside the description and as its own field.
-                Dim params = "{""title"":""نئے پروگرام کی درخواست"",""description"":""" + MetroComboBox1.Text.Trim().Replace(vbCr, "").Replace(vbLf, "") + " " +
-                    MetroTextBox6.Text.Replace(vbCr, "").Replace(vbLf, "") + " " +
-                    MetroTextBox5.Text.Replace(vbCr, "").Replace(vbLf, "") + " " +
-                    MetroTextBox4.Text.Trim().Replace(vbCr, "").Replace(vbLf, "") + " " +
-                    MetroTextBox3.Text.Trim().Replace(vbCr, " ").Replace(vbLf, " ") + """" +
-                    ",""phone"":""" + MetroTextBox4.Text.Trim().Replace(vbCr, "").Replace(vbLf, "") +
+                Dim params = "{""title"":""نئے پروگرام کی درخواست"",""description"":""" + JsonEscape(MetroComboBox1.Text.Trim().Replace(vbCr, "").Replace(vbLf, "")) + " " +
+                    JsonEscape(MetroTextBox6.Text.Replace(vbCr, "").Replace(vbLf, "")) + " " +
+                    JsonEscape(MetroTextBox5.Text.Replace(vbCr, "").Replace(vbLf, "")) + " " +
+                    JsonEscape(MetroTextBox4.Text.Trim().Replace(vbCr, "").Replace(vbLf, "")) + " " +
+                    JsonEscape(MetroTextBox3.Text.Trim().Replace(vbCr, " ").Replace(vbLf, " ")) + """" +
+                    ",""phone"":""" + JsonEscape(MetroTextBox4.Text.Trim().Replace(vbCr, "").Replace(vbLf, "")) +
                     """}"
 
                 Dim task = New http.BaseClient(current_user_object).Post("user/contact", params)
-                MetroMessageBox.Show(Me, "آپ کی معلومات کا اندراج ہو گیا ہے۔آپ سے جلدی رابطہ کیا جائے گا ۔ شکریہ", "پروگرام استعمال کریں", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MetroMessageBox.Show(Me, "آپ کی معلومات کا اندراج ہو گیا ہے۔آپ سے جلدی رابطہ کیا جائے گا ۔ شکریہ", "پروگرام استعمال کریں", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 MetroComboBox1.Text = Nothing
                 MetroTextBox6.Text = Nothing
@@ -70,6 +70,10 @@ Public Class frm_contact
             log.log.WriteError(ex.ToString)
         End Try
     End Sub
+
+    Private Function JsonEscape(ByVal s As String) As String
+        Return s.Replace("\", "\\").Replace("""", "\""")
+    End Function
 
     Private Sub MetroButton1_Click(sender As Object, e As EventArgs) Handles MetroButton1.Click
         Me.Close()

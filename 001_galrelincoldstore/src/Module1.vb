@@ -106,7 +106,7 @@ Module Module1
     Public Sub TextBoxAccountDataLoad(ByVal ax As C1FlexGridClassic, ByVal ListType As String, ByVal oType As Integer)
         Dim dv As New DataView
         dv = _db.SQLtoDataView("SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(tblTransactionAC.Debit)-Sum(tblTransactionAC.Credit) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID", Nothing)
-        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IFNULL(tblTransactionAC.Debit,0))-Sum(IFNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
+        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IsNULL(tblTransactionAC.Debit,0))-Sum(IsNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
 
         If oType <= -1 Then
             sql = "SELECT tblAccounts.ID, tblAccounts.AcTitle FROM tblAccounts where tblAccounts.ID =" & Val(ax(ax.Row, 0))
@@ -203,14 +203,13 @@ Module Module1
 Public Function SumColumn(ByVal dgv As System.Windows.Forms.DataGridView, _
                               ByVal columnIndex As Byte) As Double
 
-        ' Skips the grid's new-row placeholder. Any cell that CDbl cannot convert makes the whole
-        ' result 0, not a partial sum.
+        ' Skips the grid's new-row placeholder and any cell that is blank or not a number.
         Dim total As Double = 0.0
 
         Try
 
             For Each dr As DataGridViewRow In dgv.Rows
-                If Not dr.IsNewRow Then
+                If Not dr.IsNewRow AndAlso IsNumeric(dr.Cells(columnIndex).Value) Then
                     total += CDbl(dr.Cells(columnIndex).Value)
                 End If
             Next
@@ -267,7 +266,7 @@ Public Function SumColumn(ByVal dgv As System.Windows.Forms.DataGridView, _
     ''' </summary>
     Public Sub TextBoxAccountData(ByVal ax As C1FlexGridClassic, ByVal ListType As String, ByVal oType As Integer)
         Dim dv As New DataView
-        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IFNULL(tblTransactionAC.Debit,0))-Sum(IFNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
+        Dim sql As String = "SELECT tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, Sum(IsNULL(tblTransactionAC.Debit,0))-Sum(IsNULL(tblTransactionAC.Credit,0)) AS cBalance, tblAccounts.Type1 FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID where  tblAccounts.ID =" & Val(ax(ax.Row, 0)) & " GROUP BY tblAccounts.ID, tblAccounts.AcTitle, tblAccounts.Type, tblAccounts.City, tblAccounts.Address, tblAccounts.Type1 ORDER BY tblAccounts.ID"
 
         If oType <= -1 Then
             sql = "SELECT tblAccounts.ID, tblAccounts.AcTitle FROM tblAccounts where tblAccounts.ID =" & Val(ax(ax.Row, 0))
@@ -312,8 +311,7 @@ Public Function SumColumn(ByVal dgv As System.Windows.Forms.DataGridView, _
         ' Row 0 is the header row, so data rows start at 1.
         ax.Rows = cnt + 1
         Dim i As Integer
-        ' A VB array bound of cnt gives cnt+1 elements, so the last element stays empty.
-        Dim tempAccount(cnt) As StructureAccount
+        Dim tempAccount(cnt - 1) As StructureAccount
         For i = 0 To cnt - 1
             ax(i + 1, 0) = dv(i).Item("ID").ToString
             ax(i + 1, 1) = dv(i).Item("AcTitle").ToString

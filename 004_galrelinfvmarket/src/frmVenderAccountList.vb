@@ -61,7 +61,7 @@ Public Class frmVenderAccountList
         If MetroRadioButton2.Checked Then conditions.Add("cBalance > 0")
         If MetroRadioButton3.Checked Then conditions.Add("cBalance < 0")
         If Len(Trim(TextBox1.Text)) > 0 Then
-            Dim txt As String = Trim(TextBox1.Text).Replace("[", "[[]").Replace("]", "[]]").Replace("*", "[*]").Replace("%", "[%]").Replace("'", "''")
+            Dim txt As String = System.Text.RegularExpressions.Regex.Replace(Trim(TextBox1.Text), "[\[\]*%]", "[$0]").Replace("'", "''")
             conditions.Add("AcTitle LIKE '%" & txt & "%'")
         End If
         v.RowFilter = String.Join(" AND ", conditions)

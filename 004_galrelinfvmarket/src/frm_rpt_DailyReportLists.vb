@@ -31,7 +31,7 @@ Public Class frm_rpt_DailyReportLists
         Else
             ' Characters that mean something inside a LIKE pattern are bracketed, and quotes
             ' doubled, so "50%" is searched as typed.
-            txt = txt.Replace("[", "[[]").Replace("]", "[]]").Replace("*", "[*]").Replace("%", "[%]").Replace("'", "''")
+            txt = System.Text.RegularExpressions.Regex.Replace(txt, "[\[\]*%]", "[$0]").Replace("'", "''")
             Dim conditions As New List(Of String)
             For Each col As DataGridViewColumn In MetroGrid1.Columns
                 If col.Visible AndAlso col.DataPropertyName <> "" AndAlso dv.Table.Columns.Contains(col.DataPropertyName) Then

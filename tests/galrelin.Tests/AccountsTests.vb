@@ -24,6 +24,11 @@ Public Class AccountsTests
         Press(form.TextBox1, Keys.Enter)
         Assert.True(form.MetroGrid1.Rows.Count >= 4)
         Assert.All(form.MetroGrid1.Rows.Cast(Of DataGridViewRow)(), Sub(r) Assert.Equal("اخراجات", r.Cells(2).Value))
+        ' Wildcard characters are searched as typed, and Change on the empty list does nothing.
+        form.TextBox1.Text = "[x*"
+        Press(form.TextBox1, Keys.Enter)
+        Assert.Equal(0, form.MetroGrid1.Rows.Count)
+        form.Button2.PerformClick()
         CloseScreen(form)
     End Sub
 
@@ -114,6 +119,9 @@ Public Class AccountsTests
         Assert.Equal(1500.0, CDbl(saved.Rows(0)("Debit")))
         Assert.Equal(CStr(saved.Rows(0)("ID")), form.C1FlexGrid1.TextMatrix(row, 6))
         Assert.Equal(total + 1500, Val(form.TextBox1.Text))
+        ' An amount typed over with 0 clears the saved entry.
+        TypeCell(form.C1FlexGrid1, row, 4, "0")
+        Assert.Equal(0.0, CDbl(Rows("SELECT Debit FROM tblTransactionAC WHERE AccID=50039 AND Type=N'ابتدائی رقم'").Rows(0)(0)))
         CloseScreen(form)
     End Sub
 
@@ -490,7 +498,7 @@ Public Class AccountsTests
         Dim seen As New List(Of String)
         Answer(Of accounts.frmVouchersInput)(
             Sub(f)
-                For Each fill As Action In {Sub() f.CtlAccountPicker2.id = "50093", Sub() f.CtlAccountPicker1.id = "10001", Sub() f.TextBox1.Text = "0.5", Sub() f.TextBox1.Text = "500", Sub() f.TextBox2.Text = "جمع"}
+                For Each fill As Action In {Sub() f.CtlAccountPicker2.id = "50093", Sub() f.CtlAccountPicker1.id = "10001", Sub() f.TextBox1.Text = "0.5", Sub() f.TextBox1.Text = "1.2.3", Sub() f.TextBox1.Text = "500", Sub() f.TextBox2.Text = "جمع"}
                     AnswerMessage(DialogResult.OK, seen)
                     f.Button1.PerformClick()
                     fill()
@@ -498,7 +506,7 @@ Public Class AccountsTests
                 f.Button3.PerformClick()
             End Sub)
         form.Button8.PerformClick()
-        Assert.Equal({"دوسرا کھاتہ سلیکٹ کریں", "پہلا کھاتہ سلیکٹ کریں", "رقم کا درست اندراج کریں", "رقم کا درست اندراج کریں", "کھاتہ کی تفصیل کا اندراج کریں"}, seen.Select(Function(m) m.Split("|"c)(1)).ToArray())
+        Assert.Equal({"دوسرا کھاتہ سلیکٹ کریں", "پہلا کھاتہ سلیکٹ کریں", "رقم کا درست اندراج کریں", "رقم کا درست اندراج کریں", "رقم کا درست اندراج کریں", "کھاتہ کی تفصیل کا اندراج کریں"}, seen.Select(Function(m) m.Split("|"c)(1)).ToArray())
         Assert.Equal(0, Rows("SELECT ID FROM tblTransactionAC WHERE AccID=50093").Rows.Count)
         CloseScreen(form)
     End Sub

@@ -579,6 +579,40 @@ Public Class MarketTests
         Assert.Equal(20.0, Amount(posted, 80666, "Credit"))
     End Sub
 
+    ' A bill ticked again after a search, and the next bill paid on the same screen, are each
+    ' returned once.
+    <Fact>
+    Public Sub CommissionReturnCountsEachBillOnce()
+        Account(20096, "ندیم")
+        Account(50096, "حلیم")
+        Dim first = NewBill(20096, MakeSale(20096, 901, {"50096", "10", "200"}), Sub(bill) bill.TextBox111.Text = "1")
+        Dim second = NewBill(20096, MakeSale(20096, 901, {"50096", "5", "200"}), Sub(bill) bill.TextBox111.Text = "1")
+        Dim form As fvmarket.frmPurchaseCommReturn = program.Open("_formcomisionwapsi")
+        Dim tick = Sub(id As Integer) ClickCell(form.MetroGrid1, 0, form.MetroGrid1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CInt(r.Cells("ID").Value) = id).Index)
+        Dim pay = Sub()
+                      Answer(Of fvmarket.frmPurchaseCommReturnDetail)(Sub(detail)
+                                                                          Dim answers = AnswerMessages(New List(Of String), DialogResult.Yes, DialogResult.OK)
+                                                                          detail.Button3.PerformClick()
+                                                                          answers.Stop()
+                                                                          If detail.Visible Then detail.Close()
+                                                                      End Sub)
+                      form.Button4.PerformClick()
+                  End Sub
+        tick(first)
+        form.MaskedTextBox1.Text = CStr(first)
+        ' Mono's masked box raises no KeyPress, so its handler is called as Windows does.
+        form.GetType().GetMethod("MaskedTextBox_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form.MaskedTextBox1, New KeyPressEventArgs(ChrW(13))})
+        tick(first)
+        pay()
+        tick(second)
+        pay()
+        CloseScreen(form)
+        For Each bill In {first, second}
+            Dim returned = Rows("SELECT PurchaseComm_rID, PurchaseCommAmount_r FROM tblSalePurchaseTran WHERE ID=" & bill).Rows(0)
+            Assert.Equal(1, Count("SELECT id FROM tblpurchasecomm_r WHERE id=" & CStr(returned(0)) & " AND Amount=" & CStr(returned(1))))
+        Next
+    End Sub
+
     ' J75: a deleted commission return takes back its ledger rows and the bill can be returned again.
     <Fact>
     Public Sub DeletedCommissionReturnFreesTheBill()

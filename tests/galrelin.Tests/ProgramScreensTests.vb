@@ -163,6 +163,18 @@ Public Class ProgramScreensTests
         Assert.Equal("حامد|hamid", shown)
         Assert.Equal("نوٹ|ریکارڈ تبدیل ہو گیا ہے", seen.Single())
         Assert.Equal({"حامد خان", Common.EncryptDecrypt.Encrypt("222")}, UserRow(hamid))
+        ' A change to another user's login is refused.
+        SelectUser(form, "hamid")
+        Answer(Of frm_UserDetail)(Sub(f)
+                                      f.txtUser.Text = "admin"
+                                      f.txtPass.Text = "222"
+                                      AnswerMessage(DialogResult.OK, seen)
+                                      f.Button1.PerformClick()
+                                      f.Button5.PerformClick()
+                                  End Sub)
+        form.Button2.PerformClick()
+        Assert.Equal("نوٹ|استعمال کنندہ کا اندارج پہلے سے موجود ہے تبدیل کریں۔", seen.Last())
+        Assert.Equal(1, db.SQLtoDataTables("SELECT id FROM users WHERE username=N'admin'").Rows.Count)
 
         Dim admin = selected_db_user
         SignedInAs(New Common.db_user With {.id = hamid, .name = "حامد خان", .username = "hamid"})

@@ -27,6 +27,19 @@ Public Class StartTests
         form.Dispose()
     End Sub
 
+    ' An empty or unreadable user cache starts as a first run, with the damaged-file message.
+    <Fact>
+    Public Sub DamagedUserCacheStartsAsFirstRun()
+        Dim cache = Common.AppData & "\UserCache.dat"
+        IO.Directory.CreateDirectory(Common.AppData)
+        For Each content In {"", Convert.ToBase64String(Text.Encoding.UTF8.GetBytes("x"))}
+            IO.File.WriteAllText(cache, content)
+            Launch()
+            Assert.Contains("خراب", default_object.message)
+        Next
+        IO.File.Delete(cache)
+    End Sub
+
     <Fact>
     Public Sub SignInSetsUserFirmAndPaths()
         Dim start = SignIn("sara", data_folder)

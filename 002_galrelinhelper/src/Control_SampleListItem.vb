@@ -1,6 +1,6 @@
 Public Class Control_SampleListItem
 
-    Private Sub Control_FirmListItem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Control_SampleListItem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CloseBtn.FlatStyle = FlatStyle.Flat
         CloseBtn.Font = New Font("Arial", 9, FontStyle.Bold, GraphicsUnit.Point, CType(0, Byte))
         CloseBtn.Location = New Point(5, 18)
@@ -21,7 +21,7 @@ Public Class Control_SampleListItem
     ''' The children also raise Leave and Enter, so moving between them clears the hover and then
     ''' sets it again.
     ''' </summary>
-    Private Sub Control_FirmListItem_MouseLeave(sender As Object, e As EventArgs) Handles Me.MouseLeave, Label1.MouseLeave, Label3.MouseLeave, Label4.MouseLeave, Label2.MouseLeave, CloseBtn.MouseLeave
+    Private Sub Control_SampleListItem_MouseLeave(sender As Object, e As EventArgs) Handles Me.MouseLeave, Label1.MouseLeave, Label3.MouseLeave, Label4.MouseLeave, Label2.MouseLeave, CloseBtn.MouseLeave
         ' Label2 goes back to BackColorSmallDigit, or White when none is set. Label1 is never
         ' recoloured on hover.
         Me.BackColor = Color.Transparent
@@ -29,7 +29,7 @@ Public Class Control_SampleListItem
         Label4.BackColor = Color.Transparent
         Label2.BackColor = If(_BackColorSmallDigit.IsEmpty, Color.White, _BackColorSmallDigit)
     End Sub
-    Private Sub Control_FirmListItem_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter, Label1.MouseEnter, Label3.MouseEnter, Label4.MouseEnter, Label2.MouseEnter, CloseBtn.MouseEnter
+    Private Sub Control_SampleListItem_MouseEnter(sender As Object, e As EventArgs) Handles Me.MouseEnter, Label1.MouseEnter, Label3.MouseEnter, Label4.MouseEnter, Label2.MouseEnter, CloseBtn.MouseEnter
 
         Me.BackColor = _HoverColor
         Label3.BackColor = _HoverColor
@@ -163,7 +163,7 @@ Public Class Control_SampleListItem
         End Set
     End Property
 
-    Private Sub Lal_DoubleClick(sender As Object, e As EventArgs) Handles Label1.DoubleClick, Label2.DoubleClick, Label3.DoubleClick, Label4.DoubleClick
+    Private Sub Label_DoubleClick(sender As Object, e As EventArgs) Handles Label1.DoubleClick, Label2.DoubleClick, Label3.DoubleClick, Label4.DoubleClick
         ' Tag is ObjectRef followed by "EDIT" with no separator, for example "42EDIT". When
         ' ObjectRef is Nothing, Tag is just "EDIT".
         CloseBtn.Tag = _ref & "EDIT"

@@ -28,7 +28,7 @@ Public Class ctlAccountPickerSmall
     ''' Setting zero rows before one row clears any cell content from the designer, so the grid
     ''' starts as exactly one empty row of three columns.
     ''' </summary>
-    Private Sub ctlMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ctlAccountPickerSmall_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.BackColor = common.ThemeBackColor
         With C1FlexGridClassic1
             .Rows = 0

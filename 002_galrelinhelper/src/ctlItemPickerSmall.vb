@@ -23,7 +23,7 @@ Public Class ctlItemPickerSmall
 
   End Sub
 
-  Private Sub ctlMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+  Private Sub ctlItemPickerSmall_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     Me.BackColor = common.Common.ThemeBackColor
     With C1FlexGridClassic1
       ' Dropping to zero rows clears any designer content before the single entry row is rebuilt.

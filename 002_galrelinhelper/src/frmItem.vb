@@ -80,7 +80,7 @@ Public Class frmItem
         End With
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmItem_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = common.Common.StyleManager()
         Button1.ForeColor = common.Common.ThemeBackColor
         Button2.ForeColor = common.Common.ThemeBackColor

@@ -5,7 +5,7 @@ Imports MetroFramework
 
 ''' <summary>
 ''' Voucher entry form. The caller sets the Account* properties and calls setParam before showing
-''' it, because Form1_Load reads those values.
+''' it, because frmVouchersInput_Load reads those values.
 ''' </summary>
 Public Class frmVouchersInput
 
@@ -84,7 +84,7 @@ Public Class frmVouchersInput
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmVouchersInput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = Common.StyleManager()
 
         Button1.ForeColor = Common.ThemeBackColor

@@ -20,7 +20,7 @@ Public Class frmDailySaleView
         Me.Close()
     End Sub
 
-    Private Sub frmDailySale_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frmDailySaleView_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.StyleManager = Common.StyleManager
         Button2.ForeColor = Common.ThemeBackColor
         Button3.ForeColor = Common.ThemeBackColor

@@ -67,7 +67,7 @@ Public Class frmPurchaseBillDetails
     ''' </summary>
     Private TotalKgInMun As String = Common.DefaultRefValue("TotalKgInMun", "")
 
-    Private Sub frmPurchaseInput_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPurchaseBillDetails_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = Common.StyleManager()
         Button1.ForeColor = Common.ThemeBackColor
         Button2.ForeColor = Common.ThemeBackColor

@@ -8,7 +8,7 @@ Public Class frmPurchaseBillListPrint
     Property ReportType As String
 
 
-    Private Sub frmAccountsListPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmPurchaseBillListPrint_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = Common.StyleManager()
         Button1.ForeColor = Common.ThemeBackColor
         Button2.ForeColor = Common.ThemeBackColor

@@ -39,7 +39,7 @@ Public Class frmSaleAsSupply_bAmount
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmSaleAsSupply_bAmount_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         StyleManager = common.StyleManager
         Button3.ForeColor = common.ThemeBackColor

@@ -163,7 +163,7 @@ Partial Public Class frm_rpt_DailyReport
     ''' <summary>
     ''' Closes the report. Nothing is saved.
     ''' </summary>
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Btn9.Click
+    Private Sub Btn9_Click(sender As Object, e As EventArgs) Handles Btn9.Click
         Me.Close()
     End Sub
 

@@ -2,7 +2,7 @@ Imports galrelin.helper.common
 Imports System.ComponentModel
 
 Public Class frm_rpt_PurchaseDatetoDate
-    Private Sub frm_rpt_SaleDatetoDate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_rpt_PurchaseDatetoDate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = Common.StyleManager()
         Me.Theme = Common.Theme
 

@@ -3,7 +3,7 @@ Imports galrelin.helper.common
 Imports galrelin.helper
 Public Class frm_rpt_PurchaseProduct
 
-    Private Sub frm_rpt_SaleProduct_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_rpt_PurchaseProduct_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.StyleManager = Common.StyleManager
         Me.Theme = Common.Theme
 

@@ -50,7 +50,7 @@ Public Class MDIParent
         Dim obj As New frm_AppClose
         obj.Show()
     End Sub
-    Private Sub MDIParent_MaximumSizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
+    Private Sub MDIParent_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged
         SizeChnaged()
         If Not Client_Size.IsEmpty AndAlso MenuFactory IsNot Nothing Then
             MenuFactory.UpdateWindowSzie(MyModule.Client_Size)

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 Public Class frm_contact
     Private originalSize As Size
 
-    Private Sub Frm_firstrun_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frm_contact_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Theme = helper.common.Common.Theme
         Me.Style = helper.common.Common.Style
 
@@ -81,7 +81,7 @@ Public Class frm_contact
     ''' <summary>
     ''' Fires on every close, including the close button, so the start screen always reappears.
     ''' </summary>
-    Private Sub Activation_Closed(sender As Object, e As EventArgs) Handles Me.Closed
+    Private Sub frm_contact_Closed(sender As Object, e As EventArgs) Handles Me.Closed
         StartForm.Show()
     End Sub
 End Class

@@ -3,7 +3,7 @@ Imports galrelin.helper
 Imports galrelin.helper.dbcontroller
 Public Class frm_dbcreate
     Public id As Integer = 0
-    Private Sub dbSelection_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub frm_dbcreate_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me.Theme = helper.common.Common.Theme
         Me.Style = helper.common.Common.Style
         MetroButton1.Style = helper.common.Common.Style

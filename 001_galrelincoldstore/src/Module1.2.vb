@@ -1,4 +1,4 @@
-' Module1 (cold store): the members its routines read and no first-commit file defined.
+' Module1 (cold store): the members its routines read that no other file defines.
 Partial Module Module1
     ''' <summary>
     ''' The kind of program these routines serve. "mgCS" is the cold store: account lists show the

@@ -1,4 +1,4 @@
-' Module1 (general): the members its routines and ctlItemSearch use and no first-commit file defined.
+' Module1 (general): the members its routines and ctlItemSearch use that no other file defines.
 Partial Module Module1
     ''' <summary>
     ''' The kind of program these routines serve. Only the cold store ("mgCS") shows the city alone

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The accounts jobs (J36-J58), opened from the main window's menu as a user opens them.
+''' The accounts jobs, opened from the main window's menu as a user opens them.
 ''' </summary>
 Public Class AccountsTests
     Implements IClassFixture(Of ProgramFixture)
@@ -10,7 +10,7 @@ Public Class AccountsTests
         program = fixture
     End Sub
 
-    ' J36: the chart of accounts lists the accounts of the data file.
+    ' The chart of accounts lists the accounts of the data file.
     <Fact>
     Public Sub ChartOfAccountsListsAccounts()
         Dim form As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
@@ -32,7 +32,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J37: New loops with the last type kept, Change renames, Delete removes an account.
+    ' New loops with the last type kept, Change renames, Delete removes an account.
     <Fact>
     Public Sub AccountIsAddedChangedAndDeleted()
         Dim form As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
@@ -92,7 +92,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J38: "Print list" shows the listed accounts, or the renamed ones, in the report viewer.
+    ' "Print list" shows the listed accounts, or the renamed ones, in the report viewer.
     <Fact>
     Public Sub AccountsListIsPrinted()
         Dim form As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
@@ -106,7 +106,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J39: an amount typed against an account is saved at once as an opening entry.
+    ' An amount typed against an account is saved at once as an opening entry.
     <Fact>
     Public Sub OpeningBalanceIsEntered()
         NewAccount(50039, "کریم", "خرید کنندہ")
@@ -125,7 +125,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J40: "Print list" of the opening balances shows the accounts of the chosen type.
+    ' "Print list" of the opening balances shows the accounts of the chosen type.
     <Fact>
     Public Sub OpeningBalancesArePrinted()
         Dim form As accounts.frmAccountsOpeingBalance = program.Open("_OpeningAccount")
@@ -162,7 +162,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J41: each row of the daily payments (short code padded) becomes a payment voucher against cash.
+    ' Each row of the daily payments (short code padded) becomes a payment voucher against cash.
     <Fact>
     Public Sub BulkPaymentsArePosted()
         NewAccount(20041, "ناصر", "فروخت کنندہ")
@@ -183,7 +183,7 @@ Public Class AccountsTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' J42: a receipt above the buyer's balance is refused; the rest is posted against cash.
+    ' A receipt above the buyer's balance is refused; the rest is posted against cash.
     <Fact>
     Public Sub BulkReceiptsArePosted()
         NewAccount(50042, "شاہد", "خرید کنندہ")
@@ -205,7 +205,7 @@ Public Class AccountsTests
         Assert.Equal({400.0, 10001, 400}, {CDbl(received.Rows.Cast(Of DataRow)().Single()("Debit")), CDbl(received.Rows(0)("AccID")), CDbl(received.Rows(0)("CashDebit"))})
     End Sub
 
-    ' J42's pop-up: a buyer picked with "..." brings its balance into the row, so a receipt within it is taken.
+    ' The receipt pop-up: a buyer picked with "..." brings its balance into the row, so a receipt within it is taken.
     <Fact>
     Public Sub BulkReceiptTakesTheBalanceOfABuyerPickedInThePopUp()
         NewAccount(50044, "ساجد", "خرید کنندہ")
@@ -229,7 +229,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J43-J47: a voucher of each kind posts two cross-linked rows of its type, dated today.
+    ' A voucher of each kind posts two cross-linked rows of its type, dated today.
     <Theory>
     <InlineData("_frmRecivedVoucher", "وصولی", 10001, 50043, 500.0, 0.0, 500.0, 0.0)>
     <InlineData("_frmPaymentVoucher", "ادائیگی", 10001, 20044, 0.0, 500.0, 0.0, 500.0)>
@@ -267,7 +267,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J48: a credit/debit note against the preset account can be a remark only, with no amount.
+    ' A credit/debit note against the preset account can be a remark only, with no amount.
     <Fact>
     Public Sub NoteVoucherIsEntered()
         NewAccount(50048, "طارق", "خرید کنندہ")
@@ -289,7 +289,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J49: the list finds vouchers of its kind by date range, entry number and account.
+    ' The list finds vouchers of its kind by date range, entry number and account.
     <Fact>
     Public Sub VouchersAreFound()
         NewAccount(50049, "جمیل", "خرید کنندہ")
@@ -309,7 +309,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J50: Change loads the chosen voucher and updates both of its rows.
+    ' Change loads the chosen voucher and updates both of its rows.
     <Fact>
     Public Sub VoucherIsChanged()
         NewAccount(50050, "وسیم", "خرید کنندہ")
@@ -328,7 +328,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J51: Delete marks both rows of the chosen voucher deleted and drops it from the list.
+    ' Delete marks both rows of the chosen voucher deleted and drops it from the list.
     <Fact>
     Public Sub VoucherIsDeleted()
         NewAccount(50051, "ندیم", "خرید کنندہ")
@@ -345,7 +345,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J52: "Print detail" shows the listed vouchers in the report viewer.
+    ' "Print detail" shows the listed vouchers in the report viewer.
     <Fact>
     Public Sub VoucherListIsPrinted()
         NewAccount(50052, "نعیم", "خرید کنندہ")
@@ -357,7 +357,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J53: the ledger of a picked account shows its rows in the dates, the totals and the balance
+    ' The ledger of a picked account shows its rows in the dates, the totals and the balance
     ' brought forward from before the start date.
     <Fact>
     Public Sub AccountLedgerIsShown()
@@ -373,7 +373,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J54: "Print list" shows the ledger rows with the balance brought forward.
+    ' "Print list" shows the ledger rows with the balance brought forward.
     <Fact>
     Public Sub AccountLedgerIsPrinted()
         NewAccount(50054, "عاصم", "خرید کنندہ")
@@ -387,7 +387,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J55: the calendar shows the month's reminders in their day cells and the side list.
+    ' The calendar shows the month's reminders in their day cells and the side list.
     <Fact>
     Public Sub ReminderCalendarShowsTheMonth()
         NewAccount(20055, "سلیم", "فروخت کنندہ")
@@ -404,7 +404,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J56: a promise to receive, with its account and date, is saved from the calendar.
+    ' A promise to receive, with its account and date, is saved from the calendar.
     <Fact>
     Public Sub ReminderIsAdded()
         NewAccount(50056, "زاہد", "خرید کنندہ")
@@ -427,7 +427,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J57: a double-click on a listed reminder edits it, its X deletes it after asking.
+    ' A double-click on a listed reminder edits it, its X deletes it after asking.
     <Fact>
     Public Sub ReminderIsChangedAndDeleted()
         NewAccount(50057, "شکیل", "خرید کنندہ")
@@ -454,7 +454,7 @@ Public Class AccountsTests
         CloseScreen(form)
     End Sub
 
-    ' J58: the month's reminders and the full list print in the report viewer.
+    ' The month's reminders and the full list print in the report viewer.
     <Fact>
     Public Sub RemindersArePrinted()
         NewAccount(50058, "عارف", "خرید کنندہ")

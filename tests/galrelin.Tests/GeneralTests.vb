@@ -1,5 +1,5 @@
 ''' <summary>
-''' The general firm's stock menu (J88): the ladan purchase, the daily cash flow and the cold-store
+''' The general firm's stock menu: the ladan purchase, the daily cash flow and the cold-store
 ''' screens, opened from the main window's menu as a user opens them.
 ''' </summary>
 Public Class GeneralTests
@@ -59,7 +59,7 @@ Public Class GeneralTests
         Return seen.Single()
     End Function
 
-    ' J88 ladan purchase: the entry is numbered on its ladan number and posted to the seller and the purchase account.
+    ' Ladan purchase: the entry is numbered on its ladan number and posted to the seller and the purchase account.
     <Fact>
     Public Sub LadanPurchaseIsSavedAndPosted()
         Dim owner = NewOwner("ladan seller")
@@ -86,7 +86,7 @@ Public Class GeneralTests
         form.Close()
     End Sub
 
-    ' J88 daily cash flow: the cash account's receipts and payments of a day, with the cash in hand before and after.
+    ' Daily cash flow: the cash account's receipts and payments of a day, with the cash in hand before and after.
     <Fact>
     Public Sub DailyCashFlowShowsTheDaysCash()
         Dim day As New Date(2026, 3, 10)
@@ -109,7 +109,7 @@ Public Class GeneralTests
         form.Close()
     End Sub
 
-    ' J88 stock in: goods received for an owner are stored and listed for the day.
+    ' Stock in: goods received for an owner are stored and listed for the day.
     <Fact>
     Public Sub StockInIsStored()
         Dim owner = NewOwner("stock in owner")
@@ -132,7 +132,7 @@ Public Class GeneralTests
         form.Close()
     End Sub
 
-    ' J88 stock out: goods an owner takes out are stored as a negative row and his stock shown less.
+    ' Stock out: goods an owner takes out are stored as a negative row and his stock shown less.
     <Fact>
     Public Sub StockOutIsStored()
         Dim owner = NewOwner("stock out owner")
@@ -156,7 +156,7 @@ Public Class GeneralTests
         form.Close()
     End Sub
 
-    ' J88 stock transfer: one entry number, two rows (giver less, receiver more), one line in the day's list.
+    ' Stock transfer: one entry number, two rows (giver less, receiver more), one line in the day's list.
     <Fact>
     Public Sub StockTransferIsStored()
         Dim giver = NewOwner("transfer giver")
@@ -213,7 +213,7 @@ Public Class GeneralTests
         Assert.Equal({0.0, 0.0}, {Held(giver), Held(receiver)})
     End Sub
 
-    ' J88 cold-store items: the item list adds a new item through its entry dialog, which refuses an empty name.
+    ' Cold-store items: the item list adds a new item through its entry dialog, which refuses an empty name.
     <Fact>
     Public Sub ColdItemListAddsAnItem()
         Dim seen As New List(Of String)
@@ -238,7 +238,7 @@ Public Class GeneralTests
         form.Close()
     End Sub
 
-    ' J88 customer detail: every owner with the goods he holds; the chosen one's stock item by item.
+    ' Customer detail: every owner with the goods he holds; the chosen one's stock item by item.
     <Fact>
     Public Sub CustomerDetailShowsEachOwnersStock()
         Dim owner = NewOwner("detail owner")

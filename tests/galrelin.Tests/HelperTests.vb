@@ -1,6 +1,6 @@
 ''' <summary>
-''' The helper part's jobs: printing a list to the report viewer (J38, J90), the right to print,
-''' items (J60) and the users_permission rules every menu routine and screen button goes through.
+''' The helper part's jobs: printing a list to the report viewer, the right to print,
+''' items and the users_permission rules every menu routine and screen button goes through.
 ''' </summary>
 Public Class HelperTests
     Implements IClassFixture(Of ProgramFixture)
@@ -10,7 +10,7 @@ Public Class HelperTests
         program = fixture
     End Sub
 
-    ' J38 and J90: the chart's "print list" shows every listed account in the report viewer.
+    ' The chart's "print list" shows every listed account in the report viewer.
     <Fact>
     Public Sub AccountListPrintShowsRowsInReportViewer()
         Dim chart As accounts.frmAccounts = program.Open("_frmChartOfAccounts")
@@ -26,7 +26,7 @@ Public Class HelperTests
         chart.Close()
     End Sub
 
-    ' J90's settings: ReportDirectPrint=1 sends the report to the printer (none here, so the
+    ' The direct-print setting: ReportDirectPrint=1 sends the report to the printer (none here, so the
     ' code's own catch logs it) and opens no viewer; ReportViewTypePDF=1 shows an exported PDF that
     ' is deleted when the viewer closes.
     <Fact>
@@ -57,7 +57,7 @@ Public Class HelperTests
         End Try
     End Sub
 
-    ' J38's right: a user made in frm_User who may open the chart but not list it is refused the
+    ' The right to list: a user made in frm_User who may open the chart but not list it is refused the
     ' print, and no print dialog opens.
     <Fact>
     Public Sub UserWithoutListRightIsRefusedThePrint()
@@ -72,7 +72,7 @@ Public Class HelperTests
                       End Sub)
     End Sub
 
-    ' J60: an item is added (after the name check), changed and deleted through frmItemCreate.
+    ' An item is added (after the name check), changed and deleted through frmItemCreate.
     <Fact>
     Public Sub ItemIsAddedChangedAndDeleted()
         Dim items As helper.frmItem = program.Open("_foritemss")

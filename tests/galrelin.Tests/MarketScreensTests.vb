@@ -1,7 +1,7 @@
 ''' <summary>
-''' The market screens and dialogs of issue 10 (J66, J70, J73, J77, J78, J82's print, J87): the
-''' purchase bill list, the new bill line, the goods-loaded report, the daily report's lists,
-''' refresh and print, and the sale and purchase reports, opened from the market firm's menu.
+''' The market screens and dialogs: the purchase bill list, the new bill line, the goods-loaded
+''' report, the daily report's lists, refresh and print, and the sale and purchase reports, opened
+''' from the market firm's menu.
 ''' Sales and bills are written into the data file as the program saves them; each test has its
 ''' own accounts.
 ''' </summary>
@@ -21,7 +21,7 @@ Public Class MarketScreensTests
         End If
     End Sub
 
-    ' J66: a sale picked from the unbilled sales becomes a bill for its seller; the list finds the
+    ' A sale picked from the unbilled sales becomes a bill for its seller; the list finds the
     ' bill by number and prints it.
     <Fact>
     Public Sub UnbilledSaleIsBilledListedAndPrinted()
@@ -55,7 +55,7 @@ Public Class MarketScreensTests
         CloseScreen(view)
     End Sub
 
-    ' J66's full view: "sales not yet billed" lists a sale until its whole quantity is on bills.
+    ' The full view: "sales not yet billed" lists a sale until its whole quantity is on bills.
     <Fact>
     Public Sub FullViewListsSalesUntilBilledInFull()
         Account(20168, "ثاقب")
@@ -78,7 +78,7 @@ Public Class MarketScreensTests
         Assert.Equal("", listed(unbilled))
     End Sub
 
-    ' J67's payment dialog: with "ask payment on save" on, the bill amount is shown, letters are
+    ' The bill's payment dialog: with "ask payment on save" on, the bill amount is shown, letters are
     ' refused, and the amount paid is kept on the bill and paid out of cash.
     <Fact>
     Public Sub PaymentAskedOnSaveIsKeptWithTheBill()
@@ -118,7 +118,7 @@ Public Class MarketScreensTests
         Assert.Equal(1, Rows("SELECT id FROM tblTransactionAC WHERE COALESCE(IsDeleted,0)=0 AND DocNo=" & billId & " AND AccID=10001 AND Credit=500").Rows.Count)
     End Sub
 
-    ' J70: "New line" offers the bill's sale numbers, refuses a line without one and adds a line
+    ' "New line" offers the bill's sale numbers, refuses a line without one and adds a line
     ' of the sale's item for the chosen one.
     <Fact>
     Public Sub NewLineIsAddedForOneOfTheBillsSales()
@@ -154,7 +154,7 @@ Public Class MarketScreensTests
         Assert.Equal(Item & "|" & sale, line)
     End Sub
 
-    ' J73 and the receipt id of J72: an amount collected and then changed is one receipt, and the
+    ' The goods-loaded report and its receipt id: an amount collected and then changed is one receipt, and the
     ' goods-loaded report shows the day's goods with the changed amount; the dialog closes.
     <Fact>
     Public Sub LoadedGoodsReportShowsTheChangedCollection()
@@ -177,7 +177,7 @@ Public Class MarketScreensTests
         CloseScreen(form)
     End Sub
 
-    ' J77: a daily report list opens under the button's title with the day's rows, and its search
+    ' A daily report list opens under the button's title with the day's rows, and its search
     ' box keeps the rows that contain the text typed.
     <Fact>
     Public Sub DailyReportListIsSearched()
@@ -205,7 +205,7 @@ Public Class MarketScreensTests
         Assert.Equal("1", count)
     End Sub
 
-    ' J78: the activation code shows "refresh totals", which stores the day's totals as the
+    ' The activation code shows "refresh totals", which stores the day's totals as the
     ' tblSummery row the main window looks for; "print details" prints the day with its totals.
     <Fact>
     Public Sub DayTotalsAreStoredAndPrinted()
@@ -233,7 +233,7 @@ Public Class MarketScreensTests
         CloseScreen(report)
     End Sub
 
-    ' J78's rules: a wrong code keeps the button hidden; a range ending before it starts is refused
+    ' Refreshing the totals: a wrong code keeps the button hidden; a range ending before it starts is refused
     ' and stores nothing; Yes stores every day of the range.
     <Fact>
     Public Sub RefreshTotalsNeedsTheCodeAndAValidRange()
@@ -260,7 +260,7 @@ Public Class MarketScreensTests
         CloseScreen(report)
     End Sub
 
-    ' J82's "print list": the active sellers are printed three to a row with the period named.
+    ' The active vendor list's "print list": the active sellers are printed three to a row with the period named.
     <Fact>
     Public Sub ActiveSellersListIsPrinted()
         Account(20182, "خالد")
@@ -277,7 +277,7 @@ Public Class MarketScreensTests
         CloseScreen(form)
     End Sub
 
-    ' J87: sale by item, sale by seller and purchase by seller print only the picked item's or
+    ' Sale by item, sale by seller and purchase by seller print only the picked item's or
     ' seller's rows, and each dialog closes after printing.
     <Theory>
     <InlineData("_formfarokhtbyasia", "sale_date_to_date")>
@@ -307,7 +307,7 @@ Public Class MarketScreensTests
         Assert.False(stuck, "the report dialog stayed open after printing")
     End Sub
 
-    ' J87: the bill details list the bill lines, narrowed to one bill by its number, and print them.
+    ' The bill details list the bill lines, narrowed to one bill by its number, and print them.
     <Fact>
     Public Sub BillDetailsAreListedByBillAndPrinted()
         Account(20193, "فہیم")
@@ -324,7 +324,7 @@ Public Class MarketScreensTests
         CloseScreen(form)
     End Sub
 
-    ' J87: the sellers' accounts show jama or banam balances with their totals, filtered by kind and
+    ' The sellers' accounts show jama or banam balances with their totals, filtered by kind and
     ' by name, and the filtered list is printed.
     <Fact>
     Public Sub SellerAccountsAreFilteredAndPrinted()
@@ -345,7 +345,7 @@ Public Class MarketScreensTests
         CloseScreen(form)
     End Sub
 
-    ' J87: the group sale detail starts on the default notebook group, lists only that group's
+    ' The group sale detail starts on the default notebook group, lists only that group's
     ' sales, follows the chosen group and prints it.
     <Fact>
     Public Sub GroupSalesFollowTheChosenGroup()

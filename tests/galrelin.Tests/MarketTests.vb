@@ -1,5 +1,5 @@
 ''' <summary>
-''' The market jobs (J61-J82, J17): sales, purchase bills, goods-loaded collection, commission
+''' The market jobs: sales, purchase bills, goods-loaded collection, commission
 ''' returns, the daily report and the buyer and vendor lists, opened from the market firm's menu.
 ''' Each test makes its own seller and buyer accounts, so the tests do not see one another's data.
 ''' </summary>
@@ -251,7 +251,7 @@ Public Class MarketTests
     End Function
 #End Region
 
-    ' J61: a sale of 10 boxes at 200 with 5 percent commission, 500 paid on the spot.
+    ' A sale of 10 boxes at 200 with 5 percent commission, 500 paid on the spot.
     <Fact>
     Public Sub DailySaleIsSavedWithItsLedgerRows()
         Account(20061, "بشیر")
@@ -278,7 +278,7 @@ Public Class MarketTests
         CloseScreen(form)
     End Sub
 
-    ' J62: the record list shows the sale's rows, and "Change" loads it back into the sale screen.
+    ' The record list shows the sale's rows, and "Change" loads it back into the sale screen.
     <Fact>
     Public Sub SaleIsFoundInTheListAndLoadedForChange()
         Account(20062, "نذیر")
@@ -295,7 +295,7 @@ Public Class MarketTests
         CloseScreen(form)
     End Sub
 
-    ' J63: a changed sale soft-deletes its old rows, posts the new ones and logs the difference.
+    ' A changed sale soft-deletes its old rows, posts the new ones and logs the difference.
     <Fact>
     Public Sub ChangedSaleReplacesItsRowsAndIsLogged()
         Account(20064, "شفیق")
@@ -315,7 +315,7 @@ Public Class MarketTests
         CloseScreen(form)
     End Sub
 
-    ' J64: a deleted sale leaves no live ledger or detail rows and is logged as deleted; the chart's balance follows the ledger.
+    ' A deleted sale leaves no live ledger or detail rows and is logged as deleted; the chart's balance follows the ledger.
     <Fact>
     Public Sub DeletedSaleIsMarkedDeletedAndLogged()
         Account(20065, "ناصر")
@@ -342,7 +342,7 @@ Public Class MarketTests
         CloseScreen(form)
     End Sub
 
-    ' J65: "Print" in the record list shows the listed sales in the report viewer.
+    ' "Print" in the record list shows the listed sales in the report viewer.
     <Fact>
     Public Sub SaleListIsPrinted()
         Account(20066, "مشتاق")
@@ -360,7 +360,7 @@ Public Class MarketTests
         Assert.Equal(2100.0, CDbl(printed("TotlaAmount")))
     End Sub
 
-    ' J67: a bill made from a ticked sale, with commission, rent and an expense, posted to the ledger.
+    ' A bill made from a ticked sale, with commission, rent and an expense, posted to the ledger.
     <Fact>
     Public Sub BillFromSaleIsSavedWithExpensesAndCommission()
         Account(20067, "اکرم")
@@ -403,7 +403,7 @@ Public Class MarketTests
         CloseScreen(view)
     End Sub
 
-    ' J67: a bill line covering two buyers' rows at one rate links the sale once, so it is billed once.
+    ' A bill line covering two buyers' rows at one rate links the sale once, so it is billed once.
     <Fact>
     Public Sub BillLineOfTwoBuyersAtOneRateBillsTheSaleOnce()
         Account(20073, "عارف")
@@ -416,7 +416,7 @@ Public Class MarketTests
         Assert.Equal(0.0, CDbl(Rows("SELECT RemainingQty FROM QrySaleRemainingBills WHERE SaleId=" & sale).Rows(0)(0)))
     End Sub
 
-    ' J68: a changed bill soft-deletes its old rows, posts the new ones and logs the difference.
+    ' A changed bill soft-deletes its old rows, posts the new ones and logs the difference.
     <Fact>
     Public Sub ChangedBillReplacesItsRowsAndIsLogged()
         Account(20068, "صدیق")
@@ -444,7 +444,7 @@ Public Class MarketTests
         Assert.Equal(1, Count("SELECT id FROM tbltranlog WHERE DocNo=" & billId & " AND AccID=30661 AND OldValue=0 AND NewValue=300"))
     End Sub
 
-    ' J69: a deleted bill leaves nothing live and frees its sale for another bill.
+    ' A deleted bill leaves nothing live and frees its sale for another bill.
     <Fact>
     Public Sub DeletedBillIsMarkedDeletedAndFreesItsSale()
         Account(20069, "جمیل")
@@ -467,7 +467,7 @@ Public Class MarketTests
         Assert.Equal(1, Count("SELECT SaleId FROM QrySaleRemainingBills WHERE PurchaseIds IS NULL AND SaleId=" & sale))
     End Sub
 
-    ' J70: a sale billed on two lines at two rates; the billed amount falls short of the sale by 80.
+    ' A sale billed on two lines at two rates; the billed amount falls short of the sale by 80.
     <Fact>
     Public Sub NewLineSplitsTheSaleAtAnotherRate()
         Account(20070, "حنیف")
@@ -493,7 +493,7 @@ Public Class MarketTests
         Assert.Equal(2000.0, Amount(posted, 80662, "Credit"))
     End Sub
 
-    ' J71: the commission rate set for a seller from the bill is saved and worked into the bill.
+    ' The commission rate set for a seller from the bill is saved and worked into the bill.
     <Fact>
     Public Sub SellerCommissionRateIsSavedAndUsedOnTheBill()
         Account(20071, "وحید")
@@ -521,7 +521,7 @@ Public Class MarketTests
         Assert.Equal("6|120", shown)
     End Sub
 
-    ' J72: goods sold as loaded (bakri) are listed by day and buyer; the amount collected is posted,
+    ' Goods sold as loaded (bakri) are listed by day and buyer; the amount collected is posted,
     ' and a changed amount updates the same entry.
     <Fact>
     Public Sub LoadedGoodsCollectionIsPostedAndChanged()
@@ -560,7 +560,7 @@ Public Class MarketTests
         CloseScreen(bakri)
     End Sub
 
-    ' J74: the commission return of a bill is paid to its seller and the bill is marked as returned.
+    ' The commission return of a bill is paid to its seller and the bill is marked as returned.
     <Fact>
     Public Sub CommissionReturnIsPaidToTheSeller()
         Account(20074, "شوکت")
@@ -613,7 +613,7 @@ Public Class MarketTests
         Next
     End Sub
 
-    ' J75: a deleted commission return takes back its ledger rows and the bill can be returned again.
+    ' A deleted commission return takes back its ledger rows and the bill can be returned again.
     <Fact>
     Public Sub DeletedCommissionReturnFreesTheBill()
         Account(20075, "عارف")
@@ -639,7 +639,7 @@ Public Class MarketTests
         Assert.Equal(DBNull.Value, Rows("SELECT PurchaseComm_rID FROM tblSalePurchaseTran WHERE ID=" & billId).Rows(0)(0))
     End Sub
 
-    ' J76: the daily report's totals grow by a cash and a credit sale and by their bill.
+    ' The daily report's totals grow by a cash and a credit sale and by their bill.
     <Fact>
     Public Sub DailyReportShowsTheDaysSaleAndBillTotals()
         Account(20076, "نعیم")
@@ -663,7 +663,7 @@ Public Class MarketTests
         Assert.Equal(300.0, grown("Recived"))
     End Sub
 
-    ' J77: the report's agrai button lists the day's buyers with what they were charged.
+    ' The report's agrai button lists the day's buyers with what they were charged.
     <Fact>
     Public Sub DailyReportListsTheDaysBuyers()
         Account(20077, "نسیم")
@@ -681,7 +681,7 @@ Public Class MarketTests
         Assert.Equal("وسیم|آم 10/200|2100", listed)
     End Sub
 
-    ' J79: the daily sale summary lists the day's buyers, and ticking one marks it for the agrai
+    ' The daily sale summary lists the day's buyers, and ticking one marks it for the agrai
     ' sheet with a note in the log.
     <Fact>
     Public Sub DailySaleSummaryListsAndMarksBuyers()
@@ -700,7 +700,7 @@ Public Class MarketTests
         Assert.Equal(1, Count("SELECT id FROM tbltranlog WHERE Type=N'نوٹ' AND AccID=50079 AND PayDesc LIKE N'یونس%'"))
     End Sub
 
-    ' J80: the agrai print shows the day's buyers with what they bought, and its recovery table
+    ' The agrai print shows the day's buyers with what they bought, and its recovery table
     ' holds the buyers who owe but bought nothing today, three to a row.
     <Fact>
     Public Sub AgraiSheetShowsBuyersAndRecoveryTable()
@@ -722,7 +722,7 @@ Public Class MarketTests
         Assert.DoesNotContain("50084", cells)
     End Sub
 
-    ' J80's one-column sheet: the total owed printed with it is the sum of the balances on the sheet.
+    ' The agrai one-column sheet: the total owed printed with it is the sum of the balances on the sheet.
     <Fact>
     Public Sub OneColumnAgraiSheetTotalsTheBalances()
         Account(50085, "ناظم")
@@ -742,7 +742,7 @@ Public Class MarketTests
         End Try
     End Sub
 
-    ' J81: buyers who took goods in the last month but paid in less are listed with what they bought
+    ' Buyers who took goods in the last month but paid in less are listed with what they bought
     ' and paid.
     <Fact>
     Public Sub NotPaidListShowsBuyersWhoPaidLess()
@@ -757,7 +757,7 @@ Public Class MarketTests
         Assert.False(listed.ContainsKey(50082))
     End Sub
 
-    ' J82: the active vendor list shows the sellers whose goods were sold, with the items and
+    ' The active vendor list shows the sellers whose goods were sold, with the items and
     ' quantities.
     <Fact>
     Public Sub ActiveVendorListShowsSellersWithTheirItems()
@@ -771,7 +771,7 @@ Public Class MarketTests
         Assert.Equal("آم پیٹی 10", items)
     End Sub
 
-    ' J17: the main window's alert counts the buyers who took goods this month and paid nothing; a
+    ' The main window's alert counts the buyers who took goods this month and paid nothing; a
     ' buyer who paid part is not counted.
     <Fact>
     Public Sub NotPaidAlertCountsBuyersWhoPaidNothing()

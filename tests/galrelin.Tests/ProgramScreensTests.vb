@@ -1,5 +1,5 @@
 ''' <summary>
-''' The program's own screens (J12-J15, J22, J23, J25, J27-J35): settings, users and their rights,
+''' The program's own screens: settings, users and their rights,
 ''' the activity report, the listing page, the admin's SQL window, the home tiles, the fee list and
 ''' message, the colour theme, the window list and exit, used from the main window as a user does.
 ''' </summary>
@@ -16,7 +16,7 @@ Public Class ProgramScreensTests
         MyModule.setAppColorTheme()
     End Sub
 
-    ' J28-J30: a change on each of the three panels is saved in one go and shown on reopening.
+    ' A change on each of the three panels is saved in one go and shown on reopening.
     <Fact>
     Public Sub SettingsAreSavedAndShownAgain()
         Dim form As frm_settings = program.Open("_formSettings")
@@ -47,8 +47,8 @@ Public Class ProgramScreensTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' Only the database user "admin" saves settings (J30), opens the SQL window (J23) and prints the
-    ' activity report (J35): another user with every right on those screens is refused.
+    ' Only the database user "admin" saves settings, opens the SQL window and prints the
+    ' activity report: another user with every right on those screens is refused.
     <Fact>
     Public Sub OtherUserIsRefusedAdminJobs()
         Dim munshi = AddUser("منشی", "munshi", "111")
@@ -78,7 +78,7 @@ Public Class ProgramScreensTests
         End Try
     End Sub
 
-    ' J31: the users are listed; clicking one shows a row per menu screen with the rights it offers
+    ' The users are listed; clicking one shows a row per menu screen with the rights it offers
     ' and the ones the user has.
     <Fact>
     Public Sub UsersAreListedWithTheirRights()
@@ -95,7 +95,7 @@ Public Class ProgramScreensTests
         form.Close()
     End Sub
 
-    ' J32: "New" adds a user: the login is kept in lower case and the code encrypted in lower case.
+    ' "New" adds a user: the login is kept in lower case and the code encrypted in lower case.
     <Fact>
     Public Sub UserIsAdded()
         Dim form As frm_User = program.Open("_formUser")
@@ -143,7 +143,7 @@ Public Class ProgramScreensTests
         CloseScreen(form)
     End Sub
 
-    ' J33: "Change" saves a user's new name and code; a user without the edit right may change only
+    ' "Change" saves a user's new name and code; a user without the edit right may change only
     ' his own record, with his login locked.
     <Fact>
     Public Sub UserIsChangedAndChangesOwnCode()
@@ -200,7 +200,7 @@ Public Class ProgramScreensTests
         CloseScreen(form)
     End Sub
 
-    ' J34: each tick stores the user's five-letter code for that screen (A allowed, B not, C not
+    ' Each tick stores the user's five-letter code for that screen (A allowed, B not, C not
     ' offered); "change all" sets every offered right at once and clears them again.
     <Fact>
     Public Sub RightsAreGrantedAndRevoked()
@@ -223,7 +223,7 @@ Public Class ProgramScreensTests
         form.Close()
     End Sub
 
-    ' J35: the activity report lists the logged changes between the two dates.
+    ' The activity report lists the logged changes between the two dates.
     <Fact>
     Public Sub ActivityReportListsChangesOfDates()
         LogChange(Today.AddDays(-2))
@@ -239,7 +239,7 @@ Public Class ProgramScreensTests
         CloseScreen(form)
     End Sub
 
-    ' J27: the listing item shows the firm's page of the business listing; its button closes it.
+    ' The listing item shows the firm's page of the business listing; its button closes it.
     <Fact>
     Public Sub FirmListingPageIsShown()
         Dim form As Website = program.Open("_formeKisan")
@@ -249,7 +249,7 @@ Public Class ProgramScreensTests
         Assert.True(form.IsDisposed)
     End Sub
 
-    ' J23: the data-source item on the status bar opens the admin's SQL window: a SELECT shows its
+    ' The data-source item on the status bar opens the admin's SQL window: a SELECT shows its
     ' rows, a faulty statement is reported, another statement runs and is reported done.
     <Fact>
     Public Sub AdminRunsSqlFromStatusBar()
@@ -273,7 +273,7 @@ Public Class ProgramScreensTests
         Assert.Equal("لاہور", db.SQLtoDataTables("SELECT City FROM tblaccounts WHERE ID=10001").Rows(0)(0))
     End Sub
 
-    ' J25: the home tiles carry the captions of config\HomeScreen.dat (the firm type's tiles too)
+    ' The home tiles carry the captions of config\HomeScreen.dat (the firm type's tiles too)
     ' and open their jobs with the caption as title.
     <Fact>
     Public Sub HomeTilesOpenTheirJobs()
@@ -310,7 +310,7 @@ Public Class ProgramScreensTests
         End Try
     End Sub
 
-    ' J09: with the firm's last server backup more than a day old, the main window asks for a backup.
+    ' With the firm's last server backup more than a day old, the main window asks for a backup.
     <Fact>
     Public Sub BackupReminderGivesTheDaysSinceTheLastBackup()
         Dim seen = Application.OpenForms.OfType(Of helper.NotifyUI)().ToList()
@@ -327,7 +327,7 @@ Public Class ProgramScreensTests
         End Try
     End Sub
 
-    ' J14: the contacts item on the status bar lists the fee payments made, with a close box.
+    ' The contacts item on the status bar lists the fee payments made, with a close box.
     <Fact>
     Public Sub FeePaymentsAreListed()
         Dim payments = selected_firm.payments
@@ -348,7 +348,7 @@ Public Class ProgramScreensTests
         Assert.True(close_box)
     End Sub
 
-    ' J15: while the fee is unpaid the main window's timer shows the fee message with no close box;
+    ' While the fee is unpaid the main window's timer shows the fee message with no close box;
     ' its close button comes after the countdown, and the timer then waits 8 minutes.
     <Fact>
     Public Sub UnpaidFeeMessageComesOnTimer()
@@ -371,7 +371,7 @@ Public Class ProgramScreensTests
         Assert.True(program.main.Timer1.Enabled)
     End Sub
 
-    ' J22: the palette icon shows the saved colour; a new one is kept in AppData\.style and restyles
+    ' The palette icon shows the saved colour; a new one is kept in AppData\.style and restyles
     ' the main window and the home tiles. With another screen open it is refused.
     <Fact>
     Public Sub ColourThemeIsPickedFromPalette()
@@ -398,7 +398,7 @@ Public Class ProgramScreensTests
         MyModule.setAppColorTheme()
     End Sub
 
-    ' J12: the window-list menu lists the open screens; choosing one brings it forward with its
+    ' The window-list menu lists the open screens; choosing one brings it forward with its
     ' title on the main window.
     <Fact>
     Public Sub OpenScreensAreListedAndSwitched()
@@ -415,7 +415,7 @@ Public Class ProgramScreensTests
         Assert.Same(chart, active)
     End Sub
 
-    ' J13: "Exit" with a screen open is refused with "a form is open, close it first" and the
+    ' "Exit" with a screen open is refused with "a form is open, close it first" and the
     ' program stays.
     <Fact>
     Public Sub ExitIsRefusedWhileAScreenIsOpen()

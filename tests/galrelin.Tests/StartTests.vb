@@ -95,7 +95,7 @@ Public Class StartTests
         main_window.Hide()
     End Sub
 
-    ' J07: a request for a new program goes to the vendor from the start form, which shows again after.
+    ' A request for a new program goes to the vendor from the start form, which shows again after.
     <Fact>
     Public Sub ContactRequestIsSentAndStartFormReturns()
         Dim start As New frm_Start

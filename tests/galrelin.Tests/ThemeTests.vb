@@ -1,7 +1,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class ThemeTests
-    ' J22: the colour theme chosen in ColorPick is stored as a number in AppData\.style and read at start.
+    ' The colour theme chosen in ColorPick is stored as a number in AppData\.style and read at start.
     <Fact>
     Public Sub StyleFileSetsThemeAndBackColor()
         IO.Directory.CreateDirectory(Common.AppData)

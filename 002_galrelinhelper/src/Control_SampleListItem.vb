@@ -176,7 +176,7 @@ Public Class Control_SampleListItem
     Private Sub CloseBtn_Click(sender As Object, e As EventArgs) Handles CloseBtn.Click
         ' Delete puts a space before the word, for example "42 DELETE", so the host must match
         ' both forms exactly.
-        CloseBtn.Tag = CType(_ref & " DELETE", String)
+        CloseBtn.Tag = _ref & " DELETE"
         OnItemListClick(e)
     End Sub
 #End Region

@@ -361,7 +361,7 @@ Public Class frmAccountTran
                    rpt.SetParameterValue("rSubTitle", subTitle)
                    rpt.SetParameterValue("pBalance", CStr(pBalance))
                    rpt.SetParameterValue("ItemDetail", itemDetail)
-                   rpt.SetParameterValue("Phone", CStr(If(phone.Count > 0, phone(0)("MobileNo").ToString, "")))
+                   rpt.SetParameterValue("Phone", If(phone.Count > 0, phone(0)("MobileNo").ToString, ""))
 
                    rpt.ShowView(False, False)
 

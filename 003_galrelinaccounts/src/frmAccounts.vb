@@ -153,7 +153,7 @@ Handles Me.GotFocus
             ' preselected. Cancel ends the loop.
             Do
                 Dim nac As New frmAccountsCreate
-                nac.setParam("New", "نیا کھاتہ", CInt(CStr(Nothing)))
+                nac.setParam("New", "نیا کھاتہ", "0")
                 If Len(IsLastSave) > 0 Then
                     nac.setCategory(IsLastSave)
                 End If

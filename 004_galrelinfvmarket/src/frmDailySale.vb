@@ -189,22 +189,22 @@ Public Class frmDailySale
 
 
             'Set the  Column Center Aligned
-            .FixedAlignment(0) = 4
-            .FixedAlignment(1) = 4
-            .FixedAlignment(2) = 4
-            .FixedAlignment(3) = 4
-            .FixedAlignment(4) = 4
-            .FixedAlignment(5) = 4
-            .FixedAlignment(6) = 4
+            .FixedAlignment(0) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
+            .FixedAlignment(1) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
+            .FixedAlignment(2) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
+            .FixedAlignment(3) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
+            .FixedAlignment(4) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
+            .FixedAlignment(5) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
+            .FixedAlignment(6) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
 
             'Set the  Column Left Aligned
-            .ColAlignment(0) = 1
-            .ColAlignment(1) = 1
-            .ColAlignment(2) = 1
-            .ColAlignment(3) = 1
-            .ColAlignment(4) = 1
-            .ColAlignment(5) = 1
-            .ColAlignment(6) = 1
+            .ColAlignment(0) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
+            .ColAlignment(1) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
+            .ColAlignment(2) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
+            .ColAlignment(3) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
+            .ColAlignment(4) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
+            .ColAlignment(5) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
+            .ColAlignment(6) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
 
 
             ' A "..." combo list shows a cell button in the buyer column, which raises
@@ -222,8 +222,8 @@ Public Class frmDailySale
             If (sMarketfee) Then
                 .TextMatrix(0, 7) = "مارکیٹ"
                 .ColWidth(7) = 60
-                .FixedAlignment(7) = 4
-                .ColAlignment(7) = 1
+                .FixedAlignment(7) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignCenterCenter
+                .ColAlignment(7) = C1.Win.C1FlexGrid.Classic.AlignmentSettings.flexAlignLeftCenter
             Else
                 .ColHidden(7) = True
             End If

@@ -64,7 +64,7 @@ Public Class frmPurchaseVenderRate
                 .ColFormat(5) = "N2"
 
                 .Col = 2
-                .Editable = 2 'flexEDKbdMouse
+                .Editable = EditableSettings.flexEDKbdMouse
                 .BackColorSel = common.ThemeBackColor
             End With
             ' Turned on only after the grid is laid out, so the column guard does not act during

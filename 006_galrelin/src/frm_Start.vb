@@ -116,7 +116,7 @@ Public Class frm_Start
         ' Codes are compared the way frm_UserDetail stores them: trimmed, lowercased, encrypted.
         Dim cm = db.getConnectionCommand("SELECT id, name, username FROM users WHERE username=@1 AND password=@2")
         cm.Parameters.AddWithValue("@1", Trim(txtUser.Text.ToLower))
-        cm.Parameters.AddWithValue("@2", helper.common.Common.EncryptDecrypt.Encrypt(Trim(txtCode.Text.ToString.ToLower)))
+        cm.Parameters.AddWithValue("@2", helper.common.Common.EncryptDecrypt.Encrypt(Trim(txtCode.Text.ToLower)))
         Dim users As New DataTable
         Call New SqlClient.SqlDataAdapter(cm).Fill(users)
         If users.Rows.Count = 0 Then

@@ -71,7 +71,7 @@ Public Class frm_UserDetail
                 cm.Parameters.AddWithValue("@2", Trim(txtUser.Text.ToLower))
                 ' The password is trimmed and lowercased before encryption, so "Abc" and "abc"
                 ' store the same value.
-                cm.Parameters.AddWithValue("@3", galrelin.helper.common.Common.EncryptDecrypt.Encrypt(Trim(txtPass.Text.ToString.ToLower)))
+                cm.Parameters.AddWithValue("@3", galrelin.helper.common.Common.EncryptDecrypt.Encrypt(Trim(txtPass.Text.ToLower)))
                 If (db.ExecuteConnectionCommand(cm)) Then
 
                     Dim msg = If(_id > 0, "ریکارڈ تبدیل ہو گیا ہے", "ریکارڈ محفوظ ہو گیا ہے")

@@ -67,7 +67,7 @@ Public Class ctlAccountRefSearch
             ' Enter filters by substring. Doubling single quotes keeps names containing an
             ' apostrophe valid in the filter expression. The filter stays on dv1 until the next
             ' DataLoad replaces it.
-            dv1.RowFilter = "NetSaleVenderName like '%" & EscapeLikeValue(TextBox1.Text.Trim) & "%'"
+            dv1.RowFilter = "NetSaleVenderName like '%" & System.Text.RegularExpressions.Regex.Replace(TextBox1.Text.Trim, "[\[\]*%]", "[$0]").Replace("'", "''") & "%'"
             If dv1.Count > 0 Then
 
             Else
@@ -87,22 +87,6 @@ Public Class ctlAccountRefSearch
         End If
     End Sub
 
-
-    ' Brackets wildcard and bracket characters so they match literally, and doubles single quotes.
-    Private Function EscapeLikeValue(value As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In value
-            Select Case c
-                Case "*"c, "%"c, "["c, "]"c
-                    sb.Append("[").Append(c).Append("]")
-                Case "'"c
-                    sb.Append("''")
-                Case Else
-                    sb.Append(c)
-            End Select
-        Next
-        Return sb.ToString()
-    End Function
 
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
         If e.KeyCode = Keys.Down Then

@@ -285,19 +285,12 @@ Handles Me.GotFocus
 
     End Sub
 
-    Private Shared Function EscapeLike(s As String) As String
-        Dim sb As New System.Text.StringBuilder()
-        For Each c As Char In s
-            If c = "["c OrElse c = "]"c OrElse c = "*"c OrElse c = "%"c Then sb.Append("[").Append(c).Append("]") Else sb.Append(c)
-        Next
-        Return sb.ToString()
-    End Function
-
     Private Sub TextBox1_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox1.KeyDown
         If e.KeyCode = Keys.Enter Then
             If Len(TextBox1.Text) > 0 Then
-                ' Doubles single quotes so they stay literal inside the filter expression.
-                Dim searchText As String = EscapeLike(Replace(TextBox1.Text, "'", "''"))
+                ' Doubles single quotes and brackets wildcards and brackets, so they stay literal
+                ' inside the filter expression.
+                Dim searchText As String = System.Text.RegularExpressions.Regex.Replace(Replace(TextBox1.Text, "'", "''"), "[\[\]*%]", "[$0]")
                 Dim eVal As String = "AcTitle LIKE '%" & searchText & "%' OR AcTitleEng LIKE '%" & searchText & "%' OR type LIKE '%" & searchText & "%' OR Address LIKE '%" & searchText & "%' OR City LIKE '%" & searchText & "%'"
                 Try
                     ' A positive whole number searches by id only, e.g. "42" gives "id =42". Zero,

@@ -381,6 +381,11 @@ Public Class frmVouchersInput
                                                          New VoucherEntry(0, Val(CtlAccountPicker2.id), TextBox2.Text, Credit2, Debit2),
                                                          New VoucherEntry(0, Val(CtlAccountPicker1.id), TextBox3.Text, Credit1, Debit1))
 
+            ' A failed insert returns 0, and its error is in the error log.
+            If LastRowInserted = 0 Then
+                MetroMessageBox.Show(Me, "اندراج محفوظ نہیں ہوا۔ دوبارہ کوشش کریں", strType, MessageBoxButtons.OK, MessageBoxIcon.Exclamation, True)
+                Exit Sub
+            End If
             ' The message assumes the two rows get consecutive numbers: the returned value for the
             ' first account and the next number for the second. The returned DialogResult is
             ' converted to Boolean, so any non-zero result, OK included, closes the form.

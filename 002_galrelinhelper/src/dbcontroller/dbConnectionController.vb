@@ -520,7 +520,7 @@ Public Class dbConnectionController
     ''' "new" inserts two rows with consecutive ids, and each row's DocNo holds the other row's id.
     ''' For example, with next id 42 the first row gets id 42 and DocNo 43, and the second gets id
     ''' 43 and DocNo 42. Both inserts share one transaction, so either both rows are written or
-    ''' neither is.
+    ''' neither is; a failed insert returns 0.
     ''' </summary>
     Public Function Voucher(ByVal Type As String, ByVal EntryDate As DateTime, ByVal VoucherType As String, ByVal Reference As String, first As VoucherEntry, second As VoucherEntry) As Long
         Dim Invoice_Transaction As SqlTransaction
@@ -560,6 +560,7 @@ Public Class dbConnectionController
                 Invoice_Transaction.Commit()
             Catch ex As Exception
                 If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
+                TransactionID = 0
                 WriteError("Error Voucher INSERT INTO : " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()
@@ -627,7 +628,8 @@ Public Class dbConnectionController
 
     ''' <summary>
     ''' This posts a single row through the same insert as Voucher, so DocNo is still id + 1. It
-    ''' returns the next free id for every Type, including update and delete. Converting that Long
+    ''' returns the next free id for every Type, including update and delete, and 0 when the insert
+    ''' fails. Converting that Long
     ''' to Integer throws OverflowException above Integer.MaxValue.
     ''' </summary>
     Public Function VoucherSingelEntry(ByVal Type As String, ByVal EntryDate As DateTime, ByVal VoucherType As String, ByVal Reference As String, first As VoucherEntry) As Integer
@@ -655,6 +657,7 @@ Public Class dbConnectionController
                 Invoice_Transaction.Commit()
             Catch ex As Exception
                 If Invoice_Transaction IsNot Nothing Then Invoice_Transaction.Rollback()
+                TransactionID = 0
                 WriteError("Error Voucher INSERT INTO : " & ex.Message)
             Finally
                 Invoice_Cmd_First.Dispose()

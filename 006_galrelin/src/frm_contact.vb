@@ -16,7 +16,7 @@ Public Class frm_contact
 
     End Sub
 
-    Private Sub MetroButton2_Click(sender As Object, e As EventArgs) Handles MetroButton2.Click
+    Private Async Sub MetroButton2_Click(sender As Object, e As EventArgs) Handles MetroButton2.Click
         If IsInternetConnected() Then
             ' Fields are checked in order and only the first short one is reported. Each needs at
             ' least 3 characters; the notes box is not checked and may be empty.
@@ -40,7 +40,12 @@ Public Class frm_contact
                     ",""phone"":""" + JsonEscape(MetroTextBox4.Text.Trim().Replace(vbCr, "").Replace(vbLf, "")) +
                     """}"
 
-                Dim task = New http.BaseClient(current_user_object).Post("user/contact", params)
+                Dim result = Await New http.BaseClient(current_user_object).Post("user/contact", params)
+                ' A request the server did not take keeps the form filled in, as the sign-in does.
+                If result Is Nothing OrElse Not result.status Then
+                    MetroMessageBox.Show(Me, If(result Is Nothing, "", result.message), "انٹرنیٹ", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Exit Sub
+                End If
                 MetroMessageBox.Show(Me, "آپ کی معلومات کا اندراج ہو گیا ہے۔آپ سے جلدی رابطہ کیا جائے گا ۔ شکریہ", "پروگرام استعمال کریں", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 MetroComboBox1.Text = Nothing

@@ -112,9 +112,20 @@ Public Class StartTests
         contact.MetroTextBox6.Text = "Ali traders"
         contact.MetroTextBox5.Text = "Shop 4, market"
         contact.MetroTextBox4.Text = "03001234567"
+        ' A request the server refuses is not told as registered, and the form keeps it.
+        Dim address = Common.BaseApplicationURL
+        Common.BaseApplicationURL = address & "/none"
         AnswerMessage(DialogResult.OK, seen)
         contact.MetroButton2.PerformClick()
-        Assert.Contains("آپ کی معلومات کا اندراج ہو گیا ہے", seen(1))
+        Assert.True(WaitUntil(Function() seen.Count = 2))
+        Common.BaseApplicationURL = address
+        Assert.Contains("Not found", seen(1))
+        Assert.True(contact.Visible)
+        Assert.Equal("Ali traders", contact.MetroTextBox6.Text)
+        AnswerMessage(DialogResult.OK, seen)
+        contact.MetroButton2.PerformClick()
+        Assert.True(WaitUntil(Function() seen.Count = 3))
+        Assert.Contains("آپ کی معلومات کا اندراج ہو گیا ہے", seen(2))
         Assert.True(contact.IsDisposed OrElse Not contact.Visible)
         Assert.True(StartForm.Visible)
         StartForm.Hide()

@@ -22,6 +22,9 @@ Public Class StartTests
         Dim saved = New helper.Objects.DefaultObject().LoadObject()
         Assert.Equal(data_folder, saved.Data_path)
         Assert.Equal("first", saved.Username)
+        Assert.Equal("secret", saved.Password)
+        ' The file does not hold the password as its text.
+        Assert.DoesNotContain("secret", Text.Encoding.UTF8.GetString(Convert.FromBase64String(IO.File.ReadAllText(Common.AppData & "\UserCache.dat"))))
         Assert.True(IO.Directory.Exists(data_folder))
         StartForm.Hide()
         form.Dispose()

@@ -48,6 +48,12 @@ Public Class DefaultObject
                 object_from_file = New DefaultObject
                 got_an_error = True
             End If
+            ' SaveObject keeps the password protected for this Windows user; one saved before that,
+            ' or that does not unprotect, stays as it was read.
+            Try
+                object_from_file.Password = System.Text.Encoding.UTF8.GetString(System.Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(object_from_file.Password), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is ArgumentException OrElse TypeOf ex Is System.Security.Cryptography.CryptographicException
+            End Try
 
         Catch ex As IO.IOException
             CreateFolderAndFile()
@@ -63,8 +69,11 @@ Public Class DefaultObject
 
     Public Function SaveObject(my_object As DefaultObject) As Boolean
         Dim saved = True
-        ' The file holds Base64 of the UTF-8 JSON from ToString, which LoadObject reverses.
-        Dim text = Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(my_object.ToString()))
+        ' The file holds Base64 of the UTF-8 JSON from ToString, which LoadObject reverses, with the
+        ' password protected for this Windows user in place of its text.
+        Dim json = Newtonsoft.Json.Linq.JObject.FromObject(my_object)
+        json("Password") = Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(my_object.Password), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
+        Dim text = Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(json.ToString(Formatting.None)))
         Try
             My.Computer.FileSystem.WriteAllText(AppDataCacheFile, text, False)
         Catch ex As IO.IOException

@@ -123,9 +123,10 @@ Public Class HomeScreen
         Dim web2 = InitializeCoreWebView2Async22()
 
 
-        ' This loads the banners at once; after that, Timer1 reloads them every 300000 ms, which
-        ' is five minutes.
-        BackgroundWorker1.RunWorkerAsync()
+        ' This loads the banners once both views have their environment, as a Source set before
+        ' that starts a view with the default one; after that, Timer1 reloads them every 300000 ms,
+        ' which is five minutes.
+        Task.WhenAll(web1, web2).ContinueWith(Sub(t) BackgroundWorker1.RunWorkerAsync(), TaskScheduler.FromCurrentSynchronizationContext())
         Timer1.Enabled = True
 
         Timer2.Enabled = True

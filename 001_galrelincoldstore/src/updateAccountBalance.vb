@@ -41,9 +41,9 @@ Public Class updateAccountBalance
             newDB.close()
         End Try
         Dim dv As New DataView
-        ' The LEFT JOIN keeps accounts that have no transactions, and IFNULL gives them a balance
+        ' The LEFT JOIN keeps accounts that have no transactions, and ISNULL gives them a balance
         ' of 0.
-        Dim sql1 As String = "SELECT tblAccounts.ID, Sum(IFNULL(tblTransactionAC.Debit,0))-Sum(IFNULL(tblTransactionAC.Credit,0)) AS cBalance FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID GROUP BY tblAccounts.ID;"
+        Dim sql1 As String = "SELECT tblAccounts.ID, Sum(ISNULL(tblTransactionAC.Debit,0))-Sum(ISNULL(tblTransactionAC.Credit,0)) AS cBalance FROM tblAccounts LEFT JOIN tblTransactionAC ON tblAccounts.ID = tblTransactionAC.AccID GROUP BY tblAccounts.ID;"
         dv = _db.SQLtoDataView(sql1)
         ' Timing split: Total = dt3-dt1, Load = dt2-dt1, update = dt3-dt2. For example, load
         ' ending at 2s and the job ending at 10s logs 10, 2 and 8.
@@ -51,11 +51,11 @@ Public Class updateAccountBalance
 
         If dv.Count > 0 Then
             For i = 0 To dv.Count - 1
-                Dim ssql = "UPDATE tblaccounts SET obalance=?1 WHERE ID=?2"
+                Dim ssql = "UPDATE tblaccounts SET obalance=@1 WHERE ID=@2"
                 Dim cmd As New SqlCommand(ssql, newDB)
                 cmd.CommandTimeout = 480
-                cmd.Parameters.AddWithValue("?1", dv(i).Item("cBalance").ToString)
-                cmd.Parameters.AddWithValue("?2", dv(i).Item("id").ToString)
+                cmd.Parameters.AddWithValue("@1", dv(i).Item("cBalance").ToString)
+                cmd.Parameters.AddWithValue("@2", dv(i).Item("id").ToString)
                 Try
                     ' The connection opens and closes for each account, so a failed row is logged
                     ' and the loop moves on to the next account.

@@ -69,7 +69,7 @@ Public Class DefaultObject
 
     Public Function SaveObject(my_object As DefaultObject) As Boolean
         Dim saved = True
-        ' The file holds Base64 of the UTF-8 JSON from ToString, which LoadObject reverses, with the
+        ' The file holds Base64 of the object's UTF-8 JSON, which LoadObject reverses, with the
         ' password protected for this Windows user in place of its text.
         Dim json = Newtonsoft.Json.Linq.JObject.FromObject(my_object)
         json("Password") = Convert.ToBase64String(System.Security.Cryptography.ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(my_object.Password), Nothing, System.Security.Cryptography.DataProtectionScope.CurrentUser))
